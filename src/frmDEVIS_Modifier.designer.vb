@@ -1,0 +1,50 @@
+Partial Class frmDEVIS_Modifier
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabCorp As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
+    Friend WithEvents ImageListCorp As System.Windows.Forms.ImageList
+    Friend WithEvents GrpPIED_TVA As AllarexGroupBox
+    Friend WithEvents TabPIED_TVA As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
+    Friend WithEvents cmdCorp_Ajouter_Ligne As AllarexBoutonPopup
+    Friend WithEvents cmdCorp_Supprimer_Ligne As AllarexBoutonPopup
+    Friend WithEvents cmdCorp_Ligne_Effacer As AllarexBoutonPopup
+    Friend WithEvents cmdCorp_Inserer_Ligne As AllarexBoutonPopup
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents cmdCorp_Enregistrer_Modele As AllarexBoutonPopup
+    Friend WithEvents cmdCorp_Ouvrir_Modele As AllarexBoutonPopup
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents AllarexGroupBox2 As AllarexGroupBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents TabHT As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
+    Friend WithEvents TabTTC As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
+    Friend WithEvents cmdHT_Ajouter As AllarexBoutonPopup
+    Friend WithEvents cmdHT_Supprimer As AllarexBoutonPopup
+    Friend WithEvents cmdTTC_Ajouter As AllarexBoutonPopup
+    Friend WithEvents cmdTTC_Supprimer As AllarexBoutonPopup
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents lblTot_HTBrut As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents lblTot_HTnet As System.Windows.Forms.Label
+    Friend WithEvents lblTot_TVA As System.Windows.Forms.Label
+    Friend WithEvents lblTot_TTCBrut As System.Windows.Forms.Label
+    Friend WithEvents lblTot_TTCNet As System.Windows.Forms.Label
+    Friend WithEvents CmdModifier As AllarexBoutonXP
+    Friend WithEvents cmdAnnuler As AllarexBoutonXP
+    Friend WithEvents cmdAjouter As AllarexBoutonXP
+    Friend WithEvents lblDEVIS_ID As System.Windows.Forms.Label
+    Friend WithEvents cmdCorp_Descendre As AllarexBoutonPopup
+    Friend WithEvents cmdCorp_Monter As AllarexBoutonPopup
+    Friend WithEvents OptTypeCommande As System.Windows.Forms.RadioButton
+    Friend WithEvents AllarexGroupBox7 As AllarexGroupBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents optACCORD_Attente As System.Windows.Forms.RadioButton
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents cldACCORD_Date As System.Windows.Forms.DateTimePicker
+    Friend WithEvents optAccord_Refuse As System.Windows.Forms.RadioButton
+    Friend WithEvents optACCORD_Accepte As System.Windows.Forms.RadioButton
+    Friend WithEvents lblCLIENT_TVAIntra As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+End Class

@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports JetStandIn
 Imports PrileTor.ModDatabase
 
 Public Class ClsDatabase

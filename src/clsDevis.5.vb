@@ -608,57 +608,57 @@ SOC_HEADER_LINE:
             Select Case Curr_Ref.Devis_Ref_Type
                 Case 1
                     ' Labels are composed for a quote or an order depending on Devis_Type.
-                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                     Str &= " : "
-                    Str &= FormatCompoLibelle(DevisEnCours.Devis_Num, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str &= FormatCompoLibelle(DevisEnCours.Devis_Num, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                 Case 2
-                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                     Str &= " : "
-                    Str &= FormatCompoLibelle(FormatDate(DevisEnCours.Devis_Date), IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str &= FormatCompoLibelle(FormatDate(DevisEnCours.Devis_Date), IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                 Case 3
-                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                     Str &= " : "
-                    Str &= FormatCompoLibelle(DevisEnCours.Client_Num, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str &= FormatCompoLibelle(DevisEnCours.Client_Num, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                 Case 4
-                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                     Str &= " : "
-                    Str &= FormatCompoLibelle(Curr_Ref.Devis_Ref_Valeur, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str &= FormatCompoLibelle(Curr_Ref.Devis_Ref_Valeur, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                 Case 5
-                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                     Str &= " : "
-                    Str &= FormatCompoLibelle(Curr_Ref.Devis_Ref_Valeur, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str &= FormatCompoLibelle(Curr_Ref.Devis_Ref_Valeur, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                 'Ajout de la Date en Mois 
                 Case 6
-                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                     Str &= " : "
-                    Str &= FormatCompoLibelle(FormatMois(DevisEnCours.Devis_Date), IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str &= FormatCompoLibelle(FormatMois(DevisEnCours.Devis_Date), IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                 'Ajout de la Date en Trimestre
                 Case 7
-                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                     Str &= " : "
-                    Str &= FormatCompoLibelle(FormatTrimestre(DevisEnCours.Devis_Date), IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str &= FormatCompoLibelle(FormatTrimestre(DevisEnCours.Devis_Date), IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                 Case 8
-                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                     Str &= " : "
-                    Str &= FormatCompoLibelle(FormatAnnee(DevisEnCours.Devis_Date), IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str &= FormatCompoLibelle(FormatAnnee(DevisEnCours.Devis_Date), IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                 'Ajout de la Date en Semestre
                 Case 9
-                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                     Str &= " : "
-                    Str &= FormatCompoLibelle(FormatSemestreLong(DevisEnCours.Devis_Date), IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str &= FormatCompoLibelle(FormatSemestreLong(DevisEnCours.Devis_Date), IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                 Case 10
-                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                 Case 11
-                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                     Str &= " : "
                     ' A project type of -1 prints the label and colon with no value.
                     If DevisEnCours.PROJET_TYPE_ID <> -1 Then
                         Str &= DevisEnCours.PROJET_TYPE_Nom
                     End If
                 Case Else
-                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                     Str &= " : "
-                    Str &= FormatCompoLibelle(Curr_Ref.Devis_Ref_Valeur, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str &= FormatCompoLibelle(Curr_Ref.Devis_Ref_Valeur, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
             End Select
             ' References are limited to the left half of the page (105 mm from the edge),
             ' beside the address.
@@ -1461,5 +1461,34 @@ FIN_IMPRESSION:
         Cursor.Current = Cursors.Default
 
     End Sub
+
+    ''' <summary>
+    ''' Texte du pied de page : le texte personnalisé des réglages s'il est choisi, sinon les
+    ''' coordonnées et mentions légales de la société.
+    ''' </summary>
+    Private Function GetPiedFact() As String
+        Dim Pied As String
+        Dim Ligne As String
+
+        If GetConfigValeur("CONF_PIED_PERSO") = "1" Then Return GetConfigValeur("CONF_PIED_PERSO_TEXTE")
+
+        Pied = GetConfigValeur("SOC_RAISONSOCIALE")
+        If GetConfigValeur("SOC_FORME") <> "" Then Pied &= " - " & GetConfigValeur("SOC_FORME")
+        If GetConfigValeur("SOC_CAPITAL") <> "" Then Pied &= " au capital de " & GetConfigValeur("SOC_CAPITAL") & " " & GetConfigValeur("CONF_TAXE_MONNAIE_SIGLE")
+        Pied &= vbCrLf & Replace(Replace(GetConfigValeur("SOC_ADRESSE"), vbCr, " "), vbLf, "") & " " & GetConfigValeur("SOC_CP") & " " & GetConfigValeur("SOC_VILLE")
+
+        Ligne = ""
+        If GetConfigValeur("SOC_TEL") <> "" Then Ligne &= " - Tél : " & GetConfigValeur("SOC_TEL")
+        If GetConfigValeur("SOC_FAX") <> "" Then Ligne &= " - Fax : " & GetConfigValeur("SOC_FAX")
+        If GetConfigValeur("SOC_MAIL") <> "" Then Ligne &= " - " & GetConfigValeur("SOC_MAIL")
+        If GetConfigValeur("SOC_WEB") <> "" Then Ligne &= " - " & GetConfigValeur("SOC_WEB")
+        If GetConfigValeur("SOC_SIRET") <> "" Then Ligne &= " - SIRET : " & GetConfigValeur("SOC_SIRET")
+        If GetConfigValeur("SOC_APE") <> "" Then Ligne &= " - APE : " & GetConfigValeur("SOC_APE")
+        If GetConfigValeur("SOC_RCS") <> "" Then Ligne &= " - RCS " & GetConfigValeur("SOC_RCSVille") & " " & GetConfigValeur("SOC_RCS")
+        If GetConfigValeur("SOC_TVAIntra") <> "" Then Ligne &= " - N° " & GetConfigValeur("CONF_TAXE_TVA") & " intracommunautaire : " & GetConfigValeur("SOC_TVAIntra")
+        If Ligne <> "" Then Pied &= vbCrLf & Mid(Ligne, 4)
+
+        Return Pied
+    End Function
 
 End Class

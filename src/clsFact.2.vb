@@ -1,4 +1,4 @@
-Imports ClassComboVariables.ModCombo
+Imports PrileTor.ModCombo
 
 Partial Public Class clsFact
 

@@ -160,7 +160,7 @@ Public Class frmART_Stock_Entree_Gestion
 
     Private Sub cmdCaract_Ajouter_Click(ByVal sender As Object) Handles cmdCaract_Ajouter.Click
         Dim A As clsArt
-        Dim F As frmART_Articles_ART_Stock_Entree_Ajouter
+        Dim F As clsArt.sART_Stock_Entree
 
         A = New clsArt
 
@@ -182,7 +182,7 @@ Public Class frmART_Stock_Entree_Gestion
 
     Private Sub cmdCaract_Modifier_Click(ByVal sender As Object) Handles cmdCaract_Modifier.Click
         Dim A As clsArt
-        Dim F As frmART_Articles_ART_Stock_Entree_Modifier
+        Dim F As clsArt.sART_Stock_Entree
 
 
         ' Row 0 is the header, so below 1 no entry is selected.

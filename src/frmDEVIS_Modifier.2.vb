@@ -15,9 +15,9 @@ Partial Public Class frmDEVIS_Modifier
     Private Tab_Current As Integer = -1
     Private Tab_Commentaire_Current As Integer = 0
 
-    Private Col_Reference_Type As Integer = 0
-    Private Col_Reference_Libelle As Integer = 1
-    Private Col_Reference_Valeur As Integer = 2
+    Friend Col_Reference_Type As Integer = 0
+    Friend Col_Reference_Libelle As Integer = 1
+    Friend Col_Reference_Valeur As Integer = 2
     ''' <summary>
     ''' This is the Visual Basic Collection, so its items are indexed from 1, not 0.
     ''' </summary>

@@ -15,7 +15,7 @@ Partial Public Class frmDEVIS_Modifier
 
 #Region "EVENEMENTS"
 
-    Private Sub cmdCorp_Ajouter_Ligne_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCorp_Ajouter_Ligne.Click
+    Private Sub cmdCorp_Ajouter_Ligne_Click(ByVal sender As Object) Handles cmdCorp_Ajouter_Ligne.Click
         Dim A As RowColEventArgs
         TabCorp.Rows += 1
         ' Row 0 is the header and the last row always stays as the trailing empty row, so a new
@@ -24,7 +24,7 @@ Partial Public Class frmDEVIS_Modifier
         TabCorp_AfterAddRow(sender, A)
     End Sub
 
-    Private Sub cmdCorp_Supprimer_Ligne_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCorp_Supprimer_Ligne.Click
+    Private Sub cmdCorp_Supprimer_Ligne_Click(ByVal sender As Object) Handles cmdCorp_Supprimer_Ligne.Click
         Dim iCol As Integer
         Dim iRow As Integer
         Dim i As Integer
@@ -105,7 +105,7 @@ Partial Public Class frmDEVIS_Modifier
         Return tmp
     End Function
 
-    Private Sub cmdCorp_Ligne_Effacer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCorp_Ligne_Effacer.Click
+    Private Sub cmdCorp_Ligne_Effacer_Click(ByVal sender As Object) Handles cmdCorp_Ligne_Effacer.Click
         ' The header and the trailing row have no content to clear.
         If TabCorp.Row < 1 Then Exit Sub
         If TabCorp.Row = TabCorp.Rows - 1 Then Exit Sub
@@ -126,7 +126,7 @@ Partial Public Class frmDEVIS_Modifier
         TabCorp_AfficherLigne(Ligne, True, True)
     End Sub
 
-    Private Sub cmdCorp_Inserer_Ligne_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCorp_Inserer_Ligne.Click
+    Private Sub cmdCorp_Inserer_Ligne_Click(ByVal sender As Object) Handles cmdCorp_Inserer_Ligne.Click
     Dim i As Integer
     Dim NewRow As Integer
     Dim iCol As Integer
@@ -136,7 +136,7 @@ Partial Public Class frmDEVIS_Modifier
         TabCorp.Col = 0
         ' Appends an empty line first, so there is one free slot at the end of the array to shift
         ' into.
-        Call cmdCorp_Ajouter_Ligne_Click(sender, e)
+        Call cmdCorp_Ajouter_Ligne_Click(sender)
         For i = TabCorp.Rows - 3 To NewRow Step -1
             Lignes(i + 1) = Lignes(i)
             Lignes(i + 1).NumLigne = i + 1
@@ -164,7 +164,7 @@ Partial Public Class frmDEVIS_Modifier
     Private Sub cmdCorp_Enregistrer_Modele_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCorp_Enregistrer_Modele.Load
     End Sub
 
-    Private Sub cmdCorp_Enregistrer_Modele_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCorp_Enregistrer_Modele.Click
+    Private Sub cmdCorp_Enregistrer_Modele_Click(ByVal sender As Object) Handles cmdCorp_Enregistrer_Modele.Click
     Dim Form As frmMODELE_Enregistrer
         Form = New frmMODELE_Enregistrer
         Form.ChargeModele(Modele_ID)
@@ -278,7 +278,7 @@ Partial Public Class frmDEVIS_Modifier
     Private Sub cmdCorp_Ouvrir_Modele_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCorp_Ouvrir_Modele.Load
     End Sub
 
-    Private Sub cmdCorp_Ouvrir_Modele_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCorp_Ouvrir_Modele.Click
+    Private Sub cmdCorp_Ouvrir_Modele_Click(ByVal sender As Object) Handles cmdCorp_Ouvrir_Modele.Click
     Dim Form As frmMODELE_Ouvrir
         Form = New frmMODELE_Ouvrir
         Form.ChargeModele(-1)
@@ -388,7 +388,7 @@ Partial Public Class frmDEVIS_Modifier
     Private Sub cmdHT_Ajouter_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHT_Ajouter.Load
     End Sub
 
-    Private Sub cmdHT_Ajouter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHT_Ajouter.Click
+    Private Sub cmdHT_Ajouter_Click(ByVal sender As System.Object) Handles cmdHT_Ajouter.Click
         Dim iRow As Integer
         iRow = TabHT.Rows
         TabHT.Rows += 1
@@ -409,7 +409,7 @@ Partial Public Class frmDEVIS_Modifier
     Private Sub cmdHT_Supprimer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHT_Supprimer.Load
     End Sub
 
-    Private Sub cmdHT_Supprimer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHT_Supprimer.Click
+    Private Sub cmdHT_Supprimer_Click(ByVal sender As System.Object) Handles cmdHT_Supprimer.Click
         Dim i As Integer
         If TabHT.Row < 1 Then Exit Sub
         ' The first detail row of TabHT can never be removed. TabTTC has no such protected row.
@@ -429,7 +429,7 @@ Partial Public Class frmDEVIS_Modifier
     Private Sub cmdTTC_Supprimer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTTC_Supprimer.Load
     End Sub
 
-    Private Sub cmdTTC_Supprimer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTTC_Supprimer.Click
+    Private Sub cmdTTC_Supprimer_Click(ByVal sender As System.Object) Handles cmdTTC_Supprimer.Click
     Dim i As Integer
         If TabTTC.Row < 1 Then Exit Sub
         If MsgBox("Etes-vous sûr de vouloir supprimer cette ligne du détail TTC ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
@@ -440,7 +440,7 @@ Partial Public Class frmDEVIS_Modifier
         Pied_Calculer()
     End Sub
 
-    Private Sub cmdTTC_Ajouter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTTC_Ajouter.Click
+    Private Sub cmdTTC_Ajouter_Click(ByVal sender As System.Object) Handles cmdTTC_Ajouter.Click
         Dim iRow As Integer
         iRow = TabTTC.Rows
         TabTTC.Rows += 1

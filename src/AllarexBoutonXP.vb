@@ -1,0 +1,241 @@
+''' <summary>
+''' Bouton dessiné : un texte (Texte, TexteAlign) et une image (Picture_File, Picture_Align) sur un
+''' fond Bouton_BackGround. Comme un Button, un clic ferme une fenêtre modale avec DialogResult, et
+''' il peut servir de CancelButton d'une fenêtre.
+''' </summary>
+Public Class AllarexBoutonXP
+    Inherits System.Windows.Forms.UserControl
+    Implements System.Windows.Forms.IButtonControl
+
+    Enum EtatDuBouton
+        Normal
+    End Enum
+
+    Enum eTexteAlign
+        Gauche
+        Droite
+        Centrer
+        ' Centré dans la place laissée à droite d'une image de 20 pixels.
+        CentrerImage20px
+    End Enum
+
+    Private pTexte As String = ""
+    Private pTexteAlign As eTexteAlign = eTexteAlign.Centrer
+    Private pPicture_File As Image
+    Private pPicture_Align As eTexteAlign = eTexteAlign.Gauche
+    Private pBouton_BackGround As Color = Color.FromArgb(0, 97, 140)
+    Private pBouton_State As EtatDuBouton = EtatDuBouton.Normal
+    Private pCommandArgument As String
+    Private pDialogResult As System.Windows.Forms.DialogResult = System.Windows.Forms.DialogResult.None
+    Private pToolTipText As String
+    Private pToolTip As ToolTip
+    Private Survol As Boolean
+    Private Enfonce As Boolean
+
+    Public Sub New()
+        MyBase.New()
+        Me.SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.UserPaint Or ControlStyles.ResizeRedraw, True)
+        Me.Size = New Size(80, 32)
+    End Sub
+
+    Public Property Texte() As String
+        Get
+            Return pTexte
+        End Get
+        Set(ByVal Valeur As String)
+            pTexte = Valeur
+            Me.Invalidate()
+        End Set
+    End Property
+
+    ' Le code écrit Text (« Suivant », « Terminer ») : c'est le texte affiché.
+    Public Overrides Property Text() As String
+        Get
+            Return Texte
+        End Get
+        Set(ByVal Valeur As String)
+            Texte = Valeur
+        End Set
+    End Property
+
+    Public Property TexteAlign() As eTexteAlign
+        Get
+            Return pTexteAlign
+        End Get
+        Set(ByVal Valeur As eTexteAlign)
+            pTexteAlign = Valeur
+            Me.Invalidate()
+        End Set
+    End Property
+
+    Public Property Picture_File() As Image
+        Get
+            Return pPicture_File
+        End Get
+        Set(ByVal Valeur As Image)
+            pPicture_File = Valeur
+            Me.Invalidate()
+        End Set
+    End Property
+
+    Public Property Picture_Align() As eTexteAlign
+        Get
+            Return pPicture_Align
+        End Get
+        Set(ByVal Valeur As eTexteAlign)
+            pPicture_Align = Valeur
+            Me.Invalidate()
+        End Set
+    End Property
+
+    Public Property Bouton_BackGround() As Color
+        Get
+            Return pBouton_BackGround
+        End Get
+        Set(ByVal Valeur As Color)
+            pBouton_BackGround = Valeur
+            Me.Invalidate()
+        End Set
+    End Property
+
+    Public Property Bouton_State() As EtatDuBouton
+        Get
+            Return pBouton_State
+        End Get
+        Set(ByVal Valeur As EtatDuBouton)
+            pBouton_State = Valeur
+            Me.Invalidate()
+        End Set
+    End Property
+
+    Public Property CommandArgument() As String
+        Get
+            Return pCommandArgument
+        End Get
+        Set(ByVal Valeur As String)
+            pCommandArgument = Valeur
+        End Set
+    End Property
+
+    Public Property DialogResult() As System.Windows.Forms.DialogResult Implements IButtonControl.DialogResult
+        Get
+            Return pDialogResult
+        End Get
+        Set(ByVal Valeur As System.Windows.Forms.DialogResult)
+            pDialogResult = Valeur
+        End Set
+    End Property
+
+    Public Property ToolTipText() As String
+        Get
+            Return pToolTipText
+        End Get
+        Set(ByVal Valeur As String)
+            pToolTipText = Valeur
+            If pToolTip Is Nothing AndAlso Not String.IsNullOrEmpty(Valeur) Then pToolTip = New ToolTip()
+            If Not pToolTip Is Nothing Then pToolTip.SetToolTip(Me, Valeur)
+        End Set
+    End Property
+
+    Public Sub NotifyDefault(ByVal value As Boolean) Implements IButtonControl.NotifyDefault
+    End Sub
+
+    Public Sub PerformClick() Implements IButtonControl.PerformClick
+        If Me.CanSelect Then Me.OnClick(EventArgs.Empty)
+    End Sub
+
+    ' Comme Button : la fenêtre prend le DialogResult du bouton avant l'événement Click.
+    Protected Overrides Sub OnClick(ByVal e As EventArgs)
+        Dim Fenetre As Form = Me.FindForm()
+        If Not Fenetre Is Nothing Then Fenetre.DialogResult = pDialogResult
+        MyBase.OnClick(e)
+    End Sub
+
+    Protected Overrides Sub OnMouseEnter(ByVal e As EventArgs)
+        Survol = True
+        Me.Invalidate()
+        MyBase.OnMouseEnter(e)
+    End Sub
+
+    Protected Overrides Sub OnMouseLeave(ByVal e As EventArgs)
+        Survol = False
+        Enfonce = False
+        Me.Invalidate()
+        MyBase.OnMouseLeave(e)
+    End Sub
+
+    Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+        If e.Button = MouseButtons.Left Then Enfonce = True : Me.Invalidate()
+        MyBase.OnMouseDown(e)
+    End Sub
+
+    Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
+        Enfonce = False
+        Me.Invalidate()
+        MyBase.OnMouseUp(e)
+    End Sub
+
+    Protected Overrides Sub OnEnabledChanged(ByVal e As EventArgs)
+        Me.Invalidate()
+        MyBase.OnEnabledChanged(e)
+    End Sub
+
+    Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+        Dim g As Graphics = e.Graphics
+        Dim Cadre As New Rectangle(0, 0, Me.Width - 1, Me.Height - 1)
+        Dim Fond As Color = pBouton_BackGround
+        If Not Me.Enabled Then
+            Fond = Color.Gray
+        ElseIf Enfonce Then
+            Fond = ControlPaint.Dark(Fond, 0.1)
+        ElseIf Survol Then
+            Fond = ControlPaint.Light(Fond, 0.3)
+        End If
+        Using Pinceau As New SolidBrush(Fond)
+            g.FillRectangle(Pinceau, Cadre)
+        End Using
+        Using Crayon As New Pen(ControlPaint.Dark(Fond, 0.2))
+            g.DrawRectangle(Crayon, Cadre)
+        End Using
+
+        Dim Decalage As Integer = If(Enfonce, 1, 0)
+        If Not pPicture_File Is Nothing Then
+            Dim x As Integer
+            Select Case pPicture_Align
+                Case eTexteAlign.Gauche
+                    x = 4
+                Case eTexteAlign.Droite
+                    x = Me.Width - pPicture_File.Width - 4
+                Case Else
+                    x = (Me.Width - pPicture_File.Width) \ 2
+            End Select
+            Dim y As Integer = (Me.Height - pPicture_File.Height) \ 2
+            If Me.Enabled Then
+                g.DrawImage(pPicture_File, x + Decalage, y + Decalage, pPicture_File.Width, pPicture_File.Height)
+            Else
+                ControlPaint.DrawImageDisabled(g, pPicture_File, x, y, Fond)
+            End If
+        End If
+
+        Dim Zone As New Rectangle(4 + Decalage, Decalage, Me.Width - 8, Me.Height)
+        Dim Format As TextFormatFlags = TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine Or TextFormatFlags.EndEllipsis
+        Select Case pTexteAlign
+            Case eTexteAlign.Gauche
+                Format = Format Or TextFormatFlags.Left
+            Case eTexteAlign.Droite
+                Format = Format Or TextFormatFlags.Right
+            Case eTexteAlign.Centrer
+                Format = Format Or TextFormatFlags.HorizontalCenter
+            Case eTexteAlign.CentrerImage20px
+                Zone = New Rectangle(20 + Decalage, Decalage, Me.Width - 20, Me.Height)
+                Format = Format Or TextFormatFlags.HorizontalCenter
+        End Select
+        TextRenderer.DrawText(g, pTexte, Me.Font, Zone, If(Me.Enabled, Color.White, Color.Gainsboro), Format)
+    End Sub
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso Not pToolTip Is Nothing Then pToolTip.Dispose()
+        MyBase.Dispose(disposing)
+    End Sub
+
+End Class

@@ -1,0 +1,38 @@
+Imports System.IO
+
+''' <summary>
+''' Démarrage du programme : licence, configuration (assistant de premier lancement), paramètres,
+''' identification, puis la fenêtre principale.
+''' </summary>
+Module ModDemarrage
+
+    ' Les écrans de licence et l'identification quittent par Application.ExitThread.
+    Private Quitte As Boolean = False
+
+    <STAThread()>
+    Public Sub Main()
+        Application.EnableVisualStyles()
+        AddHandler Application.ThreadExit, Sub() Quitte = True
+
+        If Not CheckRegistration01() OrElse Quitte Then Exit Sub
+
+        Dim Config As New ClsConfigXML
+        If Not File.Exists(GetApplication_Configuration_File()) OrElse Config.GetValue("firstlaunch", "IsFirstLaunch") <> "non" Then
+            Dim Assistant As New FrmPremier_Lance_01_Accueil
+            If Assistant.ShowDialog() <> DialogResult.OK OrElse Quitte Then Exit Sub
+            Assistant.Dispose()
+        End If
+        BDPath = Config.GetValue("database", "DBPath")
+        SharedPath = Config.GetValue("shared", "SharedPath")
+
+        Dim DB As New ClsDatabase
+        ChargeConfigValeur(DB)
+        DB.Dispose()
+
+        UtilisateurEncours.Identification()
+        If Quitte Then Exit Sub
+
+        Application.Run(New frmPrincipal)
+    End Sub
+
+End Module

@@ -1,0 +1,2 @@
+Namespace Tmp
+End Namespace

@@ -230,7 +230,9 @@ Public Class AllarexBoutonXP
                 Zone = New Rectangle(20 + Decalage, Decalage, Me.Width - 20, Me.Height)
                 Format = Format Or TextFormatFlags.HorizontalCenter
         End Select
-        TextRenderer.DrawText(g, pTexte, Me.Font, Zone, If(Me.Enabled, Color.White, Color.Gainsboro), Format)
+        ' Texte blanc sur un fond foncé, de la couleur du thème sur un fond clair.
+        Dim Encre As Color = If(Fond.GetBrightness() > 0.6, Color.FromArgb(0, 97, 140), Color.White)
+        TextRenderer.DrawText(g, pTexte, Me.Font, Zone, If(Me.Enabled, Encre, Color.Gainsboro), Format)
     End Sub
 
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)

@@ -15,7 +15,94 @@ Public Class frmPrincipal
         Me.MainMenuStrip = MenuPrincipal
 
         Dim Fichier As ToolStripMenuItem = Rubrique("Fichier")
+        Entree(Fichier, "Sauvegarde et restauration", Sub() Afficher(New frmbackup))
+        Entree(Fichier, "Historique", Sub()
+                                          Dim Fenetre As New frmHISTORIQUE_Gestion
+                                          Fenetre.Init()
+                                          Afficher(Fenetre)
+                                      End Sub)
         Entree(Fichier, "Quitter", Sub() Me.Close())
+
+        Dim Parametres As ToolStripMenuItem = Rubrique("Paramètres")
+        Entree(Parametres, "Utilisateurs", Sub() UtilisateurEncours.Afficher())
+        Entree(Parametres, "Société", Sub() Afficher(New frmConf_SocInfo))
+        Entree(Parametres, "Mise en page", Sub() Afficher(New frmConf_MiseEnPage))
+        Entree(Parametres, "Taux de TVA", Sub() Call New clsTVA().Afficher())
+        Entree(Parametres, "Alertes de règlement", Sub() Call New clsRegl().CONF_REGL_Alerte())
+        Entree(Parametres, "Commerce électronique", Sub() Afficher(New frmConf_Ecommerce))
+        Entree(Parametres, "Mises à jour", Sub() Afficher(New frmConf_Update))
+
+        Dim Listes As ToolStripMenuItem = Rubrique("Listes")
+        Entree(Listes, "Unités", Sub() Call New clsUnite().Afficher())
+        Entree(Listes, "Banques", Sub() Call New clsBanque().Afficher())
+        Entree(Listes, "Modes de règlement", Sub() Afficher(New frmModeReglement_Gestion))
+        Entree(Listes, "Types de clients", Sub() Call New clsClient_Type().Afficher())
+        Entree(Listes, "Types de projets", Sub() PROJET_TYPE_Selectionner(-1))
+        Entree(Listes, "Familles d'articles", Sub() Call New clsArt_Fam().Selectionner("0"))
+
+        Dim Clients As ToolStripMenuItem = Rubrique("Clients")
+        Entree(Clients, "Rechercher", Sub() Call New ClsClient().SelectionnerClient())
+        Entree(Clients, "Ajouter", Sub() Call New ClsClient().Ajouter())
+        Entree(Clients, "Importer", Sub() Call New ClsClient().Importer())
+        Entree(Clients, "Exporter (.xls)", Sub() Call New ClsClient().CLT_Exporter_XLS())
+
+        Dim Fournisseurs As ToolStripMenuItem = Rubrique("Fournisseurs")
+        Entree(Fournisseurs, "Rechercher", Sub() Call New clsFrs().SelectionnerFRS())
+        Entree(Fournisseurs, "Ajouter", Sub() Call New clsFrs().Ajouter())
+        Entree(Fournisseurs, "Factures fournisseurs", Sub() Call New clsFRS_Fact().AfficherFacture())
+
+        Dim Articles As ToolStripMenuItem = Rubrique("Articles")
+        Entree(Articles, "Rechercher", Sub() Call New clsArt().Selectionner())
+        Entree(Articles, "Ajouter", Sub() Call New clsArt().Ajouter())
+        Entree(Articles, "Importer", Sub() Call New clsArt().Importer())
+        Entree(Articles, "Stock", Sub() Call New clsArt().Stock_Afficher())
+        Entree(Articles, "Entrées de stock", Sub() Call New clsArt().ART_Stock_Entree_Gestion())
+
+        Dim Devis As ToolStripMenuItem = Rubrique("Devis")
+        Entree(Devis, "Nouveau devis", Sub() Call New clsDevis().Ajouter())
+
+        Dim Factures As ToolStripMenuItem = Rubrique("Factures")
+        Entree(Factures, "Nouvelle facture ou avoir", Sub() Call New clsFact().Ajouter())
+        Entree(Factures, "Ouvrir une facture", Sub()
+                                                   Dim Facture As New clsFact
+                                                   If Facture.SelectionnerFacture() Then Facture.Modifier(Facture.FactureEnCours.Fact_ID)
+                                               End Sub)
+
+        Dim Reglements As ToolStripMenuItem = Rubrique("Règlements")
+        Entree(Reglements, "Règlement client", Sub() Call New clsRegl().AjouterReglementClient())
+        Entree(Reglements, "Règlement fournisseur", Sub() Call New clsRegl().AjouterReglementFrs())
+        Entree(Reglements, "Autre règlement", Sub() Call New clsRegl().AjouterReglementDivers())
+        Entree(Reglements, "Historique client", Sub() Call New clsRegl().HistoriqueClient())
+        Entree(Reglements, "Historique fournisseur", Sub() Call New clsRegl().HistoriqueFrs())
+        Entree(Reglements, "Relevé client", Sub()
+                                                Dim Fenetre As New FrmRegl_Clt_Releve
+                                                Fenetre.Init()
+                                                Afficher(Fenetre)
+                                            End Sub)
+        Entree(Reglements, "Prévisionnel", Sub()
+                                               Dim Fenetre As New frmREGL_Previsionnel
+                                               Fenetre.Init()
+                                               Afficher(Fenetre)
+                                           End Sub)
+        Entree(Reglements, "Alertes", Sub() Call New clsRegl().REGL_Alerte(True))
+
+        Dim Abonnements As ToolStripMenuItem = Rubrique("Abonnements")
+        Entree(Abonnements, "Abonnements clients", Sub() Call New clsAbo().Afficher(clsAbo.eABO_Tiers_Type.Client))
+        Entree(Abonnements, "Echéances", Sub() Call New clsAbo().AfficheEcheance(True))
+
+        Dim Statistiques As ToolStripMenuItem = Rubrique("Statistiques")
+        Entree(Statistiques, "Par article", Sub() Afficher(New frmStats_Art))
+        Entree(Statistiques, "Par article et client", Sub() Afficher(New frmStats_Art_Clt))
+        Entree(Statistiques, "Par famille", Sub() Afficher(New frmStats_Art_Fam))
+        Entree(Statistiques, "Par client", Sub() Afficher(New frmStats_Client))
+        Entree(Statistiques, "Par fournisseur", Sub() Afficher(New frmStats_Frs))
+        Entree(Statistiques, "TVA", Sub() Afficher(New frmStats_Tva))
+        Entree(Statistiques, "Evolution du chiffre d'affaires", Sub() Afficher(New frmStats_Evolution_CA))
+        Entree(Statistiques, "Comparatif du chiffre d'affaires", Sub() Afficher(New frmSTATS_CA_Comparatif))
+        Entree(Statistiques, "Par type de projet", Sub() Afficher(New frmPROJET_TYPE_Stats))
+
+        Dim Outils As ToolStripMenuItem = Rubrique("Outils")
+        Entree(Outils, "Importer les commandes du site", Sub() Call New clsFact().Ecommerce_Synchroniser())
 
         Dim Aide As ToolStripMenuItem = Rubrique("?")
         Entree(Aide, "A propos", Sub() Afficher(New frmAbout))

@@ -155,7 +155,6 @@ Namespace C1.Win.C1FlexGrid.Classic
         Private mSelMode As SelModeSettings
         Private mAllowSelection As Boolean = True
         Private mExtendLastCol As Boolean
-        Private mEditable As EditableSettings
         Private mAllowUserResizing As AllowUserResizeSettings
         Private mBackColorFixed As Color = SystemColors.Control
         Private mForeColorFixed As Color = SystemColors.ControlText
@@ -167,8 +166,6 @@ Namespace C1.Win.C1FlexGrid.Classic
 
         Private mEditeur As Control
         Private mLigneEdit, mColEdit As Integer
-        Private mLigneEntree As Integer = -1    ' edit just closed by Enter: its KeyUp is KeyUpEdit
-        Private mColEntree As Integer
 
         Public Sub New()
             AllowUserToAddRows = False
@@ -283,14 +280,13 @@ Namespace C1.Win.C1FlexGrid.Classic
         Public Property Cell(setting As CellPropertySettings, row1 As Integer, col1 As Integer,
                              Optional row2 As Integer = -1, Optional col2 As Integer = -1) As Object
             Get
-                Dim cellule = CelluleDe(row1, col1)
                 Select Case setting
                     Case CellPropertySettings.flexcpText : Return Texte(row1, col1)
-                    Case CellPropertySettings.flexcpPicture : Return TryCast(cellule.Tag, Image)
-                    Case CellPropertySettings.flexcpBackColor : Return cellule.InheritedStyle.BackColor
-                    Case CellPropertySettings.flexcpForeColor : Return cellule.InheritedStyle.ForeColor
-                    Case CellPropertySettings.flexcpFont : Return PoliceDe(cellule)
-                    Case CellPropertySettings.flexcpFontBold : Return PoliceDe(cellule).Bold
+                    Case CellPropertySettings.flexcpPicture : Return TryCast(CelluleDe(row1, col1).Tag, Image)
+                    Case CellPropertySettings.flexcpBackColor : Return CelluleDe(row1, col1).InheritedStyle.BackColor
+                    Case CellPropertySettings.flexcpForeColor : Return CelluleDe(row1, col1).InheritedStyle.ForeColor
+                    Case CellPropertySettings.flexcpFont : Return PoliceDe(CelluleDe(row1, col1))
+                    Case CellPropertySettings.flexcpFontBold : Return PoliceDe(CelluleDe(row1, col1)).Bold
                     Case CellPropertySettings.flexcpLeft : Return GetCellRect(row1, col1).Left
                     Case CellPropertySettings.flexcpTop : Return GetCellRect(row1, col1).Top
                     Case CellPropertySettings.flexcpWidth : Return GetCellRect(row1, col1).Width
@@ -472,9 +468,17 @@ Namespace C1.Win.C1FlexGrid.Classic
             AutoSizeCols(0, MyBase.Columns.Count - 1, extraSpace)
         End Sub
 
+        ''' <summary>Fits the columns to their widest text (header included), plus extraSpace.</summary>
         Public Sub AutoSizeCols(col1 As Integer, col2 As Integer, extraSpace As Integer)
             For c = col1 To col2
-                Info(c).Largeur = MyBase.Columns(c).GetPreferredWidth(DataGridViewAutoSizeColumnMode.AllCells, True) + extraSpace
+                Dim largeur = 0
+                For r = 0 To Math.Min(mLignes, MyBase.Rows.Count + 1) - 1
+                    Dim cellule = CelluleDe(r, c)
+                    Dim image = TryCast(cellule.Tag, Image)
+                    Dim contenu = If(TypeOf cellule.Value Is Boolean, "", Texte(r, c))
+                    largeur = Math.Max(largeur, TextRenderer.MeasureText(contenu, PoliceDe(cellule)).Width + If(image Is Nothing, 0, image.Width + 3))
+                Next
+                Info(c).Largeur = largeur + 8 + extraSpace
             Next
             AppliquerLargeurs()
         End Sub
@@ -485,13 +489,18 @@ Namespace C1.Win.C1FlexGrid.Classic
 
         ''' <summary>Fits each row to its text, and to the pictures its cells hold.</summary>
         Public Sub AutoSizeRows()
-            If MyBase.Rows.Count = 0 Then Return
-            AutoResizeRows(DataGridViewAutoSizeRowsMode.AllCellsExceptHeaders)
-            For Each ligne As DataGridViewRow In MyBase.Rows
-                For Each cellule As DataGridViewCell In ligne.Cells
+            For r = 1 To MyBase.Rows.Count
+                Dim hauteur = 0
+                For Each cellule As DataGridViewCell In MyBase.Rows(r - 1).Cells
+                    If Not cellule.OwningColumn.Visible Then Continue For
                     Dim image = TryCast(cellule.Tag, Image)
-                    If image IsNot Nothing AndAlso ligne.Height < image.Height + 2 Then ligne.Height = image.Height + 2
+                    Dim contenu = If(TypeOf cellule.Value Is Boolean, "", Texte(r, cellule.ColumnIndex))
+                    Dim drapeaux = TextFormatFlags.NoPrefix Or If(cellule.InheritedStyle.WrapMode = DataGridViewTriState.True, TextFormatFlags.WordBreak, 0)
+                    Dim taille = TextRenderer.MeasureText(If(contenu = "", " ", contenu), PoliceDe(cellule),
+                                                          New Size(Math.Max(cellule.OwningColumn.Width - 6, 1), Integer.MaxValue), drapeaux)
+                    hauteur = Math.Max(hauteur, Math.Max(taille.Height + 6, If(image Is Nothing, 0, image.Height + 2)))
                 Next
+                If hauteur > 0 Then RowHeight(r) = hauteur
             Next
         End Sub
 
@@ -613,7 +622,10 @@ Namespace C1.Win.C1FlexGrid.Classic
             End Get
         End Property
 
+        ''' <summary>Cell bounds in the client area; empty for a cell not shown, or one the grid no
+        ''' longer has (callers look up buttons of removed rows before checking them).</summary>
         Public Function GetCellRect(row As Integer, col As Integer, Optional show As Boolean = False) As Rectangle
+            If row < 0 OrElse row > MyBase.Rows.Count OrElse col < 0 OrElse col >= MyBase.Columns.Count Then Return Rectangle.Empty
             If show AndAlso row > 0 AndAlso Not MyBase.Rows(row - 1).Displayed Then FirstDisplayedScrollingRowIndex = row - 1
             Return GetCellDisplayRectangle(col, row - 1, False)
         End Function
@@ -623,13 +635,6 @@ Namespace C1.Win.C1FlexGrid.Classic
 #Region "Editing"
 
         Public Property Editable As EditableSettings
-            Get
-                Return mEditable
-            End Get
-            Set(value As EditableSettings)
-                mEditable = value
-            End Set
-        End Property
 
         Public Sub EditCell()
             StartEditing(Row, Col)
@@ -663,8 +668,9 @@ Namespace C1.Win.C1FlexGrid.Classic
             Else
                 editeur = New TextBox With {.Multiline = True, .BorderStyle = BorderStyle.None}
             End If
+            Dim valeur = Me(row, col)
             editeur.Font = PoliceDe(CelluleDe(row, col))
-            editeur.Text = Texte(row, col)
+            editeur.Text = If(valeur Is Nothing OrElse IsDBNull(valeur), "", CStr(valeur))
             editeur.Bounds = rect
             AddHandler editeur.PreviewKeyDown, AddressOf Editeur_PreviewKeyDown
             AddHandler editeur.KeyDown, AddressOf Editeur_KeyDown
@@ -758,8 +764,6 @@ Namespace C1.Win.C1FlexGrid.Classic
                 If (e.Control OrElse e.Shift) AndAlso TypeOf sender Is TextBox Then
                     DirectCast(sender, TextBox).SelectedText = vbCrLf
                 Else
-                    mLigneEntree = mLigneEdit
-                    mColEntree = mColEdit
                     FinirEdition(True)
                 End If
             ElseIf e.KeyCode = Keys.Escape Then
@@ -1029,7 +1033,7 @@ Namespace C1.Win.C1FlexGrid.Classic
                     mEditeur.Text = e.KeyChar
                     CObj(mEditeur).SelectionStart = 1
                 End If
-            ElseIf mEditable = EditableSettings.flexEDNone AndAlso AutoSearch <> C1.Win.C1FlexGrid.AutoSearchEnum.None Then
+            ElseIf Editable = EditableSettings.flexEDNone AndAlso AutoSearch <> C1.Win.C1FlexGrid.AutoSearchEnum.None Then
                 If (Now - mRechercheHeure).TotalSeconds > 1 Then mRecherche = ""
                 mRecherche &= e.KeyChar
                 mRechercheHeure = Now
@@ -1039,13 +1043,9 @@ Namespace C1.Win.C1FlexGrid.Classic
             End If
         End Sub
 
-        Protected Overrides Sub OnKeyUp(e As KeyEventArgs)
-            MyBase.OnKeyUp(e)
-            If mLigneEntree >= 0 Then
-                Dim ligne = mLigneEntree
-                mLigneEntree = -1
-                RaiseEvent KeyUpEdit(Me, New C1.Win.C1FlexGrid.KeyEditEventArgs(ligne, mColEntree, e.KeyData))
-            End If
+        Protected Overrides Sub OnRowHeightChanged(e As DataGridViewRowEventArgs)
+            MyBase.OnRowHeightChanged(e)
+            If mEditeur IsNot Nothing Then mEditeur.Bounds = GetCellRect(mLigneEdit, mColEdit)
         End Sub
 
         Protected Overrides Sub OnScroll(e As ScrollEventArgs)
@@ -1068,6 +1068,13 @@ Namespace C1.Win.C1FlexGrid.Classic
         Protected Overrides Sub OnCellFormatting(e As DataGridViewCellFormattingEventArgs)
             MyBase.OnCellFormatting(e)
             If e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse e.FormattingApplied Then Return
+            Dim cellule = MyBase.Rows(e.RowIndex).Cells(e.ColumnIndex)
+            If e.ColumnIndex < mFixedCols AndAlso (Not cellule.HasStyle OrElse cellule.Style.BackColor.IsEmpty) Then
+                e.CellStyle.BackColor = mBackColorFixed
+                e.CellStyle.SelectionBackColor = mBackColorFixed
+                e.CellStyle.ForeColor = mForeColorFixed
+                e.CellStyle.SelectionForeColor = mForeColorFixed
+            End If
             If TypeOf e.Value Is Boolean Then
                 e.Value = ""
                 e.FormattingApplied = True
@@ -1145,7 +1152,7 @@ Namespace C1.Win.C1FlexGrid.Classic
         End Function
 
         Private Function PeutEditer(row As Integer, col As Integer) As Boolean
-            Return mEditable <> EditableSettings.flexEDNone AndAlso row >= 1 AndAlso row < mLignes AndAlso
+            Return Editable <> EditableSettings.flexEDNone AndAlso row >= 1 AndAlso row < mLignes AndAlso
                    col >= mFixedCols AndAlso col < MyBase.Columns.Count
         End Function
 
@@ -1237,12 +1244,11 @@ Namespace C1.Win.C1FlexGrid.Classic
         End Sub
 
         Private Sub AppliquerColonnesFixes()
+            ' Their colours are put on in OnCellFormatting, over the alternate and selection ones.
             For Each colonne As DataGridViewColumn In MyBase.Columns
-                Dim fixe = colonne.Index < mFixedCols
-                colonne.Frozen = fixe
-                colonne.DefaultCellStyle.BackColor = If(fixe, mBackColorFixed, Color.Empty)
-                colonne.DefaultCellStyle.ForeColor = If(fixe, mForeColorFixed, Color.Empty)
+                colonne.Frozen = colonne.Index < mFixedCols
             Next
+            Invalidate()
         End Sub
 
         Private Sub AppliquerCouleursFixes()
@@ -1259,9 +1265,9 @@ Namespace C1.Win.C1FlexGrid.Classic
         End Function
 
         ''' <summary>"Key:Value;Key:""Value"";" as pairs.</summary>
-        Private Shared Function Proprietes(texte As String) As Dictionary(Of String, String)
+        Private Shared Function Proprietes(contenu As String) As Dictionary(Of String, String)
             Dim paires As New Dictionary(Of String, String)
-            For Each element In texte.Split(";"c)
+            For Each element In contenu.Split(";"c)
                 Dim deuxPoints = element.IndexOf(":"c)
                 If deuxPoints > 0 Then paires(element.Substring(0, deuxPoints).Trim()) = element.Substring(deuxPoints + 1).Trim().Trim(""""c)
             Next

@@ -1,2 +1,0 @@
-Namespace Tmp
-End Namespace

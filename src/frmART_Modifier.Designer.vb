@@ -34,6 +34,7 @@ Partial Class frmART_Modifier
     Friend WithEvents grpPrix As PrileTor.AllarexGroupBox
     Friend WithEvents OptPrixUnique As System.Windows.Forms.RadioButton
     Friend WithEvents txtART_Prix As PrileTor.AllarexTexteBox
+    Friend WithEvents cmdMarge As PrileTor.AllarexBoutonXP
     Friend WithEvents OptPrixVariable As System.Windows.Forms.RadioButton
     Friend WithEvents TabPrix As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
     Friend WithEvents cmdPrix_Ajouter As PrileTor.AllarexBoutonXP
@@ -81,6 +82,7 @@ Partial Class frmART_Modifier
         Me.grpPrix = New PrileTor.AllarexGroupBox()
         Me.OptPrixUnique = New System.Windows.Forms.RadioButton()
         Me.txtART_Prix = New PrileTor.AllarexTexteBox()
+        Me.cmdMarge = New PrileTor.AllarexBoutonXP()
         Me.OptPrixVariable = New System.Windows.Forms.RadioButton()
         Me.TabPrix = New C1.Win.C1FlexGrid.Classic.C1FlexGridClassic()
         Me.cmdPrix_Ajouter = New PrileTor.AllarexBoutonXP()
@@ -301,6 +303,7 @@ Partial Class frmART_Modifier
         Me.grpPrix.BackColor = System.Drawing.Color.White
         Me.grpPrix.Controls.Add(Me.OptPrixUnique)
         Me.grpPrix.Controls.Add(Me.txtART_Prix)
+        Me.grpPrix.Controls.Add(Me.cmdMarge)
         Me.grpPrix.Controls.Add(Me.OptPrixVariable)
         Me.grpPrix.Controls.Add(Me.TabPrix)
         Me.grpPrix.Controls.Add(Me.cmdPrix_Ajouter)
@@ -335,6 +338,22 @@ Partial Class frmART_Modifier
         Me.txtART_Prix.TabIndex = 1
         Me.txtART_Prix.Text = "0,00"
         Me.txtART_Prix.TypeTextBox = PrileTor.AllarexTexteBox.eTypeTextBox.NombrePositif
+        '
+        'cmdMarge
+        '
+        Me.cmdMarge.Bouton_BackGround = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(97, Byte), Integer), CType(CType(140, Byte), Integer))
+        Me.cmdMarge.Bouton_State = PrileTor.AllarexBoutonXP.EtatDuBouton.Normal
+        Me.cmdMarge.CommandArgument = Nothing
+        Me.cmdMarge.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.cmdMarge.DialogResult = System.Windows.Forms.DialogResult.None
+        Me.cmdMarge.Location = New System.Drawing.Point(224, 18)
+        Me.cmdMarge.Name = "cmdMarge"
+        Me.cmdMarge.Picture_Align = PrileTor.AllarexBoutonXP.eTexteAlign.Gauche
+        Me.cmdMarge.Size = New System.Drawing.Size(56, 28)
+        Me.cmdMarge.TabIndex = 7
+        Me.cmdMarge.Texte = "Marge"
+        Me.cmdMarge.TexteAlign = PrileTor.AllarexBoutonXP.eTexteAlign.Centrer
+        Me.cmdMarge.ToolTipText = Nothing
         '
         'OptPrixVariable
         '

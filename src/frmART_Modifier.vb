@@ -41,6 +41,7 @@ Public Class frmART_Modifier
 
     Private Sub OptPrix_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptPrixUnique.CheckedChanged, OptPrixVariable.CheckedChanged
         txtART_Prix.Enabled = OptPrixUnique.Checked
+        cmdMarge.Enabled = OptPrixUnique.Checked
         TabPrix.Enabled = OptPrixVariable.Checked
         cmdPrix_Ajouter.Enabled = OptPrixVariable.Checked
         cmdPrix_Modifier.Enabled = OptPrixVariable.Checked
@@ -73,6 +74,17 @@ Public Class frmART_Modifier
         If R.DialogResult = Windows.Forms.DialogResult.OK Then
             txtART_Stock.Text = ModNombre.FormatNombre(ModNombre.FaireNombre(txtART_Stock.Text) + R.ART_STOCK_ENTREE_Qte_Difference)
         End If
+        A = Nothing
+    End Sub
+
+    ''' <summary>
+    ''' Calcul du prix de vente depuis le prix d'achat et la marge (clsArt.AfficherMarge); the price
+    ''' chosen there becomes the single price.
+    ''' </summary>
+    Private Sub cmdMarge_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMarge.Click
+        Dim A As New clsArt
+        Dim PuHT As Decimal = A.AfficherMarge(ModNombre.FaireNombre(txtART_Prix.Text), CType(cmdART_TVA_ID.SelectedItem, ClsItem).ID, True)
+        If PuHT <> -1 Then txtART_Prix.Text = ModNombre.FormatNombre(PuHT)
         A = Nothing
     End Sub
 

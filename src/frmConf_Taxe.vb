@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Liste des taux de TVA, affichée par clsTVA.Afficher. Column 0 holds TVA_ID ("0" for a row
 ''' added here), column 1 the default marker, column 2 the label and column 3 the rate; row 0 is
-''' the header. Nothing is written before Valider.
+''' the header. What is typed here is written on Valider; Convertir writes at once.
 ''' </summary>
 Public Class frmConf_Taxe
 
@@ -18,7 +18,7 @@ Public Class frmConf_Taxe
         TabTVA(0, Col_Taux) = "Taux (%)"
         TabTVA.ColHidden(Col_TVA_ID) = True
         TabTVA.ColWidth(Col_Defaut) = 50
-        TabTVA.ColWidth(Col_Libelle) = 240
+        TabTVA.ColWidth(Col_Libelle) = 200
         Charger()
     End Sub
 

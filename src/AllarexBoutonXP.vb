@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Bouton dessiné : un texte (Texte, TexteAlign) et une image (Picture_File, Picture_Align) sur un
-''' fond Bouton_BackGround. Comme un Button, un clic ferme une fenêtre modale avec DialogResult, et
-''' il peut servir de CancelButton d'une fenêtre.
+''' fond Bouton_BackGround. Son DialogResult est gardé sans fermer la fenêtre : c'est le code de
+''' chaque Click qui la ferme (des boutons Actualiser ou Ajouter portent Cancel). Il peut servir de CancelButton.
 ''' </summary>
 Public Class AllarexBoutonXP
     Inherits System.Windows.Forms.UserControl
@@ -144,10 +144,10 @@ Public Class AllarexBoutonXP
         If Me.CanSelect Then Me.OnClick(EventArgs.Empty)
     End Sub
 
-    ' Comme Button : la fenêtre prend le DialogResult du bouton avant l'événement Click.
     Protected Overrides Sub OnClick(ByVal e As EventArgs)
-        Dim Fenetre As Form = Me.FindForm()
-        If Not Fenetre Is Nothing Then Fenetre.DialogResult = pDialogResult
+        ' Mono raises Click before it lets the mouse go: a Click that waits in DoEvents (the
+        ' e-commerce import) would otherwise get every later click of the screen.
+        Me.Capture = False
         MyBase.OnClick(e)
     End Sub
 

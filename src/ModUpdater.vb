@@ -22,7 +22,10 @@ Public Module ModUpdater
 		' timeout when the host does not answer.
 		Dim tcpClient As New TcpClient()
 		Try
-			tcpClient.Connect(Host, Port)
+			' With a web proxy set for that host (App.config, defaultProxy), the proxy is the one reached.
+			Dim Adresse As New Uri("http://" & Host & ":" & Port & "/")
+			If WebRequest.DefaultWebProxy IsNot Nothing Then Adresse = WebRequest.DefaultWebProxy.GetProxy(Adresse)
+			tcpClient.Connect(Adresse.Host, Adresse.Port)
 			tcpClient.Close()
 			Ping = True
 		Catch ex As Exception

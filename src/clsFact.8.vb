@@ -247,10 +247,10 @@ Partial Public Class clsFact
             If Not IsNothing(XmlDoc) Then
 
                 'Vérification du garde fou : Email de licence
-                If Not IsNothing(XmlDoc.Attributes.Item("email")) Then
-                    If ModMail.IsMail(XmlDoc.Attributes.Item("email").Value) = True Then
+                If Not IsNothing(XmlDoc.Attributes.ItemOf("email")) Then
+                    If ModMail.IsMail(XmlDoc.Attributes.ItemOf("email").Value) = True Then
                         'Vérification que l'email correspond à une licence e-commerce
-                        If ModLicence.IsSerial_Ecommerce(XmlDoc.Attributes.Item("email").Value) = False Then
+                        If ModLicence.IsSerial_Ecommerce(XmlDoc.Attributes.ItemOf("email").Value) = False Then
                             IsErreur = True
                             'Message d'information à destination de l'utilisateur
                             frmEcom.Rapporter("Email de licence invalide ou expiré ou problème technique", False)
@@ -299,8 +299,8 @@ Partial Public Class clsFact
                             'RECUPERATION DU NUM DE LA COMMANDE
                             '------------------------------------------------------------------------------------------
                             eCommerce_Commande_Num = ""
-                            If IsNothing(Facture.Attributes.Item("commande")) = False Then
-                                eCommerce_Commande_Num = Facture.Attributes.Item("commande").Value
+                            If IsNothing(Facture.Attributes.ItemOf("commande")) = False Then
+                                eCommerce_Commande_Num = Facture.Attributes.ItemOf("commande").Value
                                 If eCommerce_Commande_Num = "" Then
                                     frmEcom.Rapporter("Pas de numéro de commande...", False)
                                 Else

@@ -421,7 +421,7 @@ Public Class clsZip
             Dim ss() As String
             Dim LeDossier As String
 
-            ss = s.Split("\")
+            ss = s.Split("\"c, "/"c)
             LeDossier = Folder
             ' Builds the folder path one segment at a time, so every missing level is created in
             ' order.
@@ -558,7 +558,7 @@ Public Class clsZip
                 Dim ss() As String
                 Dim LeDossier As String
 
-                ss = s.Split("\")
+                ss = s.Split("\"c, "/"c)
                 LeDossier = Folder
                 For i = 0 To ss.Length - 2
                     LeDossier = LeDossier & ss(i)
@@ -620,9 +620,9 @@ Public Class clsZip
         ' GetFullPath resolves ".." segments and relative paths (against the current directory),
         ' so an entry named ..\x.txt resolves outside Folder and fails the test.
         Dim Base As String = Path.GetFullPath(Folder)
-        If Base.EndsWith("\") = False Then Base = Base & "\"
+        If Base.EndsWith(Path.DirectorySeparatorChar) = False Then Base = Base & Path.DirectorySeparatorChar
         Dim Full As String = Path.GetFullPath(Target)
-        ' The trailing backslash added to Base keeps a sibling folder such as C:\Out2\a.txt from
+        ' The trailing separator added to Base keeps a sibling folder such as C:\Out2\a.txt from
         ' passing for C:\Out\. The comparison ignores case, as Windows paths do.
         Return Full.StartsWith(Base, StringComparison.OrdinalIgnoreCase)
     End Function

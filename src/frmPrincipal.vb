@@ -9,8 +9,9 @@ Public Class frmPrincipal
 
     Public Sub New()
         Me.Text = "PrileTor"
-        Me.Size = New Size(900, 600)
+        Me.Size = New Size(1200, 700)
         Me.StartPosition = FormStartPosition.CenterScreen
+        Me.WindowState = FormWindowState.Maximized
         Me.Controls.Add(MenuPrincipal)
         Me.MainMenuStrip = MenuPrincipal
 
@@ -24,11 +25,11 @@ Public Class frmPrincipal
         Entree(Fichier, "Quitter", Sub() Me.Close())
 
         Dim Parametres As ToolStripMenuItem = Rubrique("Paramètres")
-        Entree(Parametres, "Utilisateurs", Sub() UtilisateurEncours.Afficher())
-        Entree(Parametres, "Société", Sub() Afficher(New frmConf_SocInfo))
-        Entree(Parametres, "Mise en page", Sub() Afficher(New frmConf_MiseEnPage))
+        Entree(Parametres, "Utilisateurs", Sub() If UtilisateurEncours.CheckDroit(ClsUtilisateur.eDroits.Utilisateurs) Then UtilisateurEncours.Afficher() Else MsgBox("Vous n'avez pas le droit d'accéder à cette rubrique !", MsgBoxStyle.Critical))
+        Entree(Parametres, "Société", Sub() If UtilisateurEncours.CheckDroit(ClsUtilisateur.eDroits.Configuration) Then Afficher(New frmConf_SocInfo) Else MsgBox("Vous n'avez pas le droit d'accéder à cette rubrique !", MsgBoxStyle.Critical))
+        Entree(Parametres, "Mise en page", Sub() If UtilisateurEncours.CheckDroit(ClsUtilisateur.eDroits.Configuration) Then Afficher(New frmConf_MiseEnPage) Else MsgBox("Vous n'avez pas le droit d'accéder à cette rubrique !", MsgBoxStyle.Critical))
         Entree(Parametres, "Taux de TVA", Sub() Call New clsTVA().Afficher())
-        Entree(Parametres, "Alertes de règlement", Sub() Call New clsRegl().CONF_REGL_Alerte())
+        Entree(Parametres, "Alertes de règlement", Sub() If UtilisateurEncours.CheckDroit(ClsUtilisateur.eDroits.Configuration) Then Call New clsRegl().CONF_REGL_Alerte() Else MsgBox("Vous n'avez pas le droit d'accéder à cette rubrique !", MsgBoxStyle.Critical))
         Entree(Parametres, "Commerce électronique", Sub() Afficher(New frmConf_Ecommerce))
         Entree(Parametres, "Mises à jour", Sub() Afficher(New frmConf_Update))
 
@@ -38,7 +39,7 @@ Public Class frmPrincipal
         Entree(Listes, "Modes de règlement", Sub() Afficher(New frmModeReglement_Gestion))
         Entree(Listes, "Types de clients", Sub() Call New clsClient_Type().Afficher())
         Entree(Listes, "Types de projets", Sub() PROJET_TYPE_Selectionner(-1))
-        Entree(Listes, "Familles d'articles", Sub() Call New clsArt_Fam().Selectionner("0"))
+        Entree(Listes, "Familles d'articles", Sub() Call New clsArt_Fam().Selectionner(""))
 
         Dim Clients As ToolStripMenuItem = Rubrique("Clients")
         Entree(Clients, "Rechercher", Sub() Call New ClsClient().SelectionnerClient())
@@ -60,6 +61,17 @@ Public Class frmPrincipal
 
         Dim Devis As ToolStripMenuItem = Rubrique("Devis")
         Entree(Devis, "Nouveau devis", Sub() Call New clsDevis().Ajouter())
+        Entree(Devis, "Ouvrir un devis", Sub()
+                                             Dim DEVIS_ID As String = Devis_Choisir("Ouvrir un devis")
+                                             If DEVIS_ID <> "" Then Call New clsDevis().Modifier(DEVIS_ID)
+                                         End Sub)
+        Entree(Devis, "Transférer un devis en facture", Sub()
+                                                            Dim DEVIS_ID As String = Devis_Choisir("Transférer un devis en facture")
+                                                            If DEVIS_ID = "" Then Exit Sub
+                                                            Dim Facture As New clsFact
+                                                            Dim FACT_ID As String = Facture.TransfertDevis(DEVIS_ID)
+                                                            If FACT_ID <> "0" Then Facture.AfficheAction(FACT_ID)
+                                                        End Sub)
 
         Dim Factures As ToolStripMenuItem = Rubrique("Factures")
         Entree(Factures, "Nouvelle facture ou avoir", Sub() Call New clsFact().Ajouter())
@@ -124,5 +136,31 @@ Public Class frmPrincipal
         Fenetre.ShowDialog()
         Fenetre.Dispose()
     End Sub
+
+    ''' <summary>
+    ''' Demande le numéro d'un devis (le dernier devis est proposé) et rend son identifiant, ou ""
+    ''' si l'on annule ou si le numéro ne correspond à aucun devis.
+    ''' </summary>
+    Private Function Devis_Choisir(ByVal Titre As String) As String
+        Dim DB As New ClsDatabase
+        Dim Num As String = ""
+        Dim DEVIS_ID As String = ""
+
+        DB.SQL = "SELECT TOP 1 DEVIS_Num FROM DEVIS ORDER BY DEVIS_ID DESC"
+        DB.Reader()
+        If DB.Reader_Next Then Num = DB.Read("DEVIS_Num")
+        DB.Reader_Close()
+
+        Num = InputBox("Numéro du devis :", Titre, Num)
+        If Num <> "" Then
+            DB.SQL = "SELECT DEVIS_ID FROM DEVIS WHERE DEVIS_Num='" & Replace(Num, "'", "''") & "'"
+            DB.Reader()
+            If DB.Reader_Next Then DEVIS_ID = DB.Read("DEVIS_ID")
+            DB.Reader_Close()
+            If DEVIS_ID = "" Then MsgBox("Le devis " & Num & " n'existe pas !")
+        End If
+        DB.Dispose()
+        Return DEVIS_ID
+    End Function
 
 End Class

@@ -48,7 +48,7 @@ Public Class frmConf_MiseEnPage
 
         If Image <> "" Then
 
-            Dim Bmp As New Bitmap(Image)
+            Dim Bmp As New Bitmap(IO.Path.GetFullPath(Image))
             ImgLogo.Invalidate()
             Dim lLargeurImage As Integer = Bmp.Width
             Dim lHauteurImage As Integer = Bmp.Height
@@ -329,8 +329,8 @@ Public Class frmConf_MiseEnPage
 
         ' When the stored name is empty, the path is the logo folder itself. IO.File.Exists is
         ' False for a folder, so no image is shown and the field stays "".
-        AfficherImageGauche(SharedPath & "logo\" & GetConfigValeur("CONFIG_MP_BASGAUCHE_IMAGE"))
-        AfficherImageDroite(SharedPath & "logo\" & GetConfigValeur("CONFIG_MP_BASDROITE_IMAGE"))
+        AfficherImageGauche(SharedPath & "Logo\" & GetConfigValeur("CONFIG_MP_BASGAUCHE_IMAGE"))
+        AfficherImageDroite(SharedPath & "Logo\" & GetConfigValeur("CONFIG_MP_BASDROITE_IMAGE"))
 
         'Image de l'entete (logo ou texte)
         Select Case GetConfigValeur("CONFIG_MP_MARGE_HAUT_TYPE")
@@ -347,10 +347,10 @@ Public Class frmConf_MiseEnPage
             ' are the ones kept.
             Case "3"
                 optENTETE_3.Checked = True
-                AfficherImageHaut(SharedPath & "logo\" & GetConfigValeur("CONFIG_MP_ENTETE_IMAGE"))
+                AfficherImageHaut(SharedPath & "Logo\" & GetConfigValeur("CONFIG_MP_ENTETE_IMAGE"))
             Case "4"
                 optENTETE_4.Checked = True
-                AfficherImageHaut(SharedPath & "logo\" & GetConfigValeur("CONFIG_MP_ENTETE_IMAGE"))
+                AfficherImageHaut(SharedPath & "Logo\" & GetConfigValeur("CONFIG_MP_ENTETE_IMAGE"))
         End Select
 
         'Devis/Factures
@@ -470,7 +470,7 @@ Public Class frmConf_MiseEnPage
 
         If Image <> "" Then
 
-            Dim Bmp As New Bitmap(Image)
+            Dim Bmp As New Bitmap(IO.Path.GetFullPath(Image))
             imgLogo_Gauche.Invalidate()
             Dim lLargeurImage As Integer = Bmp.Width
             Dim lHauteurImage As Integer = Bmp.Height
@@ -525,7 +525,7 @@ Public Class frmConf_MiseEnPage
 
         If Image <> "" Then
 
-            Dim Bmp As New Bitmap(Image)
+            Dim Bmp As New Bitmap(IO.Path.GetFullPath(Image))
             imgLogo_Droite.Invalidate()
             Dim lLargeurImage As Integer = Bmp.Width
             Dim lHauteurImage As Integer = Bmp.Height
@@ -672,9 +672,8 @@ Public Class frmConf_MiseEnPage
             lTempImagePath = SharedPath & "Logo\" & "CONFIG_MP_ENTETE_IMAGE" & Entete_Image.Substring(Entete_Image.LastIndexOf("."))
 
             ' The stored logo is loaded from this same target path at startup, so unless another
-            ' file was picked, source and target are equal. The test ignores case because load
-            ' builds "logo\" and save builds "Logo\". Skipping here avoids deleting the source
-            ' just before copying it.
+            ' file was picked, source and target are equal. The test ignores case, as Windows file
+            ' names do. Skipping here avoids deleting the source just before copying it.
             If LCase(lTempImagePath) <> LCase(Entete_Image) Then
 
                 Try

@@ -129,14 +129,14 @@ Public Class DemarrageTests
     <Fact>
     Public Sub Parametre_EcritEtRelu()
         BaseDeTest.Nouvelle()
-        SetConfigValeur("SOC_RaisonSociale", "Chez l'Ami")
+        SetConfigValeur("SOC_RaisonSociale", "Société L'Été")
         SetConfigValeur("REGLEMENT_ALERTE_JOUR", "15")
         SetConfigValeur("PARAMETRE_INCONNU", "1")
         ModDatabase.colConfig = New Collection
         Dim DB As New ClsDatabase
         ModDatabase.ChargeConfigValeur(DB)
         DB.Dispose()
-        Assert.Equal("Chez l'Ami", GetConfigValeur("soc_raisonsociale"))
+        Assert.Equal("Société L'Été", GetConfigValeur("soc_raisonsociale"))
         Assert.Equal("15", GetConfigValeur("REGLEMENT_ALERTE_JOUR"))
         Assert.Equal("", GetConfigValeur("PARAMETRE_INCONNU"))
     End Sub

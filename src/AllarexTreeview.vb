@@ -13,6 +13,7 @@ Public Class AllarexTreeview
     Protected Overrides Sub OnMouseUp(ByVal e As System.Windows.Forms.MouseEventArgs)
         Dim NewTmpNode As TreeNode
 
+        MyBase.OnMouseUp(e)
         If Old_Y = e.Y Then Exit Sub
         If Old_X = e.X Then Exit Sub
 
@@ -85,6 +86,7 @@ Public Class AllarexTreeview
         Old_X = e.X
         Old_Y = e.Y
         OldNode = GetNodeAt(e.X, e.Y)
+        MyBase.OnMouseDown(e)
     End Sub
 
 End Class

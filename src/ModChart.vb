@@ -176,15 +176,15 @@ Public Module ModChart
     End Sub
 
     '----------------------
-    'Enregistre le graphique dans un fichier image (PNG, JPEG, BMP ou GIF selon l'extension)
+    'Enregistre le graphique dans un fichier image (JPEG, PNG, BMP ou GIF selon l'extension)
     '----------------------
     Public Sub Chart_Image(ByVal Chart As C1Chart)
         Dim Dialogue As New SaveFileDialog
         Dim Image As Bitmap
         Dim Format_Image As Imaging.ImageFormat
 
-        Dialogue.Filter = "Image PNG (*.png)|*.png|Image JPEG (*.jpg)|*.jpg|Image BMP (*.bmp)|*.bmp|Image GIF (*.gif)|*.gif"
-        Dialogue.FileName = FormatFichier(Chart.FindForm.Text & ".png")
+        Dialogue.Filter = "Image JPEG (*.jpg)|*.jpg|Image PNG (*.png)|*.png|Image BMP (*.bmp)|*.bmp|Image GIF (*.gif)|*.gif"
+        Dialogue.FileName = FormatFichier(Chart.FindForm.Text & ".jpg")
         If Dialogue.ShowDialog() <> DialogResult.OK Then
             Dialogue.Dispose()
             Exit Sub

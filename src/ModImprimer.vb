@@ -51,9 +51,12 @@ Module ModImprimer
 				F.Alignment = StringAlignment.Center
 		End Select
 
+		Dim Unite As GraphicsUnit = e.Graphics.PageUnit
+		Dim k As Single = Echelle_Texte(e.Graphics)
+
 		' Ajustement du retour a la ligne, si ce dernier est trop haut
-		Localisation = New PointF(X, Y)
-		Dimension = New SizeF(Largeur, Hauteur)
+		Localisation = New PointF(X * k, Y * k)
+		Dimension = New SizeF(Largeur * k, Hauteur * k)
 
 		' Only lines that fit inside Hauteur are counted. Text past that height is not drawn.
 		e.Graphics.MeasureString(Texte, Police, Dimension, F, LigneCharWidth, LigneCharHeight)
@@ -62,7 +65,7 @@ Module ModImprimer
 		' is drawn, Y is unchanged and False is returned.
 		If (LigneCharHeight * FontHeight) + Y < Print_Page_Hauteur Then
 
-			Dimension = New SizeF(Largeur, LigneCharHeight * FontHeight)
+			Dimension = New SizeF(Largeur * k, LigneCharHeight * FontHeight * k)
 			r = New RectangleF(Localisation, Dimension)
 
 			' Only the exact string "0;0;0" takes the black brush path.
@@ -78,6 +81,7 @@ Module ModImprimer
 		Else
 			ImprimerLigne = False
 		End If
+		e.Graphics.PageUnit = Unite
 		Localisation = Nothing
 		F.Dispose()
 		r = Nothing
@@ -119,11 +123,15 @@ Module ModImprimer
 				F.Alignment = StringAlignment.Center
 		End Select
 
+		Dim Unite As GraphicsUnit = e.Graphics.PageUnit
+		Dim k As Single = Echelle_Texte(e.Graphics)
+
 		' Ajustement du retour a la ligne, si ce dernier est trop haut
 		Localisation = New PointF(X, Y)
-		Dimension = New SizeF(Largeur, Print_Page_Hauteur)
+		Dimension = New SizeF(Largeur * k, Print_Page_Hauteur * k)
 
 		e.Graphics.MeasureString(Texte, Police, Dimension, F, LigneCharWidth, LigneCharHeight)
+		e.Graphics.PageUnit = Unite
 
 		Dimension = New SizeF(Largeur, LigneCharHeight * FontHeight)
 		r = New RectangleF(Localisation, Dimension)
@@ -137,6 +145,17 @@ Module ModImprimer
 		r = Nothing
 		Dimension = Nothing
 		Return Y
+	End Function
+
+	''' <summary>
+	''' libgdiplus (Mono) ne tient pas compte de PageUnit pour le texte : il le mesure et le place
+	''' en pixels. Sous Mono une page en millimètres passe donc en pixels le temps d'écrire, et la
+	''' valeur rendue convertit les millimètres en pixels ; ailleurs rien ne change (1).
+	''' </summary>
+	Private Function Echelle_Texte(ByVal g As Graphics) As Single
+		If Type.GetType("Mono.Runtime") Is Nothing OrElse g.PageUnit <> GraphicsUnit.Millimeter Then Return 1
+		g.PageUnit = GraphicsUnit.Pixel
+		Return g.DpiY / 25.4F
 	End Function
 
 	Public Enum Printer_Alignement

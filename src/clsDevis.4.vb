@@ -291,7 +291,8 @@ Partial Public Class clsDevis
         ' Worked example: if the printable bottom converts to 280 while the page height is 300 and
         ' the bottom margin 15, then 280 < 285, so the bottom margin becomes 300 - 280 + 2 = 22,
         ' which keeps the printed content inside the printable area.
-        If InchToMm(Printer.DefaultPageSettings.PrintableArea.Bottom) < Print_PageHeight - Print_BottomMargin Then
+        ' Mono leaves PrintableArea empty: with nothing known of the printable area the margin stays.
+        If Printer.DefaultPageSettings.PrintableArea.Bottom > 0 AndAlso InchToMm(Printer.DefaultPageSettings.PrintableArea.Bottom) < Print_PageHeight - Print_BottomMargin Then
             Print_BottomMargin = (Print_PageHeight - InchToMm(Printer.DefaultPageSettings.PrintableArea.Bottom)) + 2
         End If
 

@@ -197,7 +197,8 @@ Partial Public Class clsDevis
       Me.Print_MontantHT_Inter = 0
 
       '--
-      If InchToMm(Me.Printer.DefaultPageSettings.PrintableArea.Bottom) < Me.Print_PageHeight - Me.Print_BottomMargin Then
+      ' Mono leaves PrintableArea empty: with nothing known of the printable area the margin stays.
+      If Me.Printer.DefaultPageSettings.PrintableArea.Bottom > 0 AndAlso InchToMm(Me.Printer.DefaultPageSettings.PrintableArea.Bottom) < Me.Print_PageHeight - Me.Print_BottomMargin Then
          ' Pulls the bottom margin up when the printer cannot print that low. Example: height 300,
          ' margin 15, printable bottom 280 gives 280 < 285, so the margin becomes 300 - 280 + 2 =
          ' 22.

@@ -97,7 +97,7 @@ Partial Public Class clsFact
             For i = 1 To TabRemplacements.Count
                 ' MatchCase is True because %DOC_LIBELLE%, %DOC_libelle% and %DOC_Libelle% differ
                 ' only by case and each must get its own capitalisation.
-                Do While doc.Content.Find.Execute(CType(TabRemplacements(i), ClsItem).ID, True, False, False, False, False, False, False, False, CType(TabRemplacements(i), ClsItem).Libelle)
+                Do While doc.Content.Find.Execute(CType(TabRemplacements(i), ClsItem).ID, True, False, False, False, False, False, False, False, CType(TabRemplacements(i), ClsItem).Libelle, Word.WdReplace.wdReplaceAll)
                 Loop
                 ' Text in shapes such as text boxes is not part of doc.Content, so each shape is
                 ' searched on its own, and only its first match of each marker is replaced.
@@ -341,7 +341,8 @@ Partial Public Class clsFact
         Print_MontantHT_Inter = 0  'Cumul des montants page en cours
 
         ' Test la taille de la page
-        If (ModImprimer.InchToMm(Printer.DefaultPageSettings.PrintableArea.Bottom) < (Print_PageHeight - Print_BottomMargin)) Then
+        ' Mono leaves PrintableArea empty: with nothing known of the printable area the margin stays.
+        If Printer.DefaultPageSettings.PrintableArea.Bottom > 0 AndAlso (ModImprimer.InchToMm(Printer.DefaultPageSettings.PrintableArea.Bottom) < (Print_PageHeight - Print_BottomMargin)) Then
             Print_BottomMargin = Print_PageHeight - ModImprimer.InchToMm(Printer.DefaultPageSettings.PrintableArea.Bottom) + 2
         End If
 

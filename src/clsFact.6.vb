@@ -79,7 +79,8 @@ Partial Public Class clsFact
         ' The bottom margin is widened when the printer's printable area ends above it. With a 300
         ' page height and a margin of 15, the content stops at 285. If the printable bottom
         ' converts to 280, the margin becomes 300 - 280 + 2 = 22.
-        If InchToMm(Me.Printer.DefaultPageSettings.PrintableArea.Bottom) < (Me.Print_PageHeight - Me.Print_BottomMargin) Then
+        ' Mono leaves PrintableArea empty: with nothing known of the printable area the margin stays.
+        If Me.Printer.DefaultPageSettings.PrintableArea.Bottom > 0 AndAlso InchToMm(Me.Printer.DefaultPageSettings.PrintableArea.Bottom) < (Me.Print_PageHeight - Me.Print_BottomMargin) Then
             Me.Print_BottomMargin = (Me.Print_PageHeight - InchToMm(Me.Printer.DefaultPageSettings.PrintableArea.Bottom)) + 2
         End If
 

@@ -515,8 +515,10 @@ Fin:
         End Select
 
 
-        Pointage = New PointF(X, Y)
-        Sizef = New SizeF(Largeur, Hauteur)
+        Dim Unite As GraphicsUnit = e.Graphics.PageUnit
+        Dim k As Single = Echelle_Texte(e.Graphics)
+        Pointage = New PointF(X * k, Y * k)
+        Sizef = New SizeF(Largeur * k, Hauteur * k)
 
         e.Graphics.MeasureString(Texte, Police, Sizef, StrFormat, CharFitted, LinesFilled)
         ' The text is drawn only if its bottom stays above Print_Page_Hauteur. For instance, Y
@@ -524,7 +526,7 @@ Fin:
         ' AllowDepassement skips this check; the footer relies on that, since it sits at 280
         ' mm.
         If LinesFilled * H + Y < Print_Page_Hauteur Or AllowDepassement = True Then
-            Sizef = New SizeF(Largeur, LinesFilled * H)
+            Sizef = New SizeF(Largeur * k, LinesFilled * H * k)
             Rect = New RectangleF(Pointage, Sizef)
             e.Graphics.DrawString(Texte, Police, Brushes.Black, Rect, StrFormat)
             Y = Y + LinesFilled * H
@@ -534,6 +536,7 @@ Fin:
             ' on a new page.
             ImprimerLigne = False
         End If
+        e.Graphics.PageUnit = Unite
         Pointage = Nothing
         StrFormat.Dispose()
         Rect = Nothing
@@ -581,8 +584,10 @@ Fin:
             End Select
 
 
+            Dim Unite As GraphicsUnit = E.Graphics.PageUnit
+            Dim k As Single = Echelle_Texte(E.Graphics)
             Pointage = New PointF(Colonne(X).X1, Y)
-            Sizef = New SizeF(Colonne(X).Largeur, Print_Page_Hauteur - Y)
+            Sizef = New SizeF(Colonne(X).Largeur * k, (Print_Page_Hauteur - Y) * k)
 
             ' Row -1 measures each column's Total in place of grid content. This covers every
             ' column, including those without a total.
@@ -591,6 +596,7 @@ Fin:
             Else
                 E.Graphics.MeasureString(CStr(Tab(Row, Colonne(X).Flex_Col)), Police, Sizef, StrFormat, CharFitted, LinesFilled)
             End If
+            E.Graphics.PageUnit = Unite
 
             If LinesFilled * H + Y < Print_Page_Hauteur Then
                 Sizef = New SizeF(Colonne(X).Largeur, LinesFilled * H)
@@ -607,6 +613,17 @@ Fin:
         StrFormat.Dispose()
         Rect = Nothing
         Sizef = Nothing
+    End Function
+
+    ''' <summary>
+    ''' libgdiplus (Mono) ne tient pas compte de PageUnit pour le texte : il le mesure et le place
+    ''' en pixels. Sous Mono une page en millimètres passe donc en pixels le temps de mesurer ou
+    ''' d'écrire, et la valeur rendue convertit les millimètres en pixels ; ailleurs rien ne change (1).
+    ''' </summary>
+    Private Function Echelle_Texte(ByVal g As Graphics) As Single
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse g.PageUnit <> GraphicsUnit.Millimeter Then Return 1
+        g.PageUnit = GraphicsUnit.Pixel
+        Return g.DpiY / 25.4F
     End Function
 
     Public Sub Excel()

@@ -189,6 +189,7 @@ Public Class clsRegl
             mDB.Reader_Close()
 
 
+            If Document_Type = eReglDet_Document_Type.FRS_Divers Or Document_Type = eReglDet_Document_Type.FRS_Facture Then SommeNEC_Montant = SommeNEC_Montant * -1
             If Not SommeNEC_Montant = 0 Then 'si il reste de l'argent on l'ajoute a la derniere echeance (et si c'est un truc qu'on repete si c'eait le cas)
                 If Insert_Ok Then
                     mDB_Up.SQL = "UPDATE REGLDet SET "

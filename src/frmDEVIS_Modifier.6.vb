@@ -664,6 +664,7 @@ REFERENCE_RECOMMENCER:
         Tab_Current = Index
         Panel_Entete.Visible = (Index = 0)
         Panel_Corp.Visible = (Index = 1)
+        If Index = 1 Then Panel_Corp.BringToFront() Else Panel_Entete.BringToFront()
         cmdTab_EnTete.ForeColor = IIf(Index = 0, Color.White, Color.Black)
         cmdTab_corp.ForeColor = IIf(Index = 1, Color.White, Color.Black)
         If ImageList.Images.Count > 1 Then

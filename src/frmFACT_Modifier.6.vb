@@ -498,7 +498,7 @@ Suivant:
 		DB = Nothing
 		Reference_Refresh()
 
-		' La première ligne du détail HT est la remise, jamais supprimée
+		' La première ligne du détail HT est la remise, celle du détail TTC l'acompte, jamais supprimées
 		TabHT(1, 0) = "Remise"
 
 		Pied_Calculer()
@@ -530,6 +530,9 @@ Suivant:
 	End Sub
 
 	Private Sub frmFACT_Modifier_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+		' Sous Mono une fenêtre AutoSize se mesure sur ses contrôles ancrés et grandit avec la grille :
+		' elle garde ici sa taille dessinée.
+		Me.AutoSize = False
 		Tab_Afficher(0)
 		Tab_Commentaire_Afficher(0)
 		frmFACT_Modifier_SizeChanged(sender, e)
@@ -546,6 +549,7 @@ Suivant:
 		Tab_Current = Index
 		Panel_Entete.Visible = (Index = 0)
 		Panel_Corp.Visible = (Index = 1)
+		If Index = 1 Then Panel_Corp.BringToFront() Else Panel_Entete.BringToFront()
 		cmdTab_EnTete.ForeColor = IIf(Index = 0, Color.White, Color.Black)
 		cmdTab_corp.ForeColor = IIf(Index = 1, Color.White, Color.Black)
 		If ImageList.Images.Count > 1 Then

@@ -42,13 +42,29 @@ Public Class frmPrincipal
         Entree(Listes, "Familles d'articles", Sub() Call New clsArt_Fam().Selectionner(""))
 
         Dim Clients As ToolStripMenuItem = Rubrique("Clients")
-        Entree(Clients, "Rechercher", Sub() Call New ClsClient().SelectionnerClient())
+        Entree(Clients, "Rechercher", Sub()
+                                          Dim Client As New ClsClient
+                                          If Not Client.SelectionnerClient() Then Exit Sub
+                                          If Client.ClientEnCours.Client_Commentaire_Afficher Then
+                                              Dim Fenetre As New frmClient_Commentaire_Afficher
+                                              Fenetre.Init(Client.ClientEnCours)
+                                              Afficher(Fenetre)
+                                          End If
+                                          Client.Modifier(Client.ClientEnCours.Client_ID)
+                                      End Sub)
         Entree(Clients, "Ajouter", Sub() Call New ClsClient().Ajouter())
+        Entree(Clients, "Supprimer", Sub()
+                                         Dim Client As New ClsClient
+                                         If Client.SelectionnerClient() Then Client.Supprimer(Client.ClientEnCours.Client_ID)
+                                     End Sub)
         Entree(Clients, "Importer", Sub() Call New ClsClient().Importer())
         Entree(Clients, "Exporter (.xls)", Sub() Call New ClsClient().CLT_Exporter_XLS())
 
         Dim Fournisseurs As ToolStripMenuItem = Rubrique("Fournisseurs")
-        Entree(Fournisseurs, "Rechercher", Sub() Call New clsFrs().SelectionnerFRS())
+        Entree(Fournisseurs, "Rechercher", Sub()
+                                               Dim Fournisseur As New clsFrs
+                                               If Fournisseur.SelectionnerFRS() Then Fournisseur.Modifier(Fournisseur.FrsEnCours.Frs_ID)
+                                           End Sub)
         Entree(Fournisseurs, "Ajouter", Sub() Call New clsFrs().Ajouter())
         Entree(Fournisseurs, "Factures fournisseurs", Sub() Call New clsFRS_Fact().AfficherFacture())
 
@@ -100,6 +116,7 @@ Public Class frmPrincipal
 
         Dim Abonnements As ToolStripMenuItem = Rubrique("Abonnements")
         Entree(Abonnements, "Abonnements clients", Sub() Call New clsAbo().Afficher(clsAbo.eABO_Tiers_Type.Client))
+        Entree(Abonnements, "Abonnements fournisseurs", Sub() Call New clsAbo().Afficher(clsAbo.eABO_Tiers_Type.Fournisseur))
         Entree(Abonnements, "Echéances", Sub() Call New clsAbo().AfficheEcheance(True))
 
         Dim Statistiques As ToolStripMenuItem = Rubrique("Statistiques")

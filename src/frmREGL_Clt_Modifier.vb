@@ -317,7 +317,7 @@ Public Class frmREGL_Clt_Modifier
         Export.Titre = "Encours client"
         Export.SousTitre += vbCrLf & "Au " & FormatDate(Now)
         Export.Col_Total(Col_Montant) = total
-        Export.Imprimer()
+        Export.Pdf()
 
         'Démasquage de la premiere colonne
         TabRegl.ColHidden(Col_Checked) = False

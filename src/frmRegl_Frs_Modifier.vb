@@ -297,7 +297,7 @@ Public Class frmRegl_Frs_Modifier
         clsE.SousTitre = "Fournisseur : " & cmdFRS.Text
         clsE.SousTitre &= vbNewLine & "Au " & FormatDate(Now)
         clsE.Col_Total(Col_Montant) = Tot
-        clsE.Imprimer()
+        clsE.Pdf()
 
         TabRegl.ColHidden(Col_Checked) = False
         clsE = Nothing

@@ -229,9 +229,14 @@ Namespace C1.Win.C1Chart
                     g.DrawString(textes(1)(i), Font, Brushes.Black, Plot.Right + 4, VersY(graduations(1)(i), 1), fmtG)
                 Next
             End If
+            ' A label that would overlap the one drawn before it is left out.
+            Dim finEtiquette As Single = Single.MinValue
             For Each l As ValueLabel In etiquettesX
                 If l.NumericValue < XMin OrElse l.NumericValue > XMax Then Continue For
+                Dim demi As Single = g.MeasureString(l.Text, Font).Width / 2
+                If VersX(l.NumericValue) - demi < finEtiquette Then Continue For
                 g.DrawString(l.Text, Font, Brushes.Black, VersX(l.NumericValue), Plot.Bottom + 4, fmtC)
+                finEtiquette = VersX(l.NumericValue) + demi + 4
             Next
             g.DrawRectangle(Pens.Gray, Plot)
 

@@ -114,10 +114,11 @@ Public Class AllarexBoutonPopup
             Using Pinceau As New SolidBrush(If(Enfonce, pCouleurClick, pCouleurFond))
                 g.FillRectangle(Pinceau, Cadre)
             End Using
-            Using Crayon As New Pen(pCouleurBordure)
-                g.DrawRectangle(Crayon, Cadre)
-            End Using
         End If
+        ' Le cadre reste visible : il montre le bouton même quand son image est vide.
+        Using Crayon As New Pen(pCouleurBordure)
+            g.DrawRectangle(Crayon, Cadre)
+        End Using
         If Not pImageBouton Is Nothing Then
             Dim x As Integer = (Me.Width - pImageBouton.Width) \ 2
             Dim y As Integer = (Me.Height - pImageBouton.Height) \ 2

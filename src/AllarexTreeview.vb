@@ -80,6 +80,26 @@ Public Class AllarexTreeview
         End If
     End Sub
 
+    ' Sous Mono, une fois le handle détruit (fenêtre fermée), TreeView.SelectedNode rend le nœud
+    ' choisi avant la création du handle : le dernier nœud sélectionné est gardé ici.
+    Private NoeudSelectionne As TreeNode
+
+    Public Shadows Property SelectedNode() As TreeNode
+        Get
+            If Not Me.IsHandleCreated AndAlso NoeudSelectionne IsNot Nothing AndAlso NoeudSelectionne.TreeView Is Me Then Return NoeudSelectionne
+            Return MyBase.SelectedNode
+        End Get
+        Set(ByVal Valeur As TreeNode)
+            MyBase.SelectedNode = Valeur
+            NoeudSelectionne = Valeur
+        End Set
+    End Property
+
+    Protected Overrides Sub OnAfterSelect(ByVal e As TreeViewEventArgs)
+        NoeudSelectionne = e.Node
+        MyBase.OnAfterSelect(e)
+    End Sub
+
     Dim Old_X As Integer = 0
     Dim Old_Y As Integer = 0
     Protected Overrides Sub OnMouseDown(ByVal e As System.Windows.Forms.MouseEventArgs)

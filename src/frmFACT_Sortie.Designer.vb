@@ -123,6 +123,7 @@ Partial Class frmFACT_Sortie
         '
         'TabFusion
         '
+        Me.TabFusion.AllowAddNew = True
         Me.TabFusion.BackColor = System.Drawing.Color.White
         Me.TabFusion.Cols = 2
         Me.TabFusion.Editable = C1.Win.C1FlexGrid.Classic.EditableSettings.flexEDKbdMouse

@@ -1,7 +1,8 @@
 ''' <summary>
 ''' Choix des sorties d'un devis ou d'une facture qui vient d'être enregistré : aperçu, impression,
 ''' e-mail, fax, Pdf et fusion avec les modèles. clsDevis.AfficheAction et clsFact.AfficheAction
-''' lisent les cases cochées et TabFusion (colonne 0 : modèle, colonne 1 : action) après OK.
+''' lisent les cases cochées et TabFusion (colonne 0 : modèle, colonne 1 : action) après OK ; une
+''' ligne de modèle peut aussi y être saisie au moment de la sortie.
 ''' </summary>
 Public Class frmFACT_Sortie
 

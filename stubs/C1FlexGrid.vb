@@ -1106,8 +1106,17 @@ Namespace C1.Win.C1FlexGrid.Classic
                 Dim couleur = If((e.State And DataGridViewElementStates.Selected) <> 0, e.CellStyle.SelectionForeColor, e.CellStyle.ForeColor)
                 TextRenderer.DrawText(e.Graphics, CStr(e.FormattedValue), e.CellStyle.Font,
                                       New Rectangle(r.X + image.Width + 3, r.Y, r.Width - image.Width - 3, r.Height), couleur,
-                                      TextFormatFlags.VerticalCenter Or TextFormatFlags.Left)
+                                      TextFormatFlags.VerticalCenter Or TextFormatFlags.Left Or TextFormatFlags.NoPrefix)
                 e.Graphics.Restore(etat)
+                e.Handled = True
+            ElseIf TypeOf e.FormattedValue Is String AndAlso CStr(e.FormattedValue).Contains("&") Then
+                ' Mono's cell painting takes "&" for a mnemonic prefix: the text is drawn as it is.
+                e.Paint(e.ClipBounds, parties And Not DataGridViewPaintParts.ContentForeground)
+                Dim couleur = If((e.State And DataGridViewElementStates.Selected) <> 0, e.CellStyle.SelectionForeColor, e.CellStyle.ForeColor)
+                Dim drapeaux = TextFormatFlags.VerticalCenter Or TextFormatFlags.NoPrefix Or TextFormatFlags.EndEllipsis
+                If e.CellStyle.Alignment.ToString().EndsWith("Right") Then drapeaux = drapeaux Or TextFormatFlags.Right
+                If e.CellStyle.Alignment.ToString().EndsWith("Center") Then drapeaux = drapeaux Or TextFormatFlags.HorizontalCenter
+                TextRenderer.DrawText(e.Graphics, CStr(e.FormattedValue), e.CellStyle.Font, r, couleur, drapeaux)
                 e.Handled = True
             ElseIf parties <> e.PaintParts Then
                 e.Paint(e.ClipBounds, parties)
@@ -1176,7 +1185,10 @@ Namespace C1.Win.C1FlexGrid.Classic
             If voulues = 0 Then
                 MyBase.Rows.Clear()
             ElseIf MyBase.Rows.Count < voulues Then
+                Dim Vide As Boolean = (MyBase.Rows.Count = 0)
                 MyBase.Rows.Add(voulues - MyBase.Rows.Count)
+                ' As in the Classic grid, the first rows added put the cursor on row 1.
+                If Vide AndAlso CurrentCell Is Nothing AndAlso mLigneSansCurseur = -1 Then PlacerCurseur(1, mCol)
             Else
                 While MyBase.Rows.Count > voulues
                     MyBase.Rows.RemoveAt(MyBase.Rows.Count - 1)

@@ -11,7 +11,7 @@ Public Class ReglementsTests
     ''' <summary>
     ''' Chaque fenêtre modale qui paraît passe à Etape, qui la remplit et la valide (Vrai) ; une
     ''' fenêtre que Etape laisse (Faux) est fermée et notée dans Imprevues. Passé 40 s, ce qui reste
-    ''' ouvert, même un MsgBox, est fermé : le test échoue sans jamais rester bloqué.
+    ''' ouvert, même un MsgBox, est fermé du dernier ouvert au premier : le test échoue sans bloquer.
     ''' </summary>
     Private Shared Function Piloter(ByVal Etape As Func(Of Form, Boolean), ByVal Travail As Action) As List(Of String)
         Dim Imprevues As New List(Of String)
@@ -27,7 +27,7 @@ Public Class ReglementsTests
         Dim Garde As New Threading.Timer(Sub()
                                              Try
                                                  Ancre.BeginInvoke(Sub()
-                                                                       Dim Active As Form = Form.ActiveForm
+                                                                       Dim Active As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
                                                                        If Active IsNot Nothing Then Imprevues.Add("bloquée : " & Active.Text) : Active.Close()
                                                                    End Sub)
                                              Catch ex As ObjectDisposedException

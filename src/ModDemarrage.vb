@@ -34,6 +34,8 @@ Module ModDemarrage
 
         ' Alertes de règlement en retard au lancement (frmConf_Regl_Alerte).
         If GetConfigValeur("REGLEMENT_ALERTE") = "1" Then Call New clsRegl().REGL_Alerte(False)
+        ' Echéances d'abonnements à facturer : la fenêtre ne s'ouvre que s'il y en a.
+        Call New clsAbo().AfficheEcheance(False)
         ' Mises à jour (frmConf_Update) et liaison e-commerce (frmConf_Ecommerce) au lancement.
         If GetConfigValeur("MAJ_IS") = "1" Then Web_Update(False)
         If GetConfigValeur("CONF_ECOMMERCE") = "1" Then Call New clsFact().Ecommerce_Synchroniser()

@@ -152,7 +152,7 @@ Module ModImprimer
 	''' en pixels. Sous Mono une page en millimètres passe donc en pixels le temps d'écrire, et la
 	''' valeur rendue convertit les millimètres en pixels ; ailleurs rien ne change (1).
 	''' </summary>
-	Private Function Echelle_Texte(ByVal g As Graphics) As Single
+	Friend Function Echelle_Texte(ByVal g As Graphics) As Single
 		If Type.GetType("Mono.Runtime") Is Nothing OrElse g.PageUnit <> GraphicsUnit.Millimeter Then Return 1
 		g.PageUnit = GraphicsUnit.Pixel
 		Return g.DpiY / 25.4F

@@ -615,16 +615,6 @@ Fin:
         Sizef = Nothing
     End Function
 
-    ''' <summary>
-    ''' libgdiplus (Mono) ne tient pas compte de PageUnit pour le texte : il le mesure et le place
-    ''' en pixels. Sous Mono une page en millimètres passe donc en pixels le temps de mesurer ou
-    ''' d'écrire, et la valeur rendue convertit les millimètres en pixels ; ailleurs rien ne change (1).
-    ''' </summary>
-    Private Function Echelle_Texte(ByVal g As Graphics) As Single
-        If Type.GetType("Mono.Runtime") Is Nothing OrElse g.PageUnit <> GraphicsUnit.Millimeter Then Return 1
-        g.PageUnit = GraphicsUnit.Pixel
-        Return g.DpiY / 25.4F
-    End Function
 
     Public Sub Excel()
         Dim Fichier As String

@@ -24,16 +24,16 @@ Public Class frmPrincipal
                                       End Sub)
         Entree(Fichier, "Quitter", Sub() Me.Close())
 
-        Dim Parametres As ToolStripMenuItem = Rubrique("Paramètres")
-        Entree(Parametres, "Utilisateurs", Sub() If UtilisateurEncours.CheckDroit(ClsUtilisateur.eDroits.Utilisateurs) Then UtilisateurEncours.Afficher() Else MsgBox("Vous n'avez pas le droit d'accéder à cette rubrique !", MsgBoxStyle.Critical))
-        Entree(Parametres, "Société", Sub() If UtilisateurEncours.CheckDroit(ClsUtilisateur.eDroits.Configuration) Then Afficher(New frmConf_SocInfo) Else MsgBox("Vous n'avez pas le droit d'accéder à cette rubrique !", MsgBoxStyle.Critical))
-        Entree(Parametres, "Mise en page", Sub() If UtilisateurEncours.CheckDroit(ClsUtilisateur.eDroits.Configuration) Then Afficher(New frmConf_MiseEnPage) Else MsgBox("Vous n'avez pas le droit d'accéder à cette rubrique !", MsgBoxStyle.Critical))
+        Dim Parametres As ToolStripMenuItem = Rubrique("Paramètres", ClsUtilisateur.eDroits.Configuration)
+        Entree(Parametres, "Utilisateurs", Sub() UtilisateurEncours.Afficher(), ClsUtilisateur.eDroits.Utilisateurs)
+        Entree(Parametres, "Société", Sub() Afficher(New frmConf_SocInfo))
+        Entree(Parametres, "Mise en page", Sub() Afficher(New frmConf_MiseEnPage))
         Entree(Parametres, "Taux de TVA", Sub() Call New clsTVA().Afficher())
-        Entree(Parametres, "Alertes de règlement", Sub() If UtilisateurEncours.CheckDroit(ClsUtilisateur.eDroits.Configuration) Then Call New clsRegl().CONF_REGL_Alerte() Else MsgBox("Vous n'avez pas le droit d'accéder à cette rubrique !", MsgBoxStyle.Critical))
+        Entree(Parametres, "Alertes de règlement", Sub() Call New clsRegl().CONF_REGL_Alerte())
         Entree(Parametres, "Commerce électronique", Sub() Afficher(New frmConf_Ecommerce))
         Entree(Parametres, "Mises à jour", Sub() Afficher(New frmConf_Update))
 
-        Dim Listes As ToolStripMenuItem = Rubrique("Listes")
+        Dim Listes As ToolStripMenuItem = Rubrique("Listes", ClsUtilisateur.eDroits.Configuration)
         Entree(Listes, "Unités", Sub() Call New clsUnite().Afficher())
         Entree(Listes, "Banques", Sub() Call New clsBanque().Afficher())
         Entree(Listes, "Modes de règlement", Sub() Afficher(New frmModeReglement_Gestion))
@@ -41,7 +41,7 @@ Public Class frmPrincipal
         Entree(Listes, "Types de projets", Sub() PROJET_TYPE_Selectionner(-1))
         Entree(Listes, "Familles d'articles", Sub() Call New clsArt_Fam().Selectionner(""))
 
-        Dim Clients As ToolStripMenuItem = Rubrique("Clients")
+        Dim Clients As ToolStripMenuItem = Rubrique("Clients", ClsUtilisateur.eDroits.Clients)
         Entree(Clients, "Rechercher", Sub()
                                           Dim Client As New ClsClient
                                           If Not Client.SelectionnerClient() Then Exit Sub
@@ -60,7 +60,7 @@ Public Class frmPrincipal
         Entree(Clients, "Importer", Sub() Call New ClsClient().Importer())
         Entree(Clients, "Exporter (.xls)", Sub() Call New ClsClient().CLT_Exporter_XLS())
 
-        Dim Fournisseurs As ToolStripMenuItem = Rubrique("Fournisseurs")
+        Dim Fournisseurs As ToolStripMenuItem = Rubrique("Fournisseurs", ClsUtilisateur.eDroits.Fournisseurs)
         Entree(Fournisseurs, "Rechercher", Sub()
                                                Dim Fournisseur As New clsFrs
                                                If Fournisseur.SelectionnerFRS() Then Fournisseur.Modifier(Fournisseur.FrsEnCours.Frs_ID)
@@ -68,14 +68,14 @@ Public Class frmPrincipal
         Entree(Fournisseurs, "Ajouter", Sub() Call New clsFrs().Ajouter())
         Entree(Fournisseurs, "Factures fournisseurs", Sub() Call New clsFRS_Fact().AfficherFacture())
 
-        Dim Articles As ToolStripMenuItem = Rubrique("Articles")
+        Dim Articles As ToolStripMenuItem = Rubrique("Articles", ClsUtilisateur.eDroits.Articles)
         Entree(Articles, "Rechercher", Sub() Call New clsArt().Selectionner())
         Entree(Articles, "Ajouter", Sub() Call New clsArt().Ajouter())
         Entree(Articles, "Importer", Sub() Call New clsArt().Importer())
         Entree(Articles, "Stock", Sub() Call New clsArt().Stock_Afficher())
         Entree(Articles, "Entrées de stock", Sub() Call New clsArt().ART_Stock_Entree_Gestion())
 
-        Dim Devis As ToolStripMenuItem = Rubrique("Devis")
+        Dim Devis As ToolStripMenuItem = Rubrique("Devis", ClsUtilisateur.eDroits.Devis)
         Entree(Devis, "Nouveau devis", Sub() Call New clsDevis().Ajouter())
         Entree(Devis, "Ouvrir un devis", Sub()
                                              Dim DEVIS_ID As String = Devis_Choisir("Ouvrir un devis")
@@ -89,14 +89,14 @@ Public Class frmPrincipal
                                                             If FACT_ID <> "0" Then Facture.AfficheAction(FACT_ID)
                                                         End Sub)
 
-        Dim Factures As ToolStripMenuItem = Rubrique("Factures")
+        Dim Factures As ToolStripMenuItem = Rubrique("Factures", ClsUtilisateur.eDroits.Facturation)
         Entree(Factures, "Nouvelle facture ou avoir", Sub() Call New clsFact().Ajouter())
         Entree(Factures, "Ouvrir une facture", Sub()
                                                    Dim Facture As New clsFact
                                                    If Facture.SelectionnerFacture() Then Facture.Modifier(Facture.FactureEnCours.Fact_ID)
                                                End Sub)
 
-        Dim Reglements As ToolStripMenuItem = Rubrique("Règlements")
+        Dim Reglements As ToolStripMenuItem = Rubrique("Règlements", ClsUtilisateur.eDroits.Règlements)
         Entree(Reglements, "Règlement client", Sub() Call New clsRegl().AjouterReglementClient())
         Entree(Reglements, "Règlement fournisseur", Sub() Call New clsRegl().AjouterReglementFrs())
         Entree(Reglements, "Autre règlement", Sub() Call New clsRegl().AjouterReglementDivers())
@@ -114,12 +114,12 @@ Public Class frmPrincipal
                                            End Sub)
         Entree(Reglements, "Alertes", Sub() Call New clsRegl().REGL_Alerte(True))
 
-        Dim Abonnements As ToolStripMenuItem = Rubrique("Abonnements")
+        Dim Abonnements As ToolStripMenuItem = Rubrique("Abonnements", ClsUtilisateur.eDroits.Facturation)
         Entree(Abonnements, "Abonnements clients", Sub() Call New clsAbo().Afficher(clsAbo.eABO_Tiers_Type.Client))
         Entree(Abonnements, "Abonnements fournisseurs", Sub() Call New clsAbo().Afficher(clsAbo.eABO_Tiers_Type.Fournisseur))
         Entree(Abonnements, "Echéances", Sub() Call New clsAbo().AfficheEcheance(True))
 
-        Dim Statistiques As ToolStripMenuItem = Rubrique("Statistiques")
+        Dim Statistiques As ToolStripMenuItem = Rubrique("Statistiques", ClsUtilisateur.eDroits.Statistiques)
         Entree(Statistiques, "Par article", Sub() Afficher(New frmStats_Art))
         Entree(Statistiques, "Par article et client", Sub() Afficher(New frmStats_Art_Clt))
         Entree(Statistiques, "Par famille", Sub() Afficher(New frmStats_Art_Fam))
@@ -140,22 +140,33 @@ Public Class frmPrincipal
                                                                 Detail.Afficher()
                                                             End Sub)
 
-        Dim Outils As ToolStripMenuItem = Rubrique("Outils")
+        Dim Outils As ToolStripMenuItem = Rubrique("Outils", ClsUtilisateur.eDroits.Facturation)
         Entree(Outils, "Importer les commandes du site", Sub() Call New clsFact().Ecommerce_Synchroniser())
 
         Dim Aide As ToolStripMenuItem = Rubrique("?")
         Entree(Aide, "A propos", Sub() Afficher(New frmAbout))
     End Sub
 
-    Private Function Rubrique(ByVal Texte As String) As ToolStripMenuItem
+    ''' <summary>
+    ''' Une rubrique du menu : ses entrées demandent ce droit à l'utilisateur connecté (-1 : aucun).
+    ''' </summary>
+    Private Function Rubrique(ByVal Texte As String, Optional ByVal Droit As Integer = -1) As ToolStripMenuItem
         Dim Item As New ToolStripMenuItem(Texte)
+        Item.Tag = Droit
         MenuPrincipal.Items.Add(Item)
         Return Item
     End Function
 
-    Private Sub Entree(ByVal Parent As ToolStripMenuItem, ByVal Texte As String, ByVal Action As Action)
+    Private Sub Entree(ByVal Parent As ToolStripMenuItem, ByVal Texte As String, ByVal Action As Action, Optional ByVal Droit As Integer = -1)
         Dim Item As New ToolStripMenuItem(Texte)
-        AddHandler Item.Click, Sub() Action()
+        If Droit = -1 Then Droit = Parent.Tag
+        AddHandler Item.Click, Sub()
+                                   If Droit = -1 OrElse UtilisateurEncours.CheckDroit(Droit) Then
+                                       Action()
+                                   Else
+                                       MsgBox("Vous n'avez pas le droit d'accéder à cette rubrique !", MsgBoxStyle.Critical)
+                                   End If
+                               End Sub
         Parent.DropDownItems.Add(Item)
     End Sub
 

@@ -149,11 +149,17 @@ Module ModImprimer
 
 	''' <summary>
 	''' libgdiplus (Mono) ne tient pas compte de PageUnit pour le texte : il le mesure et le place
-	''' en pixels. Sous Mono une page en millimètres passe donc en pixels le temps d'écrire, et la
-	''' valeur rendue convertit les millimètres en pixels ; ailleurs rien ne change (1).
+	''' dans les unités de la surface, pixels d'une image (aperçu, 96 ppp) ou points d'une
+	''' imprimante (qui annonce pourtant sa résolution). Sous Mono une page en millimètres passe
+	''' donc dans ces unités le temps d'écrire, et la valeur rendue y convertit les millimètres ;
+	''' ailleurs rien ne change (1).
 	''' </summary>
 	Friend Function Echelle_Texte(ByVal g As Graphics) As Single
 		If Type.GetType("Mono.Runtime") Is Nothing OrElse g.PageUnit <> GraphicsUnit.Millimeter Then Return 1
+		If g.DpiY > 96 Then
+			g.PageUnit = GraphicsUnit.Point
+			Return 72 / 25.4F
+		End If
 		g.PageUnit = GraphicsUnit.Pixel
 		Return g.DpiY / 25.4F
 	End Function

@@ -500,6 +500,7 @@ Suivant:
 
 		' La première ligne du détail HT est la remise, celle du détail TTC l'acompte, jamais supprimées
 		TabHT(1, 0) = "Remise"
+		TabTTC(1, 0) = "Acompte"
 
 		Pied_Calculer()
 

@@ -1,0 +1,341 @@
+Imports System.Windows.Forms
+Imports C1.Win.C1FlexGrid.Classic
+
+''' <summary>
+''' Devis et factures par clsDevis et clsFact, comme le programme les enchaîne : l'éditeur
+''' (frmDEVIS_Modifier, frmFACT_Modifier), la sortie (frmFACT_Sortie) et le transfert
+''' (frmFACT_Transfert) s'ouvrent en fenêtres modales, que Piloter remplit et valide ; puis les
+''' règles de totaux, de remises et de TVA de l'éditeur de devis.
+''' </summary>
+Public Class DevisFactureTests
+
+    ' Colonnes du corps créées par l'assistant (defENTETE) : Référence, Désignation, Quantité, PU HT, Montant HT
+    Private Const Col_Ref As Integer = 1, Col_Nom As Integer = 2, Col_Qte As Integer = 3
+
+#Region "Outils"
+
+    Private Shared Sub Executer(ByVal SQL As String)
+        Dim DB As New ClsDatabase
+        DB.SQL = SQL
+        DB.Execute()
+        DB.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Deux articles : CH, chaise à 100 HT au taux normal (20 %), et LV, livre à 20 HT au taux
+    ''' réduit (5,5 %).
+    ''' </summary>
+    Private Shared Sub Articles()
+        Executer("INSERT INTO ART (ART_ID, ART_Reference, ART_Libelle, ART_ReferenceFRS, ART_Commentaire, TVA_ID, UNITE_ID, ART_FAM_ID, ART_Actif, ART_IsStock, ART_Stock, ART_IsStock_Alerte, ART_Stock_Alerte) VALUES (1, 'CH', 'Chaise', '', '', 4, 1, 1, 0, 0, 0, 0, 0)")
+        Executer("INSERT INTO ART (ART_ID, ART_Reference, ART_Libelle, ART_ReferenceFRS, ART_Commentaire, TVA_ID, UNITE_ID, ART_FAM_ID, ART_Actif, ART_IsStock, ART_Stock, ART_IsStock_Alerte, ART_Stock_Alerte) VALUES (2, 'LV', 'Livre', '', '', 2, 1, 1, 0, 0, 0, 0, 0)")
+        Executer("INSERT INTO ART_PRIX (ART_ID, ART_QTE_MIN, ART_QTE_MAX, ART_PRIX) VALUES (1, -1, -1, 100)")
+        Executer("INSERT INTO ART_PRIX (ART_ID, ART_QTE_MIN, ART_QTE_MAX, ART_PRIX) VALUES (2, -1, -1, 20)")
+    End Sub
+
+    ''' <summary>
+    ''' Saisie d'une cellule comme au clavier : l'éditeur s'ouvre (BeforeEdit, ajout de ligne sur
+    ''' la dernière), reçoit le texte et se ferme (AfterEdit).
+    ''' </summary>
+    Private Shared Sub Saisir(ByVal Grille As C1FlexGridClassic, ByVal Ligne As Integer, ByVal Colonne As Integer, ByVal Texte As String)
+        Grille.StartEditing(Ligne, Colonne)
+        Assert.NotNull(Grille.Editor)
+        Grille.Editor.Text = Texte
+        Grille.StartEditing(0, 0)
+    End Sub
+
+    ''' <summary>
+    ''' Lance Action ; la fenêtre modale du dessus reçoit une fois la réponse prévue pour son type,
+    ''' postée dans la file des messages pour que les fenêtres qu'elle ouvre à son tour soient
+    ''' encore surveillées. Au bout de 30 s, toute fenêtre encore ouverte est fermée et le test
+    ''' échoue : rien ne reste bloqué.
+    ''' </summary>
+    Private Shared Sub Piloter(ByVal Action As Action, ByVal Reponses As Dictionary(Of Type, Action(Of Form)))
+        Dim Faites As New HashSet(Of Form)
+        Dim Fin As Date = Now.AddSeconds(30)
+        Dim Erreur As String = ""
+        Dim Minuterie As New Timer With {.Interval = 150}
+        AddHandler Minuterie.Tick, Sub()
+                                       Dim F As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(O) O.Visible)
+                                       If F Is Nothing Then Exit Sub
+                                       If Now > Fin Then
+                                           Erreur &= "Fenêtre restée ouverte : " & F.Name & " " & F.Text & vbCrLf
+                                           F.Close()
+                                       ElseIf Not Faites.Contains(F) AndAlso Reponses.ContainsKey(F.GetType()) Then
+                                           Faites.Add(F)
+                                           F.BeginInvoke(Sub()
+                                                             Try
+                                                                 Reponses(F.GetType())(F)
+                                                             Catch ex As Exception
+                                                                 Erreur &= F.Name & " : " & ex.ToString() & vbCrLf
+                                                                 F.Close()
+                                                             End Try
+                                                         End Sub)
+                                       End If
+                                   End Sub
+        Minuterie.Start()
+        Try
+            Action()
+        Finally
+            Minuterie.Dispose()
+        End Try
+        Assert.Equal("", Erreur)
+    End Sub
+
+    Private Shared Function SortieAnnulee() As Action(Of Form)
+        Return Sub(F) CType(F, frmFACT_Sortie).cmdAnnuler.PerformClick()
+    End Function
+
+    ''' <summary>
+    ''' Crée par clsDevis.Ajouter, pour le client Dupont SA, un devis de deux articles (une chaise,
+    ''' trois livres) et d'une ligne de texte ; rend son identifiant.
+    ''' </summary>
+    Private Shared Function DevisDeDeuxArticles() As String
+        Dim Devis As New clsDevis
+        Dim Retour As Boolean
+        Piloter(Sub() Retour = Devis.Ajouter(), New Dictionary(Of Type, Action(Of Form)) From {
+            {GetType(frmDEVIS_Modifier), Sub(F)
+                                             Dim D As frmDEVIS_Modifier = F
+                                             D.txtDEVIS_Client_Nom.Text = "Dupont SA"
+                                             D.cmdTab_corp.PerformClick()
+                                             Application.DoEvents()
+                                             Saisir(D.TabCorp, 1, Col_Ref, "CH")
+                                             Saisir(D.TabCorp, 2, Col_Ref, "LV")
+                                             Saisir(D.TabCorp, 2, Col_Qte, "3")
+                                             Saisir(D.TabCorp, 3, Col_Nom, "Livraison offerte")
+                                             D.cmdAjouter.PerformClick()
+                                         End Sub},
+            {GetType(frmFACT_Sortie), SortieAnnulee()}})
+        Assert.True(Retour)
+        Return Devis.DevisEnCours.Devis_ID
+    End Function
+
+    Private Shared Function Pied(ByVal Devis As clsDevis, ByVal Type As String) As Decimal
+        For Each P As clsDevis.sDevis_Pied In Devis.DevisEnCours.Devis_Pied
+            If P.Devis_Pied_Type = Type Then Return P.Devis_Pied_Montant
+        Next
+        Return -1
+    End Function
+
+#End Region
+
+#Region "Travaux"
+
+    <Fact>
+    Public Sub DevisDeDeuxArticlesEnregistreEtRouvert()
+        BaseDeTest.Nouvelle()
+        Articles()
+        Dim Devis As New clsDevis
+        Devis.ChargeDevis(DevisDeDeuxArticles())
+
+        ' Numéro : préfixe DEVIS et souche à six chiffres ; 100 à 20 % et 3 x 20 à 5,5 %
+        Assert.Equal("DEVIS000001", Devis.DevisEnCours.Devis_Num)
+        Assert.Equal(3, Devis.DevisEnCours.Devis_Detail.Count)
+        Assert.Equal(160D, Pied(Devis, "TOTALHTNET"))
+        Assert.Equal(23.3D, Pied(Devis, "TOTALTVA"))
+        Assert.Equal(183.3D, Pied(Devis, "TOTALTTCNET"))
+        Dim Taux As New List(Of String)
+        For Each T As clsDevis.sDevis_TVA In Devis.DevisEnCours.Devis_TVA
+            If T.Devis_TVA_Base <> 0 Then Taux.Add(T.Devis_TVA_TxTva & ":" & T.Devis_TVA_Base & ":" & T.DEVIS_TVA_Montant)
+        Next
+        Assert.Equal({"5,5:60:3,3", "20:100:20"}, Taux.ToArray())
+
+        ' Rouvert, l'éditeur montre les mêmes lignes et les mêmes totaux
+        Dim Lignes As String = "", Net As String = "", TVA As String = ""
+        Piloter(Sub() Devis.Modifier(Devis.DevisEnCours.Devis_ID), New Dictionary(Of Type, Action(Of Form)) From {
+            {GetType(frmDEVIS_Modifier), Sub(F)
+                                             Dim D As frmDEVIS_Modifier = F
+                                             For i = 1 To D.TabCorp.Rows - 2
+                                                 Lignes &= D.Lignes(i).ART_Nom & "/" & D.TabCorp(i, 5) & ";"
+                                             Next
+                                             Net = D.lblTot_TTCNet.Text
+                                             TVA = D.lblTot_TVA.Text
+                                             D.cmdAnnuler.PerformClick()
+                                         End Sub}})
+        Assert.Equal("Chaise/100,00;Livre/60,00;Livraison offerte/;", Lignes)
+        Assert.Equal("183,30", Net)
+        Assert.Equal("23,30", TVA)
+    End Sub
+
+    <Fact>
+    Public Sub DevisTransfereEnFactureNumeroteeSelonLesReglages()
+        BaseDeTest.Nouvelle()
+        Articles()
+        Dim DEVIS_ID As String = DevisDeDeuxArticles()
+        SetConfigValeur("CONFIG_COMPO_PREFIXE_FACT", "F#ANNEE#-")
+        SetConfigValeur("SOUCHE_FACT", "41")
+
+        Dim Facture As New clsFact
+        Dim FACT_ID As String = ""
+        Piloter(Sub() FACT_ID = Facture.TransfertDevis(DEVIS_ID), New Dictionary(Of Type, Action(Of Form)) From {
+            {GetType(frmFACT_Transfert), Sub(F) CType(F, frmFACT_Transfert).cmdValider.PerformClick()}})
+
+        Facture.ChargeFact(FACT_ID)
+        Assert.Equal("F" & Now.Year & "-000042", Facture.FactureEnCours.Fact_Num)
+        Assert.Equal(42, Souche_GetLast(eSouche.Fact))
+        Assert.Equal(3, Facture.FactureEnCours.Fact_Detail.Count)
+        Dim Net As Decimal = -1
+        For Each P As clsFact.sFact_Pied In Facture.FactureEnCours.Fact_Pied
+            If P.Fact_Pied_Type = "TOTALTTCNET" Then Net = P.Fact_Pied_Montant
+        Next
+        Assert.Equal(183.3D, Net)
+        ' L'échéancier de la facture reprend le net à payer
+        Assert.Equal(183.3D, New clsRegl().SommeReglement(FACT_ID, clsRegl.eReglDet_Document_Type.CLT_Facture, True))
+    End Sub
+
+    <Fact>
+    Public Sub AvoirEnregistreParLEditeurDeFacture()
+        BaseDeTest.Nouvelle()
+        Articles()
+        Dim Facture As New clsFact
+        Dim Retour As Boolean
+        Piloter(Sub() Retour = Facture.Ajouter(), New Dictionary(Of Type, Action(Of Form)) From {
+            {GetType(frmFACT_Modifier), Sub(F)
+                                            Dim D As frmFACT_Modifier = F
+                                            D.OptTypeAvoir.Checked = True
+                                            D.txtFact_Client_Nom.Text = "Dupont SA"
+                                            D.cmdTab_corp.PerformClick()
+                                            Application.DoEvents()
+                                            Saisir(D.TabCorp, 1, Col_Ref, "CH")
+                                            D.cmdAjouter.PerformClick()
+                                        End Sub},
+            {GetType(frmFACT_Sortie), SortieAnnulee()}})
+
+        Assert.True(Retour)
+        Assert.Equal(1, Facture.FactureEnCours.Fact_Type)
+        Assert.Equal("FACT000001", Facture.FactureEnCours.Fact_Num)
+        Assert.Equal(120D, New clsRegl().SommeReglement(Facture.FactureEnCours.Fact_ID, clsRegl.eReglDet_Document_Type.CLT_Facture, True))
+    End Sub
+
+    <Fact>
+    Public Sub DevisSansClientRefuse()
+        BaseDeTest.Nouvelle()
+        Dim Devis As New clsDevis
+        Dim Retour As Boolean = True
+        Dim Message As String = ""
+        Piloter(Sub() Retour = Devis.Ajouter(), New Dictionary(Of Type, Action(Of Form)) From {
+            {GetType(frmDEVIS_Modifier), Sub(F)
+                                             Dim D As frmDEVIS_Modifier = F
+                                             ' Le message du refus est une MsgBox : elle est lue puis fermée
+                                             Dim Lecture As New Timer With {.Interval = 300}
+                                             AddHandler Lecture.Tick, Sub()
+                                                                          For Each M As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                                                              If M IsNot D AndAlso M.Visible Then
+                                                                                  Lecture.Stop()
+                                                                                  ' Sous Mono le texte de la MsgBox est un champ de sa fenêtre
+                                                                                  For Each Champ In M.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                                                                      If Champ.FieldType Is GetType(String) Then Message &= CStr(Champ.GetValue(M)) & "|"
+                                                                                  Next
+                                                                                  M.Close()
+                                                                                  D.cmdAnnuler.PerformClick()
+                                                                              End If
+                                                                          Next
+                                                                      End Sub
+                                             Lecture.Start()
+                                             D.cmdAjouter.PerformClick()
+                                         End Sub}})
+        Assert.False(Retour)
+        Assert.Contains("Vous devez saisir le nom du client !", Message)
+    End Sub
+
+#End Region
+
+#Region "Règles de calcul"
+
+    ''' <summary>
+    ''' Editeur de devis prêt, avec deux lignes : 1000 HT à 20 % et 100 HT à 5,5 %.
+    ''' </summary>
+    Private Shared Function EditeurDeuxLignes() As frmDEVIS_Modifier
+        BaseDeTest.Nouvelle()
+        Dim D As New frmDEVIS_Modifier
+        D.Init()
+        D.TabCorp.Rows = 4
+        D.TABCorp_ApresAjouterLigne(1)
+        For Each L In {New With {.Row = 1, .HT = 1000D, .Taux = 20D}, New With {.Row = 2, .HT = 100D, .Taux = 5.5D}}
+            With D.Lignes(L.Row)
+                .Qte = 1
+                .PUHT = L.HT
+                .MontantHT = L.HT
+                .TxTVA = L.Taux
+                .MontantTTC = L.HT * (1 + L.Taux / 100)
+                .MontantTVA = .MontantTTC - .MontantHT
+            End With
+        Next
+        Return D
+    End Function
+
+    <Fact>
+    Public Sub RemisesEnCascadeEtTVARepartieSurLesTaux()
+        Dim D As frmDEVIS_Modifier = EditeurDeuxLignes()
+        ' Remise de 10 % puis de 5 % sur le reste, puis un montant TTC déduit
+        D.TabHT(1, 1) = "-10"
+        D.TabHT.Rows += 1
+        D.TabHT(2, 0) = "Fidélité"
+        D.TabHT(2, 1) = "-5"
+        D.TabTTC.Rows += 1
+        D.TabTTC(1, 0) = "Geste"
+        D.TabTTC(1, 2) = "-16,20"
+        D.TabCorp_AfficherLigne(1, True, False)
+
+        Assert.Equal("1 100,00", D.lblTot_HTBrut.Text.Replace(ChrW(160), " "))
+        Assert.Equal("-110,00", D.TabHT(1, 2))
+        Assert.Equal("-49,50", D.TabHT(2, 2))
+        Assert.Equal("940,50", D.lblTot_HTnet.Text)
+        ' Chaque taux porte sa part de la remise : 200 x 940,5 / 1100 et 5,5 x 940,5 / 1100
+        Assert.Equal("855,00|171,00", D.TabPIED_TVA(4, 0) & "|" & D.TabPIED_TVA(4, 2))
+        Assert.Equal("85,50|4,70", D.TabPIED_TVA(2, 0) & "|" & D.TabPIED_TVA(2, 2))
+        Assert.Equal("175,70", D.lblTot_TVA.Text)
+        Assert.Equal("1 116,20", D.lblTot_TTCBrut.Text.Replace(ChrW(160), " "))
+        Assert.Equal("1 100,00", D.lblTot_TTCNet.Text.Replace(ChrW(160), " "))
+        D.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub TVAForceeSurToutesLesLignesSaufLesLignesAZero()
+        Dim D As frmDEVIS_Modifier = EditeurDeuxLignes()
+        D.Lignes(2).TxTVA = 0
+        D.Lignes(2).MontantTTC = 100
+        D.Lignes(2).MontantTVA = 0
+        For i = 0 To D.cmbDEVIS_TVA.Items.Count - 1
+            If CType(D.cmbDEVIS_TVA.Items(i), ClsItem).ID = "2" Then D.cmbDEVIS_TVA.SelectedIndex = i
+        Next
+        D.OptTVAForcer.Checked = True
+
+        Assert.Equal(5.5D, D.Lignes(1).TxTVA)
+        Assert.Equal(1055D, D.Lignes(1).MontantTTC)
+        Assert.Equal(0D, D.Lignes(2).TxTVA)
+        Assert.Equal("55,00", D.lblTot_TVA.Text)
+        D.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub RemiseEtTVAParLigneSaisiesDansLeCorps()
+        BaseDeTest.Nouvelle()
+        Executer("INSERT INTO defENTETE (ORDRE, LIBELLE, TYPE, Imprimer, TAILLE) VALUES (6, 'Remise', 15, 1, 10)")
+        Executer("INSERT INTO defENTETE (ORDRE, LIBELLE, TYPE, Imprimer, TAILLE) VALUES (7, 'TVA', 10, 1, 10)")
+        Dim D As New frmDEVIS_Modifier
+        D.Init()
+        D.Show()
+        D.cmdTab_corp.PerformClick()
+        Application.DoEvents()
+        Saisir(D.TabCorp, 1, Col_Nom, "Pose")
+        Saisir(D.TabCorp, 1, Col_Qte, "2")
+        Saisir(D.TabCorp, 1, 4, "50")
+        Saisir(D.TabCorp, 1, 6, "10")
+        Saisir(D.TabCorp, 1, 7, "5,50 %")
+
+        ' 2 x 50 moins 10 % : 90 HT, remise de 10 ; à 5,5 % : 94,95 TTC
+        With D.Lignes(1)
+            Assert.Equal(-10D, .TxRemise)
+            Assert.Equal(90D, .MontantHT)
+            Assert.Equal(-10D, .RemiseHT)
+            Assert.Equal(5.5D, .TxTVA)
+            Assert.Equal(94.95D, .MontantTTC)
+        End With
+        Assert.Equal("4,95", D.lblTot_TVA.Text)
+        D.Close()
+        D.Dispose()
+    End Sub
+
+#End Region
+
+End Class

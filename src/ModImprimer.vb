@@ -164,6 +164,35 @@ Module ModImprimer
 		Return g.DpiY / 25.4F
 	End Function
 
+	''' <summary>
+	''' Texte du pied de page des devis et factures : le texte personnalisé des réglages s'il est
+	''' choisi, sinon les coordonnées et mentions légales de la société.
+	''' </summary>
+	Friend Function GetPiedFact() As String
+		Dim Pied As String
+		Dim Ligne As String
+
+		If GetConfigValeur("CONF_PIED_PERSO") = "1" Then Return GetConfigValeur("CONF_PIED_PERSO_TEXTE")
+
+		Pied = GetConfigValeur("SOC_RAISONSOCIALE")
+		If GetConfigValeur("SOC_FORME") <> "" Then Pied &= " - " & GetConfigValeur("SOC_FORME")
+		If GetConfigValeur("SOC_CAPITAL") <> "" Then Pied &= " au capital de " & GetConfigValeur("SOC_CAPITAL") & " " & GetConfigValeur("CONF_TAXE_MONNAIE_SIGLE")
+		Pied &= vbCrLf & Replace(Replace(GetConfigValeur("SOC_ADRESSE"), vbCr, " "), vbLf, "") & " " & GetConfigValeur("SOC_CP") & " " & GetConfigValeur("SOC_VILLE")
+
+		Ligne = ""
+		If GetConfigValeur("SOC_TEL") <> "" Then Ligne &= " - Tél : " & GetConfigValeur("SOC_TEL")
+		If GetConfigValeur("SOC_FAX") <> "" Then Ligne &= " - Fax : " & GetConfigValeur("SOC_FAX")
+		If GetConfigValeur("SOC_MAIL") <> "" Then Ligne &= " - " & GetConfigValeur("SOC_MAIL")
+		If GetConfigValeur("SOC_WEB") <> "" Then Ligne &= " - " & GetConfigValeur("SOC_WEB")
+		If GetConfigValeur("SOC_SIRET") <> "" Then Ligne &= " - SIRET : " & GetConfigValeur("SOC_SIRET")
+		If GetConfigValeur("SOC_APE") <> "" Then Ligne &= " - APE : " & GetConfigValeur("SOC_APE")
+		If GetConfigValeur("SOC_RCS") <> "" Then Ligne &= " - RCS " & GetConfigValeur("SOC_RCSVille") & " " & GetConfigValeur("SOC_RCS")
+		If GetConfigValeur("SOC_TVAIntra") <> "" Then Ligne &= " - N° " & GetConfigValeur("CONF_TAXE_TVA") & " intracommunautaire : " & GetConfigValeur("SOC_TVAIntra")
+		If Ligne <> "" Then Pied &= vbCrLf & Mid(Ligne, 4)
+
+		Return Pied
+	End Function
+
 	Public Enum Printer_Alignement
 		Gauche = 1
 		Droite = 2

@@ -27,6 +27,7 @@ Partial Class frmFACT_Sortie
     Friend WithEvents chkFACT_VALIDER_Fusion As System.Windows.Forms.CheckBox
     Friend WithEvents TabFusion As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
     Friend WithEvents cmdValider As PrileTor.AllarexBoutonXP
+    Friend WithEvents cmdFusion_Ajouter As PrileTor.AllarexBoutonXP
     Friend WithEvents cmdAnnuler As PrileTor.AllarexBoutonXP
 
     <System.Diagnostics.DebuggerStepThrough()>
@@ -42,6 +43,7 @@ Partial Class frmFACT_Sortie
         Me.chkFACT_VALIDER_Fusion = New System.Windows.Forms.CheckBox()
         Me.TabFusion = New C1.Win.C1FlexGrid.Classic.C1FlexGridClassic()
         Me.cmdValider = New PrileTor.AllarexBoutonXP()
+        Me.cmdFusion_Ajouter = New PrileTor.AllarexBoutonXP()
         Me.cmdAnnuler = New PrileTor.AllarexBoutonXP()
         CType(Me.TabFusion, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -123,7 +125,6 @@ Partial Class frmFACT_Sortie
         '
         'TabFusion
         '
-        Me.TabFusion.AllowAddNew = True
         Me.TabFusion.BackColor = System.Drawing.Color.White
         Me.TabFusion.Cols = 2
         Me.TabFusion.Editable = C1.Win.C1FlexGrid.Classic.EditableSettings.flexEDKbdMouse
@@ -135,6 +136,16 @@ Partial Class frmFACT_Sortie
         Me.TabFusion.SelectionMode = C1.Win.C1FlexGrid.Classic.SelModeSettings.flexSelectionByRow
         Me.TabFusion.Size = New System.Drawing.Size(456, 100)
         Me.TabFusion.TabIndex = 9
+        '
+        'cmdFusion_Ajouter
+        '
+        Me.cmdFusion_Ajouter.Bouton_BackGround = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(97, Byte), Integer), CType(CType(140, Byte), Integer))
+        Me.cmdFusion_Ajouter.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.cmdFusion_Ajouter.Location = New System.Drawing.Point(16, 252)
+        Me.cmdFusion_Ajouter.Name = "cmdFusion_Ajouter"
+        Me.cmdFusion_Ajouter.Size = New System.Drawing.Size(130, 32)
+        Me.cmdFusion_Ajouter.TabIndex = 12
+        Me.cmdFusion_Ajouter.Texte = "Ajouter un modèle"
         '
         'cmdValider
         '
@@ -167,6 +178,7 @@ Partial Class frmFACT_Sortie
         Me.ClientSize = New System.Drawing.Size(480, 292)
         Me.Controls.Add(Me.cmdAnnuler)
         Me.Controls.Add(Me.cmdValider)
+        Me.Controls.Add(Me.cmdFusion_Ajouter)
         Me.Controls.Add(Me.TabFusion)
         Me.Controls.Add(Me.chkFACT_VALIDER_Fusion)
         Me.Controls.Add(Me.chkFACT_VALIDER_PDF)

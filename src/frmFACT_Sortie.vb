@@ -1,8 +1,8 @@
 ''' <summary>
 ''' Choix des sorties d'un devis ou d'une facture qui vient d'être enregistré : aperçu, impression,
 ''' e-mail, fax, Pdf et fusion avec les modèles. clsDevis.AfficheAction et clsFact.AfficheAction
-''' lisent les cases cochées et TabFusion (colonne 0 : modèle, colonne 1 : action) après OK ; une
-''' ligne de modèle peut aussi y être saisie au moment de la sortie.
+''' lisent les cases cochées et TabFusion (colonne 0 : modèle, colonne 1 : action) après OK ; un
+''' modèle peut aussi y être ajouté au moment de la sortie.
 ''' </summary>
 Public Class frmFACT_Sortie
 
@@ -50,6 +50,18 @@ Public Class frmFACT_Sortie
                 TabFusion(TabFusion.Rows - 1, 1) = GetConfigValeur(Prefixe & "_VALIDER_FUSION_ACTION" & i)
             End If
         Next
+    End Sub
+
+    Private Sub cmdFusion_Ajouter_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdFusion_Ajouter.Click
+        Dim Choix As New OpenFileDialog
+        Choix.Filter = "Modèles (*.doc;*.docx;*.txt;*.rtf)|*.doc;*.docx;*.txt;*.rtf|Tous les fichiers (*.*)|*.*"
+        If Choix.ShowDialog() = DialogResult.OK Then
+            TabFusion.Rows += 1
+            TabFusion(TabFusion.Rows - 1, 0) = Choix.FileName
+            TabFusion(TabFusion.Rows - 1, 1) = "Enregistrer"
+            chkFACT_VALIDER_Fusion.Checked = True
+        End If
+        Choix.Dispose()
     End Sub
 
     Private Sub cmdValider_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdValider.Click

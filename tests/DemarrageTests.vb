@@ -6,11 +6,8 @@ Public Class DemarrageTests
     ' société et fin menées comme par l'utilisateur jusqu'à Terminer.
     <Fact>
     Public Sub Assistant_CreeLaBaseEtEnregistreLaSociete()
-        Dim Ancien As String = Environment.GetEnvironmentVariable("XDG_CONFIG_HOME")
-        Dim Dossier As String = Path.Combine(Path.GetTempPath(), "PrileTor-assistant-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(Dossier)
-        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Dossier)
-        Try
+        Using Temporaire As New ConfigTemporaire("assistant")
+            Dim Dossier As String = Temporaire.Dossier
             ' Rien ne doit toucher la configuration de l'utilisateur qui lance les tests.
             Assert.StartsWith(Dossier, GetApplication_Configuration_File())
             Assert.Equal("", New ClsConfigXML().CreerConfigXML())
@@ -60,15 +57,7 @@ Public Class DemarrageTests
             Assert.Equal("L'Atelier du Pain", GetConfigValeur("SOC_RAISONSOCIALE"))
             Assert.Equal("FR00123456789", GetConfigValeur("SOC_TVAIntra"))
             Assert.Equal("0", GetConfigValeur("UTILISATEUR_USE"))
-        Finally
-            Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Ancien)
-            GC.Collect()
-            GC.WaitForPendingFinalizers()
-            Try
-                Directory.Delete(Dossier, True)
-            Catch
-            End Try
-        End Try
+        End Using
     End Sub
 
     Private Sub AjouteUtilisateur(ByVal Login As String, ByVal Pwd As String, ByVal Droit As String)

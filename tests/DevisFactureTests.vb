@@ -43,47 +43,12 @@ Public Class DevisFactureTests
         Grille.StartEditing(0, 0)
     End Sub
 
-    ''' <summary>
-    ''' Lance Action ; la fenêtre modale du dessus reçoit une fois la réponse prévue pour son type,
-    ''' postée dans la file des messages pour que les fenêtres qu'elle ouvre à son tour soient
-    ''' encore surveillées. Au bout de 30 s, toute fenêtre encore ouverte est fermée et le test
-    ''' échoue : rien ne reste bloqué.
-    ''' </summary>
-    Private Shared Sub Piloter(ByVal Action As Action, ByVal Reponses As Dictionary(Of Type, Action(Of Form)))
-        Dim Faites As New HashSet(Of Form)
-        Dim Fin As Date = Now.AddSeconds(30)
-        Dim Erreur As String = ""
-        Dim Minuterie As New Timer With {.Interval = 150}
-        AddHandler Minuterie.Tick, Sub()
-                                       Dim F As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(O) O.Visible)
-                                       If F Is Nothing Then Exit Sub
-                                       If Now > Fin Then
-                                           Erreur &= "Fenêtre restée ouverte : " & F.Name & " " & F.Text & vbCrLf
-                                           F.Close()
-                                       ElseIf Not Faites.Contains(F) AndAlso Reponses.ContainsKey(F.GetType()) Then
-                                           Faites.Add(F)
-                                           F.BeginInvoke(Sub()
-                                                             Try
-                                                                 Reponses(F.GetType())(F)
-                                                             Catch ex As Exception
-                                                                 Erreur &= F.Name & " : " & ex.ToString() & vbCrLf
-                                                                 F.Close()
-                                                             End Try
-                                                         End Sub)
-                                       End If
-                                   End Sub
-        Minuterie.Start()
-        Try
-            Action()
-        Finally
-            Minuterie.Dispose()
-        End Try
-        Assert.Equal("", Erreur)
-    End Sub
+    ''' <summary>Délai donné à Piloter : au bout de 30 s, toute fenêtre encore ouverte est fermée et le test échoue.</summary>
+    Private Const Delai As Integer = 30
 
-    Private Shared Function SortieAnnulee() As Action(Of Form)
-        Return Sub(F) CType(F, frmFACT_Sortie).cmdAnnuler.PerformClick()
-    End Function
+    Private Shared Sub SortieAnnulee(ByVal F As Form)
+        CType(F, frmFACT_Sortie).cmdAnnuler.PerformClick()
+    End Sub
 
     ''' <summary>
     ''' Crée par clsDevis.Ajouter, pour le client Dupont SA, un devis de deux articles (une chaise,
@@ -92,19 +57,24 @@ Public Class DevisFactureTests
     Private Shared Function DevisDeDeuxArticles() As String
         Dim Devis As New clsDevis
         Dim Retour As Boolean
-        Piloter(Sub() Retour = Devis.Ajouter(), New Dictionary(Of Type, Action(Of Form)) From {
-            {GetType(frmDEVIS_Modifier), Sub(F)
-                                             Dim D As frmDEVIS_Modifier = F
-                                             D.txtDEVIS_Client_Nom.Text = "Dupont SA"
-                                             D.cmdTab_corp.PerformClick()
-                                             Application.DoEvents()
-                                             Saisir(D.TabCorp, 1, Col_Ref, "CH")
-                                             Saisir(D.TabCorp, 2, Col_Ref, "LV")
-                                             Saisir(D.TabCorp, 2, Col_Qte, "3")
-                                             Saisir(D.TabCorp, 3, Col_Nom, "Livraison offerte")
-                                             D.cmdAjouter.PerformClick()
-                                         End Sub},
-            {GetType(frmFACT_Sortie), SortieAnnulee()}})
+        Assert.Empty(Piloter(Function(F)
+                                 If TypeOf F Is frmDEVIS_Modifier Then
+                                     Dim D As frmDEVIS_Modifier = F
+                                     D.txtDEVIS_Client_Nom.Text = "Dupont SA"
+                                     D.cmdTab_corp.PerformClick()
+                                     Application.DoEvents()
+                                     Saisir(D.TabCorp, 1, Col_Ref, "CH")
+                                     Saisir(D.TabCorp, 2, Col_Ref, "LV")
+                                     Saisir(D.TabCorp, 2, Col_Qte, "3")
+                                     Saisir(D.TabCorp, 3, Col_Nom, "Livraison offerte")
+                                     D.cmdAjouter.PerformClick()
+                                 ElseIf TypeOf F Is frmFACT_Sortie Then
+                                     SortieAnnulee(F)
+                                 Else
+                                     Return False
+                                 End If
+                                 Return True
+                             End Function, Sub() Retour = Devis.Ajouter(), Delai:=Delai))
         Assert.True(Retour)
         Return Devis.DevisEnCours.Devis_ID
     End Function
@@ -141,16 +111,17 @@ Public Class DevisFactureTests
 
         ' Rouvert, l'éditeur montre les mêmes lignes et les mêmes totaux
         Dim Lignes As String = "", Net As String = "", TVA As String = ""
-        Piloter(Sub() Devis.Modifier(Devis.DevisEnCours.Devis_ID), New Dictionary(Of Type, Action(Of Form)) From {
-            {GetType(frmDEVIS_Modifier), Sub(F)
-                                             Dim D As frmDEVIS_Modifier = F
-                                             For i = 1 To D.TabCorp.Rows - 2
-                                                 Lignes &= D.Lignes(i).ART_Nom & "/" & D.TabCorp(i, 5) & ";"
-                                             Next
-                                             Net = D.lblTot_TTCNet.Text
-                                             TVA = D.lblTot_TVA.Text
-                                             D.cmdAnnuler.PerformClick()
-                                         End Sub}})
+        Assert.Empty(Piloter(Function(F)
+                                 If TypeOf F IsNot frmDEVIS_Modifier Then Return False
+                                 Dim D As frmDEVIS_Modifier = F
+                                 For i = 1 To D.TabCorp.Rows - 2
+                                     Lignes &= D.Lignes(i).ART_Nom & "/" & D.TabCorp(i, 5) & ";"
+                                 Next
+                                 Net = D.lblTot_TTCNet.Text
+                                 TVA = D.lblTot_TVA.Text
+                                 D.cmdAnnuler.PerformClick()
+                                 Return True
+                             End Function, Sub() Devis.Modifier(Devis.DevisEnCours.Devis_ID), Delai:=Delai))
         Assert.Equal("Chaise/100,00;Livre/60,00;Livraison offerte/;", Lignes)
         Assert.Equal("183,30", Net)
         Assert.Equal("23,30", TVA)
@@ -166,8 +137,11 @@ Public Class DevisFactureTests
 
         Dim Facture As New clsFact
         Dim FACT_ID As String = ""
-        Piloter(Sub() FACT_ID = Facture.TransfertDevis(DEVIS_ID), New Dictionary(Of Type, Action(Of Form)) From {
-            {GetType(frmFACT_Transfert), Sub(F) CType(F, frmFACT_Transfert).cmdValider.PerformClick()}})
+        Assert.Empty(Piloter(Function(F)
+                                 If TypeOf F IsNot frmFACT_Transfert Then Return False
+                                 CType(F, frmFACT_Transfert).cmdValider.PerformClick()
+                                 Return True
+                             End Function, Sub() FACT_ID = Facture.TransfertDevis(DEVIS_ID), Delai:=Delai))
 
         Facture.ChargeFact(FACT_ID)
         Assert.Equal("F" & Now.Year & "-000042", Facture.FactureEnCours.Fact_Num)
@@ -188,17 +162,22 @@ Public Class DevisFactureTests
         Articles()
         Dim Facture As New clsFact
         Dim Retour As Boolean
-        Piloter(Sub() Retour = Facture.Ajouter(), New Dictionary(Of Type, Action(Of Form)) From {
-            {GetType(frmFACT_Modifier), Sub(F)
-                                            Dim D As frmFACT_Modifier = F
-                                            D.OptTypeAvoir.Checked = True
-                                            D.txtFact_Client_Nom.Text = "Dupont SA"
-                                            D.cmdTab_corp.PerformClick()
-                                            Application.DoEvents()
-                                            Saisir(D.TabCorp, 1, Col_Ref, "CH")
-                                            D.cmdAjouter.PerformClick()
-                                        End Sub},
-            {GetType(frmFACT_Sortie), SortieAnnulee()}})
+        Assert.Empty(Piloter(Function(F)
+                                 If TypeOf F Is frmFACT_Modifier Then
+                                     Dim D As frmFACT_Modifier = F
+                                     D.OptTypeAvoir.Checked = True
+                                     D.txtFact_Client_Nom.Text = "Dupont SA"
+                                     D.cmdTab_corp.PerformClick()
+                                     Application.DoEvents()
+                                     Saisir(D.TabCorp, 1, Col_Ref, "CH")
+                                     D.cmdAjouter.PerformClick()
+                                 ElseIf TypeOf F Is frmFACT_Sortie Then
+                                     SortieAnnulee(F)
+                                 Else
+                                     Return False
+                                 End If
+                                 Return True
+                             End Function, Sub() Retour = Facture.Ajouter(), Delai:=Delai))
 
         Assert.True(Retour)
         Assert.Equal(1, Facture.FactureEnCours.Fact_Type)
@@ -211,28 +190,14 @@ Public Class DevisFactureTests
         BaseDeTest.Nouvelle()
         Dim Devis As New clsDevis
         Dim Retour As Boolean = True
-        Dim Message As String = ""
-        Piloter(Sub() Retour = Devis.Ajouter(), New Dictionary(Of Type, Action(Of Form)) From {
-            {GetType(frmDEVIS_Modifier), Sub(F)
-                                             Dim D As frmDEVIS_Modifier = F
-                                             ' Le message du refus est une MsgBox : elle est lue puis fermée
-                                             Dim Lecture As New Timer With {.Interval = 300}
-                                             AddHandler Lecture.Tick, Sub()
-                                                                          For Each M As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                                                              If M IsNot D AndAlso M.Visible Then
-                                                                                  Lecture.Stop()
-                                                                                  ' Sous Mono le texte de la MsgBox est un champ de sa fenêtre
-                                                                                  For Each Champ In M.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                                                                                      If Champ.FieldType Is GetType(String) Then Message &= CStr(Champ.GetValue(M)) & "|"
-                                                                                  Next
-                                                                                  M.Close()
-                                                                                  D.cmdAnnuler.PerformClick()
-                                                                              End If
-                                                                          Next
-                                                                      End Sub
-                                             Lecture.Start()
-                                             D.cmdAjouter.PerformClick()
-                                         End Sub}})
+        ' Le message du refus est une MsgBox : Piloter la lit et la ferme, puis l'éditeur est annulé
+        Dim Message As String = String.Join("|", Piloter(Function(F)
+                                                             If TypeOf F IsNot frmDEVIS_Modifier Then Return False
+                                                             Dim D As frmDEVIS_Modifier = F
+                                                             D.cmdAjouter.PerformClick()
+                                                             D.cmdAnnuler.PerformClick()
+                                                             Return True
+                                                         End Function, Sub() Retour = Devis.Ajouter(), DialogResult.OK, Delai))
         Assert.False(Retour)
         Assert.Contains("Vous devez saisir le nom du client !", Message)
     End Sub

@@ -13,37 +13,6 @@ Public Class ExportStatsTests
 
     Private Const Prive As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 
-    ''' <summary>
-    ''' Chaque fenêtre modale qui paraît passe à Etape, qui la remplit et la valide (Vrai) ; une
-    ''' fenêtre que Etape laisse (Faux) est fermée et notée. Passé 40 s, la fenêtre active, même un
-    ''' MsgBox, est fermée : le test échoue sans rester bloqué.
-    ''' </summary>
-    Private Shared Function Piloter(ByVal Etape As Func(Of Form, Boolean), ByVal Travail As Action) As List(Of String)
-        Dim Imprevues As New List(Of String)
-        Dim Vues As New HashSet(Of Form)
-        Dim Ancre As New Control
-        Ancre.CreateControl()
-        Dim Minuteur As New Timer With {.Interval = 100}
-        AddHandler Minuteur.Tick, Sub()
-                                      For Each F As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                          If F.Visible AndAlso F.Modal AndAlso Vues.Add(F) AndAlso Not Etape(F) Then Imprevues.Add(F.GetType().Name & " : " & F.Text) : F.Close()
-                                      Next
-                                  End Sub
-        Dim Garde As New Threading.Timer(Sub() Ancre.BeginInvoke(Sub()
-                                                                      Dim Active As Form = Form.ActiveForm
-                                                                      If Active IsNot Nothing Then Imprevues.Add("bloquée : " & Active.Text) : Active.Close()
-                                                                  End Sub), Nothing, 40000, 2000)
-        Minuteur.Start()
-        Try
-            Travail()
-        Finally
-            Garde.Dispose()
-            Minuteur.Dispose()
-            Ancre.Dispose()
-        End Try
-        Return Imprevues
-    End Function
-
     Private Shared Sub Cliquer(ByVal Bouton As Control)
         GetType(Control).GetMethod("OnClick", Prive).Invoke(Bouton, {EventArgs.Empty})
     End Sub
@@ -89,8 +58,7 @@ Public Class ExportStatsTests
                                 New Object() {"A100", "Clavier sans fil", 25.5, 20},
                                 New Object() {"A300", "Livre de comptabilité", 32, 5.5}})
         Dim Imprevues = Piloter(Function(F As Form)
-                                    Dim I = TryCast(F, frmART_Importer)
-                                    If I Is Nothing Then Return False
+                                    Dim I = DirectCast(F, frmART_Importer)
                                     I.txtFichier.Text = Fichier
                                     Colonne(I.cmbART_Import_ART_Reference, "A")
                                     Colonne(I.cmbART_Import_ART_Libelle, "B")
@@ -111,8 +79,7 @@ Public Class ExportStatsTests
         Dim Fact As New clsFact
         Dim Imprevues = Piloter(Function(F As Form)
                                     If TypeOf F Is frmFACT_Sortie Then F.DialogResult = DialogResult.Cancel : Return True
-                                    Dim M = TryCast(F, frmFACT_Modifier)
-                                    If M Is Nothing Then Return False
+                                    Dim M = DirectCast(F, frmFACT_Modifier)
                                     M.cldFACT_Date.Value = Jour
                                     Appeler(M, "Client_Afficher", Client_ID)
                                     M.cmdPROJET_TYPE_ID.Tag = Projet
@@ -188,8 +155,7 @@ Public Class ExportStatsTests
                                 New Object() {"C002", "Martin & Fils", "12 avenue Basse", "13002", "Marseille", 0},
                                 New Object() {"C003", "Boulangerie L'Épi", "7 place du Marché", "33000", "Bordeaux", 2.5}})
         Dim Imprevues = Piloter(Function(F As Form)
-                                    Dim I = TryCast(F, frmClient_Importer)
-                                    If I Is Nothing Then Return False
+                                    Dim I = DirectCast(F, frmClient_Importer)
                                     I.txtFichier.Text = Fichier
                                     Colonne(I.cmbCLIENT_IMPORT_Adresse, "C")
                                     Colonne(I.cmbCLIENT_IMPORT_CP, "D")

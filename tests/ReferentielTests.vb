@@ -10,49 +10,6 @@ Public Class ReferentielTests
 
     Private Const Prive As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
 
-    ''' <summary>
-    ''' Lance Travail. La fenêtre modale qui a la main est passée une fois à Etape, hors du minuteur,
-    ''' pour que les fenêtres qu'elle ouvre soient vues à leur tour. Les messages (MsgBox) sont
-    ''' acceptés (Oui) et leur texte rendu, comme les erreurs d'Etape. Passé 40 s, ce qui reste ouvert
-    ''' est fermé : le test échoue sans bloquer.
-    ''' </summary>
-    Private Shared Function Piloter(ByVal Etape As Action(Of Form), ByVal Travail As Action) As List(Of String)
-        Dim Messages As New List(Of String)
-        Dim Vues As New HashSet(Of Form)
-        Dim Debut As Date = Now
-        Dim Minuteur As New Timer With {.Interval = 100}
-        AddHandler Minuteur.Tick, Sub()
-                                      ' Seule la dernière fenêtre modale ouverte est prise : celle qui a la main.
-                                      Dim F As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Visible AndAlso x.Modal)
-                                      If F IsNot Nothing Then
-                                          Dim Texte As Reflection.FieldInfo = F.GetType().GetField("msgbox_text", Prive)
-                                          If Texte IsNot Nothing Then
-                                              Messages.Add(CStr(Texte.GetValue(F)))
-                                              F.DialogResult = DialogResult.Yes
-                                          ElseIf (Now - Debut).TotalSeconds > 40 Then
-                                              Messages.Add("bloquée : " & F.Text)
-                                              F.Close()
-                                          ElseIf Vues.Add(F) Then
-                                              F.BeginInvoke(Sub()
-                                                                Try
-                                                                    Etape(F)
-                                                                Catch ex As Exception
-                                                                    Messages.Add(F.GetType().Name & " : " & ex.Message)
-                                                                    F.Close()
-                                                                End Try
-                                                            End Sub)
-                                          End If
-                                      End If
-                                  End Sub
-        Minuteur.Start()
-        Try
-            Travail()
-        Finally
-            Minuteur.Dispose()
-        End Try
-        Return Messages
-    End Function
-
     Private Shared Sub Cliquer(ByVal Bouton As Control)
         GetType(Control).GetMethod("OnClick", Prive).Invoke(Bouton, {EventArgs.Empty})
     End Sub
@@ -87,7 +44,7 @@ Public Class ReferentielTests
     Public Sub TauxDeTVA_AjouteEtRefuseUnTauxEnDouble()
         BaseDeTest.Nouvelle()
         Dim TVA As New clsTVA
-        Dim Messages = Piloter(Sub(F As Form)
+        Dim Messages = Piloter(Function(F As Form)
                                    Dim M = DirectCast(F, frmConf_Taxe)
                                    Cliquer(M.CmdReferenceAjouter)
                                    Saisir(M.TabTVA, "Taux particulier")
@@ -96,7 +53,8 @@ Public Class ReferentielTests
                                    Cliquer(M.CmdModifier)               ' 20 % existe : la case du taux est rouverte
                                    Saisir(M.TabTVA, "2,1")
                                    Cliquer(M.CmdModifier)
-                               End Sub, Sub() Assert.True(TVA.Afficher()))
+                                   Return True
+                               End Function, Sub() Assert.True(TVA.Afficher()))
         Assert.Equal({"Vous ne pouvez pas créer plusieurs types de taxe avec le même taux !"}, Messages)
         Assert.Equal("Taux particulier", TVA.GetLibelle(TVA.GetID(2.1D)))
         Assert.Equal(20D, TVA.GetTaux(TVA.GetID_Defaut()))
@@ -107,7 +65,7 @@ Public Class ReferentielTests
     <Fact>
     Public Sub Unites_AjoutSuppressionEtUniteParDefaut()
         BaseDeTest.Nouvelle()
-        Dim Messages = Piloter(Sub(F As Form)
+        Dim Messages = Piloter(Function(F As Form)
                                    Dim M = DirectCast(F, frmUnite_Gestion)
                                    Cliquer(M.CmdReferenceAjouter)
                                    Cliquer(M.CmdModifier)               ' libellé vide : la case est rouverte
@@ -117,7 +75,8 @@ Public Class ReferentielTests
                                    M.TabUnite.Row = Ligne(M.TabUnite, 2, "Carton")
                                    Cliquer(M.cmdTVA_Defaut)
                                    Cliquer(M.CmdModifier)
-                               End Sub, Sub() Assert.True(New clsUnite().Afficher()))
+                                   Return True
+                               End Function, Sub() Assert.True(New clsUnite().Afficher()))
         Assert.Equal({"Vous devez saisir une unité !", "Etes-vous sûr de vouloir supprimer cette unité ?"}, Messages)
         Assert.Equal("Carton", Valeur("SELECT UNITE_Libelle FROM UNITE WHERE UNITE_Defaut=1"))
         Assert.Equal(0, CInt(Valeur("SELECT COUNT(*) FROM UNITE WHERE UNITE_Libelle='Kg'")))
@@ -129,7 +88,7 @@ Public Class ReferentielTests
     Public Sub TypesDeProjets_AjoutModificationEtChoix()
         BaseDeTest.Nouvelle()
         Dim Choix As sProjet_Type
-        Dim Messages = Piloter(Sub(F As Form)
+        Dim Messages = Piloter(Function(F As Form)
                                    If TypeOf F Is frmPROJET_TYPE_Modifier Then
                                        Dim M = DirectCast(F, frmPROJET_TYPE_Modifier)
                                        If M.txtPROJET_TYPE_Nom.Text = "" Then Cliquer(M.cmdValider)
@@ -141,7 +100,8 @@ Public Class ReferentielTests
                                        Cliquer(S.cmdPROJET_TYPE_Modifier)   ' le type ajouté reste sélectionné
                                        Cliquer(S.cmdSelectionner)
                                    End If
-                               End Sub, Sub() Choix = PROJET_TYPE_Selectionner(-1))
+                                   Return True
+                               End Function, Sub() Choix = PROJET_TYPE_Selectionner(-1))
         Assert.Equal({"Vous devez saisir le nom du type de projet !"}, Messages)
         Assert.Equal(DialogResult.OK, Choix.Result)
         Assert.Equal("Rénovation lourde", Choix.PROJET_TYPE_Nom)
@@ -157,7 +117,7 @@ Public Class ReferentielTests
         Assert.False(Famille.Ajouter("", Famille.GetRacine_ID()))
         Assert.True(Famille.Ajouter("Quincaillerie", Famille.GetRacine_ID()))
         Dim Id As String = Famille.Art_Fam.ART_FAM_ID
-        Dim Messages = Piloter(Sub(F As Form)
+        Dim Messages = Piloter(Function(F As Form)
                                    Dim M = DirectCast(F, frmArt_Fam_Selectionner)
                                    ' Un clic de souris sur la famille.
                                    Dim Clic As Drawing.Point = Drawing.Point.Add(M.TreeCat.Nodes(0).Nodes(0).Bounds.Location, New Drawing.Size(3, 3))
@@ -165,7 +125,8 @@ Public Class ReferentielTests
                                        GetType(Control).GetMethod(Evenement, Prive).Invoke(M.TreeCat, {New MouseEventArgs(MouseButtons.Left, 1, Clic.X, Clic.Y, 0)})
                                    Next
                                    Cliquer(M.cmdSelectionner)
-                               End Sub, Sub() Assert.True(Famille.Selectionner("")))
+                                   Return True
+                               End Function, Sub() Assert.True(Famille.Selectionner("")))
         Assert.Empty(Messages)
         Assert.Equal(Id, Famille.Art_Fam.ART_FAM_ID)
         Assert.Equal("Quincaillerie", Famille.GetNomFamille(Id))
@@ -177,7 +138,7 @@ Public Class ReferentielTests
     Public Sub Client_AjouteModifieRetrouveEtSupprime()
         BaseDeTest.Nouvelle()
         Dim Client As New ClsClient
-        Dim Messages = Piloter(Sub(F As Form)
+        Dim Messages = Piloter(Function(F As Form)
                                    Dim M = DirectCast(F, frmClient_Modifier)
                                    Cliquer(M.CmdAjouter)
                                    M.txtCLIENT_Nom.Text = "Boulangerie Martin"
@@ -188,12 +149,13 @@ Public Class ReferentielTests
                                    Cliquer(M.cmdCaract_Ajouter)
                                    Saisir(M.TabClient_Contact, "Paul Martin")
                                    Cliquer(M.CmdAjouter)
-                               End Sub, Sub() Assert.True(Client.Ajouter()))
+                                   Return True
+                               End Function, Sub() Assert.True(Client.Ajouter()))
         Assert.Equal({"Vous devez saisir le nom du client !"}, Messages)
         Dim Id As String = Client.ClientEnCours.Client_ID
 
         Dim Principal As New frmPrincipal
-        Messages = Piloter(Sub(F As Form)
+        Messages = Piloter(Function(F As Form)
                                If TypeOf F Is frmClient_Selectionner Then
                                    Dim S = DirectCast(F, frmClient_Selectionner)
                                    S.txtCLIENT_Rechercher.Text = "lyon"
@@ -210,18 +172,20 @@ Public Class ReferentielTests
                                    M.txtCLIENT_Nom.Text = "Boulangerie Martin et Fils"
                                    Cliquer(M.cmdModifier)
                                End If
-                           End Sub, Sub() Menu(Principal, "Clients", "Rechercher"))
+                               Return True
+                           End Function, Sub() Menu(Principal, "Clients", "Rechercher"))
         Assert.Empty(Messages)
         Client.ChargeClient(Id)
         Assert.Equal("Boulangerie Martin et Fils", Client.ClientEnCours.Client_Nom)
         Assert.Equal("Livrer avant 7 h, sonner", Client.ClientEnCours.Client_Commentaire)
         Assert.Equal(1, Client.ClientEnCours.Client_Contact.Count)
 
-        Messages = Piloter(Sub(F As Form)
+        Messages = Piloter(Function(F As Form)
                                Dim S = DirectCast(F, frmClient_Selectionner)
                                S.TabClient.Row = 1
                                Cliquer(S.cmdSelectionner)
-                           End Sub, Sub() Menu(Principal, "Clients", "Supprimer"))
+                               Return True
+                           End Function, Sub() Menu(Principal, "Clients", "Supprimer"))
         Principal.Dispose()
         Assert.Equal({"Etes-vous sûr de vouloir supprimer ce client ?"}, Messages)
         Assert.Equal(1, CInt(Valeur("SELECT CLIENT_Actif FROM CLIENT WHERE CLIENT_ID=" & Id)))
@@ -233,19 +197,20 @@ Public Class ReferentielTests
         BaseDeTest.Nouvelle()
         Dim Fournisseur As New clsFrs
         Dim Ajoute As Boolean
-        Dim Messages = Piloter(Sub(F As Form)
+        Dim Messages = Piloter(Function(F As Form)
                                    Dim M = DirectCast(F, frmFRS_Modifier)
                                    Cliquer(M.CmdAjouter)
                                    M.txtFRS_Nom.Text = "Grossiste Nord"
                                    M.txtFRS_CP.Text = "59000"
                                    M.txtFRS_Ville.Text = "LILLE"
                                    Cliquer(M.CmdAjouter)
-                               End Sub, Sub() Ajoute = Fournisseur.Ajouter())
+                                   Return True
+                               End Function, Sub() Ajoute = Fournisseur.Ajouter())
         Assert.Equal({"Vous devez saisir le nom du fournisseur !"}, Messages)
         Assert.True(Ajoute)
 
         Dim Principal As New frmPrincipal
-        Messages = Piloter(Sub(F As Form)
+        Messages = Piloter(Function(F As Form)
                                If TypeOf F Is frmFRS_Selectionner Then
                                    Dim S = DirectCast(F, frmFRS_Selectionner)
                                    S.TabFRS.Row = 1
@@ -255,7 +220,8 @@ Public Class ReferentielTests
                                    M.txtFRS_Commentaire.Text = "Livraison le mardi"
                                    Cliquer(M.cmdModifier)
                                End If
-                           End Sub, Sub() Menu(Principal, "Fournisseurs", "Rechercher"))
+                               Return True
+                           End Function, Sub() Menu(Principal, "Fournisseurs", "Rechercher"))
         Principal.Dispose()
         Assert.Empty(Messages)
         Fournisseur.ChargeFrs(Fournisseur.FrsEnCours.Frs_ID)
@@ -269,7 +235,7 @@ Public Class ReferentielTests
     Public Sub Article_DeuxTranchesDePrix()
         BaseDeTest.Nouvelle()
         Dim Article As New clsArt
-        Dim Messages = Piloter(Sub(F As Form)
+        Dim Messages = Piloter(Function(F As Form)
                                    Dim M = DirectCast(F, frmART_Modifier)
                                    M.txtART_Libelle.Text = "Vis inox 4x40"
                                    M.OptPrixVariable.Checked = True
@@ -288,7 +254,8 @@ Public Class ReferentielTests
                                    M.TabCaract.StartEditing(1, 1)
                                    Saisir(M.TabCaract, "Inox A2")
                                    Cliquer(M.CmdAjouter)
-                               End Sub, Sub() Assert.True(Article.Ajouter()))
+                                   Return True
+                               End Function, Sub() Assert.True(Article.Ajouter()))
         Assert.Equal({"Les tranches de prix ne doivent pas se chevaucher !"}, Messages)
         Dim Id As Long = CLng(Article.Art.Art_ID)
         Assert.Equal(0.5D, Article.GetPuHT(Id, 1))
@@ -306,14 +273,15 @@ Public Class ReferentielTests
     Public Sub Marge_DonneLePrixDeVente()
         BaseDeTest.Nouvelle()
         Dim PuHT As Decimal
-        Dim Messages = Piloter(Sub(F As Form)
+        Dim Messages = Piloter(Function(F As Form)
                                    Dim G = DirectCast(F, frmART_Marge)
                                    G.txtPuHA.Text = "12"
                                    G.txtMarge.Text = "25"
                                    G.CalcFromPuHA()                     ' en quittant la marge
                                    Assert.Equal(18D, ModNombre.FaireNombre(G.txtPUTTC.Text))
                                    Cliquer(G.CmdSelectionne)
-                               End Sub, Sub() PuHT = New clsArt().AfficherMarge(0, New clsTVA().GetID_Defaut(), True))
+                                   Return True
+                               End Function, Sub() PuHT = New clsArt().AfficherMarge(0, New clsTVA().GetID_Defaut(), True))
         Assert.Empty(Messages)
         Assert.Equal(15D, PuHT)
     End Sub
@@ -324,22 +292,21 @@ Public Class ReferentielTests
     Public Sub EntreesDeStock_DeplacentLeStockDeLArticle()
         BaseDeTest.Nouvelle()
         Dim Article As New clsArt
-        Piloter(Sub(F As Form)
+        Piloter(Function(F As Form)
                     Dim M = DirectCast(F, frmART_Modifier)
                     M.txtART_Libelle.Text = "Peinture blanche 1L"
                     M.chkART_IsStock.Checked = True
                     M.txtART_Stock.Text = "10"
                     Cliquer(M.CmdAjouter)
-                End Sub, Sub() Assert.True(Article.Ajouter()))
+                    Return True
+                End Function, Sub() Assert.True(Article.Ajouter()))
         Dim Stock As Func(Of Decimal) = Function() CDec(Valeur("SELECT ART_Stock FROM ART WHERE ART_ID=" & Article.Art.Art_ID))
         Dim Vus As New List(Of Decimal)
-        ' Le choix de l'article lit les colonnes à montrer dans la configuration : une neuve, à part.
-        Dim Ancien As String = Environment.GetEnvironmentVariable("XDG_CONFIG_HOME")
-        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Path.GetTempPath(), "PrileTor-ref-" & Guid.NewGuid().ToString("N")))
         Dim Messages As List(Of String)
-        Try
+        ' Le choix de l'article lit les colonnes à montrer dans la configuration : une neuve, à part.
+        Using Temporaire As New ConfigTemporaire("ref")
             Assert.Equal("", New ClsConfigXML().CreerConfigXML())
-            Messages = Piloter(Sub(F As Form)
+            Messages = Piloter(Function(F As Form)
                                    If TypeOf F Is frmART_Selectionner Then
                                        Dim S = DirectCast(F, frmART_Selectionner)
                                        S.TabArt.Row = 1
@@ -369,10 +336,9 @@ Public Class ReferentielTests
                                        Vus.Add(Stock())
                                        Cliquer(G.cmdAnnuler)
                                    End If
-                               End Sub, Sub() Article.ART_Stock_Entree_Gestion())
-        Finally
-            Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Ancien)
-        End Try
+                                   Return True
+                               End Function, Sub() Article.ART_Stock_Entree_Gestion())
+        End Using
         Assert.Equal({"Vous devez saisir le numéro de livraison !", "Etes-vous sûr de vouloir supprimer cette entrée et restaurer le stock ?"}, Messages)
         Assert.Equal({15D, 18D, 36D, 10D}, Vus)
     End Sub

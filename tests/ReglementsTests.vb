@@ -8,42 +8,6 @@ Imports System.Linq
 ''' </summary>
 Public Class ReglementsTests
 
-    ''' <summary>
-    ''' Chaque fenêtre modale qui paraît passe à Etape, qui la remplit et la valide (Vrai) ; une
-    ''' fenêtre que Etape laisse (Faux) est fermée et notée dans Imprevues. Passé 40 s, ce qui reste
-    ''' ouvert, même un MsgBox, est fermé du dernier ouvert au premier : le test échoue sans bloquer.
-    ''' </summary>
-    Private Shared Function Piloter(ByVal Etape As Func(Of Form, Boolean), ByVal Travail As Action) As List(Of String)
-        Dim Imprevues As New List(Of String)
-        Dim Vues As New HashSet(Of Form)
-        Dim Ancre As New Control
-        Ancre.CreateControl()
-        Dim Minuteur As New Timer With {.Interval = 100}
-        AddHandler Minuteur.Tick, Sub()
-                                      For Each F As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                          If F.Visible AndAlso F.Modal AndAlso Vues.Add(F) AndAlso Not Etape(F) Then Imprevues.Add(F.GetType().Name & " : " & F.Text) : F.Close()
-                                      Next
-                                  End Sub
-        Dim Garde As New Threading.Timer(Sub()
-                                             Try
-                                                 Ancre.BeginInvoke(Sub()
-                                                                       Dim Active As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
-                                                                       If Active IsNot Nothing Then Imprevues.Add("bloquée : " & Active.Text) : Active.Close()
-                                                                   End Sub)
-                                             Catch ex As ObjectDisposedException
-                                             End Try
-                                         End Sub, Nothing, 40000, 2000)
-        Minuteur.Start()
-        Try
-            Travail()
-        Finally
-            Garde.Dispose()
-            Minuteur.Dispose()
-            Ancre.Dispose()
-        End Try
-        Return Imprevues
-    End Function
-
     Private Shared Sub Cliquer(ByVal Bouton As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Bouton, {EventArgs.Empty})
     End Sub
@@ -67,8 +31,7 @@ Public Class ReglementsTests
     Private Shared Function CreerModeDeuxEcheances() As String
         Dim Mode As New clsmReglement
         Dim Imprevues = Piloter(Function(F As Form)
-                                    Dim M = TryCast(F, frmModeReglement_Modifier)
-                                    If M Is Nothing Then Return False
+                                    Dim M = DirectCast(F, frmModeReglement_Modifier)
                                     M.txtLibelle.Text = "Moitié comptant, moitié 30 jours fin de mois"
                                     Cliquer(M.cmdEnteteAjouter)
                                     M.txtmREGLEMENTDet_Libelle.Text = "Acompte"
@@ -90,8 +53,7 @@ Public Class ReglementsTests
         Dim Fact As New clsFact
         Dim Imprevues = Piloter(Function(F As Form)
                                     If TypeOf F Is frmFACT_Sortie Then F.DialogResult = DialogResult.Cancel : Return True
-                                    Dim M = TryCast(F, frmFACT_Modifier)
-                                    If M Is Nothing Then Return False
+                                    Dim M = DirectCast(F, frmFACT_Modifier)
                                     M.lblCLIENT_ID.Text = Client.ClientEnCours.Client_ID
                                     M.lblCLIENT_Num.Text = Client.ClientEnCours.Client_Num
                                     M.txtFact_Client_Nom.Text = Client.ClientEnCours.Client_Nom
@@ -117,8 +79,7 @@ Public Class ReglementsTests
     ''' <summary>Règle par frmREGL_Clt_Modifier (clsRegl.AjouterReglementClient) l'échéance dont le libellé finit par Etape.</summary>
     Private Shared Sub Regler(ByVal Etape As String)
         Dim Imprevues = Piloter(Function(F As Form)
-                                    Dim M = TryCast(F, frmREGL_Clt_Modifier)
-                                    If M Is Nothing Then Return False
+                                    Dim M = DirectCast(F, frmREGL_Clt_Modifier)
                                     M.txtREGL_Libelle.Text = "Chèque " & Etape
                                     For i As Integer = 1 To M.TabRegl.Rows - 1
                                         M.TabRegl(i, M.Col_Checked) = CStr(M.TabRegl(i, M.Col_Libelle)).EndsWith(Etape)
@@ -178,8 +139,7 @@ Public Class ReglementsTests
         Dim Debut As Date = Now.AddMonths(-2)
 
         Dim Imprevues = Piloter(Function(F As Form)
-                                    Dim M = TryCast(F, frmAbo_Modifier)
-                                    If M Is Nothing Then Return False
+                                    Dim M = DirectCast(F, frmAbo_Modifier)
                                     M.txtAbo_Libelle.Text = "Maintenance"
                                     M.cmdDOCUMENT_ID.Tag = Modele
                                     M.txtPeriode_Le.Text = "1"
@@ -193,8 +153,7 @@ Public Class ReglementsTests
         Assert.Equal(12, Lire("SELECT ABODet_ID FROM ABODet").Count)
 
         Dim Generer = Function() Piloter(Function(F As Form)
-                                             Dim M = TryCast(F, frmAbo_Echeance)
-                                             If M Is Nothing Then Return False
+                                             Dim M = DirectCast(F, frmAbo_Echeance)
                                              M.chkFACT_VALIDER_APERCU.Checked = False
                                              M.cmdValider.PerformClick()
                                              Return True

@@ -5,25 +5,6 @@ Public Class SauvegardeTests
 
     Private Const Prive As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 
-    ' Mène les fenêtres que le code ouvre (ShowDialog, MsgBox, fenêtre de suivi) : Action reçoit
-    ' chaque fenêtre ouverte, à chaque tic, jusqu'à ce que le travail rende la main.
-    Private Function Pilote(ByVal Action As Action(Of Windows.Forms.Form)) As Windows.Forms.Timer
-        Dim Minuterie As New Windows.Forms.Timer With {.Interval = 100}
-        AddHandler Minuterie.Tick, Sub()
-                                       For Each Fenetre As Windows.Forms.Form In New List(Of Windows.Forms.Form)(Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)())
-                                           If Fenetre.Visible Then Action(Fenetre)
-                                       Next
-                                   End Sub
-        Minuterie.Start()
-        Return Minuterie
-    End Function
-
-    ' Le texte d'une boîte de message (MsgBox) de Mono, que le test referme.
-    Private Function TexteDuMessage(ByVal Fenetre As Windows.Forms.Form) As String
-        If Fenetre.GetType().Name <> "MessageBoxForm" Then Return Nothing
-        Return CStr(Fenetre.GetType().GetField("msgbox_text", Prive).GetValue(Fenetre))
-    End Function
-
     ' Le remplaçant du serveur de mises à jour sur un port libre, réglé comme proxy des requêtes web
     ' du programme (ce que fait App.config).
     Private Function Serveur(ByVal Dossier As String, ByVal Version As String) As UpdateServer
@@ -43,11 +24,8 @@ Public Class SauvegardeTests
     ' les crée, puis un client et un fichier partagé changés, et la restauration les ramène.
     <Fact>
     Public Sub Sauvegarde_RestaureeSurDesDonneesChangees_LesRamene()
-        Dim Ancien As String = Environment.GetEnvironmentVariable("XDG_CONFIG_HOME")
-        Dim Dossier As String = Path.Combine(Path.GetTempPath(), "PrileTor-sauve-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(Dossier)
-        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Dossier)
-        Try
+        Using Temporaire As New ConfigTemporaire("sauve")
+            Dim Dossier As String = Temporaire.Dossier
             Assert.Equal("", New ClsConfigXML().CreerConfigXML())
             Dim Modele As String = BaseDeTest.Nouvelle()
             Directory.CreateDirectory(GetApplication_Data_Folder() & "Database")
@@ -89,15 +67,7 @@ Public Class SauvegardeTests
             Assert.Equal("Création d'une sauvegarde", Historique.TabHISTORIQUE.Item(1, "HISTORIQUE_Nom"))
             Assert.Equal("Restauration d'une sauvegarde", Historique.TabHISTORIQUE.Item(2, "HISTORIQUE_Nom"))
             Historique.Dispose()
-        Finally
-            Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Ancien)
-            GC.Collect()
-            GC.WaitForPendingFinalizers()
-            Try
-                Directory.Delete(Dossier, True)
-            Catch
-            End Try
-        End Try
+        End Using
     End Sub
 
     ' clsZip n'extrait rien hors du dossier de destination : ni "..\", ni un dossier voisin dont le
@@ -130,27 +100,25 @@ Public Class SauvegardeTests
     <Fact>
     Public Sub Historique_EnregistreLaCreationDUneFacture()
         BaseDeTest.Nouvelle()
-        Dim Minuterie = Pilote(Sub(Fenetre)
-                                   If TypeOf Fenetre Is frmFACT_Modifier Then
-                                       Dim Saisie As frmFACT_Modifier = Fenetre
-                                       Saisie.txtFact_Client_Nom.Text = "Boulangerie Martin"
-                                       Saisie.chkCLIENT_Save.Checked = True
-                                       Saisie.lblTot_HTBrut.Text = "100,00"
-                                       Saisie.lblTot_HTnet.Text = "100,00"
-                                       Saisie.lblTot_TVA.Text = "20,00"
-                                       Saisie.lblTot_TTCBrut.Text = "120,00"
-                                       Saisie.lblTot_TTCNet.Text = "120,00"
-                                       Saisie.DialogResult = Windows.Forms.DialogResult.OK
-                                   ElseIf TypeOf Fenetre Is frmFACT_Sortie Then
-                                       Fenetre.DialogResult = Windows.Forms.DialogResult.Cancel
-                                   End If
-                               End Sub)
         Dim Facture As New clsFact
-        Try
-            Assert.True(Facture.Ajouter())
-        Finally
-            Minuterie.Dispose()
-        End Try
+        Assert.Empty(Piloter(Function(Fenetre)
+                                 If TypeOf Fenetre Is frmFACT_Modifier Then
+                                     Dim Saisie As frmFACT_Modifier = Fenetre
+                                     Saisie.txtFact_Client_Nom.Text = "Boulangerie Martin"
+                                     Saisie.chkCLIENT_Save.Checked = True
+                                     Saisie.lblTot_HTBrut.Text = "100,00"
+                                     Saisie.lblTot_HTnet.Text = "100,00"
+                                     Saisie.lblTot_TVA.Text = "20,00"
+                                     Saisie.lblTot_TTCBrut.Text = "120,00"
+                                     Saisie.lblTot_TTCNet.Text = "120,00"
+                                     Saisie.DialogResult = Windows.Forms.DialogResult.OK
+                                 ElseIf TypeOf Fenetre Is frmFACT_Sortie Then
+                                     Fenetre.DialogResult = Windows.Forms.DialogResult.Cancel
+                                 Else
+                                     Return False
+                                 End If
+                                 Return True
+                             End Function, Sub() Assert.True(Facture.Ajouter())))
 
         Dim Historique As New frmHISTORIQUE_Gestion
         Historique.Init()
@@ -187,29 +155,27 @@ Public Class SauvegardeTests
         Directory.CreateDirectory(Dossier)
         Dim Proxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
         Dim Remplacant As UpdateServer = Serveur(Dossier, Application_Version)
-        Dim Messages As New List(Of String)
-        Dim Minuterie = Pilote(Sub(Fenetre)
-                                   Dim Texte As String = TexteDuMessage(Fenetre)
-                                   If Texte Is Nothing Then Return
-                                   Messages.Add(Texte)
-                                   Fenetre.DialogResult = Windows.Forms.DialogResult.No
-                               End Sub)
+        ' Les messages reçoivent Non ; aucune autre fenêtre n'est menée.
+        Dim Aucune As Func(Of Windows.Forms.Form, Boolean) = Function(Fenetre) False
         Try
-            Assert.True(Ping("exemple-editions.example", 80))
-            Assert.False(Web_Update(False))
+            Dim Messages As List(Of String) = Piloter(Aucune, Sub()
+                                                                  Assert.True(Ping("exemple-editions.example", 80))
+                                                                  Assert.False(Web_Update(False))
+                                                              End Sub, Windows.Forms.DialogResult.No)
             Assert.Empty(Messages)
 
             File.WriteAllText(Path.Combine(Dossier, "version.txt"), "99.0.0.0" & vbLf & "PrileTor_Setup.exe" & vbLf & "<p>Notes</p>")
-            Assert.False(Web_Update(False))
+            Messages = Piloter(Aucune, Sub() Assert.False(Web_Update(False)), Windows.Forms.DialogResult.No)
             Assert.Equal("Une mise à jour est disponible du logiciel, souhaitez-vous le mettre à jour ?", Assert.Single(Messages))
 
-            Dim Reglage As New frmConf_Update
-            Reglage.Show()
-            Assert.Equal("Version installée : " & Application_Version, Reglage.lblVersion_PC.Text)
-            Assert.Equal("Version disponible : 99.0.0.0", Reglage.lblVersion_Web.Text)
-            Reglage.Dispose()
+            Piloter(Aucune, Sub()
+                                Dim Reglage As New frmConf_Update
+                                Reglage.Show()
+                                Assert.Equal("Version installée : " & Application_Version, Reglage.lblVersion_PC.Text)
+                                Assert.Equal("Version disponible : 99.0.0.0", Reglage.lblVersion_Web.Text)
+                                Reglage.Dispose()
+                            End Sub, Windows.Forms.DialogResult.No)
         Finally
-            Minuterie.Dispose()
             Remplacant.Stop()
             Net.WebRequest.DefaultWebProxy = Proxy
             Directory.Delete(Dossier, True)
@@ -230,16 +196,16 @@ Public Class SauvegardeTests
         Dim Proxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
         Dim Remplacant As UpdateServer = Serveur(Dossier, Application_Version)
         Dim Rapport As String = Nothing
-        Dim Minuterie = Pilote(Sub(Fenetre)
-                                   Dim Suivi = TryCast(Fenetre, frmEcommerce_Synchroniser)
-                                   If Suivi Is Nothing OrElse Not Suivi.cmdAnnuler.Enabled Then Return
-                                   Rapport = Suivi.txtRapport.Text
-                                   Suivi.Close()
-                               End Sub)
         Try
-            Call New clsFact().Ecommerce_Synchroniser()
+            ' La fenêtre de suivi est reprise à chaque tic, jusqu'à ce que l'importation la laisse fermer.
+            Assert.Empty(Piloter(Function(Fenetre)
+                                     Dim Suivi = TryCast(Fenetre, frmEcommerce_Synchroniser)
+                                     If Suivi Is Nothing OrElse Not Suivi.cmdAnnuler.Enabled Then Return False
+                                     Rapport = Suivi.txtRapport.Text
+                                     Suivi.Close()
+                                     Return True
+                                 End Function, Sub() Call New clsFact().Ecommerce_Synchroniser()))
         Finally
-            Minuterie.Dispose()
             Remplacant.Stop()
             Net.WebRequest.DefaultWebProxy = Proxy
             Directory.Delete(Dossier, True)

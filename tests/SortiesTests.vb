@@ -51,16 +51,13 @@ Public Class SortiesTests
     End Function
 
     ''' <summary>
-    ''' Répond comme l'utilisateur aux fenêtres modales ouvertes pendant Action : dans
+    ''' Répond comme l'utilisateur, par Piloter, aux fenêtres modales ouvertes pendant Action : dans
     ''' frmFACT_Sortie ne coche que la sortie Choix puis valide ; donne un serveur à
-    ''' frmFAX_Destinataire ; enregistre le document fusionné sous Fichier ; répond Non (ou OK) aux
+    ''' frmFAX_Destinataire ; enregistre le document fusionné sous Fichier ; répond Non aux
     ''' messages.
     ''' </summary>
     Private Shared Sub Repondre(ByVal Choix As Func(Of frmFACT_Sortie, CheckBox), ByVal Action As Action, Optional ByVal Fichier As String = "")
-        Dim Minuteur As New Timer With {.Interval = 100}
-        AddHandler Minuteur.Tick,
-            Sub()
-                For Each Fenetre As Form In Application.OpenForms.Cast(Of Form).ToList()
+        Piloter(Function(Fenetre)
                     If TypeOf Fenetre Is frmFACT_Sortie Then
                         Dim Sortie As frmFACT_Sortie = Fenetre
                         For Each Coche As CheckBox In {Sortie.chkFACT_VALIDER_APERCU, Sortie.chkFACT_VALIDER_IMPRIMER_1EX, Sortie.chkFACT_VALIDER_IMPRIMER_2EX,
@@ -74,18 +71,11 @@ Public Class SortiesTests
                     ElseIf Fenetre.GetType().Name = "DialogForm" Then
                         Fenetre.Controls.OfType(Of ComboBox).First(Function(C) C.Text.Contains(".") AndAlso Not C.Text.Contains("*")).Text = Fichier
                         Fenetre.AcceptButton.PerformClick()
-                    ElseIf Fenetre.GetType().Name = "MessageBoxForm" Then
-                        Dim Boutons = Fenetre.Controls.OfType(Of Button)()
-                        If Boutons.Any(Function(B) B.Text = "No") Then Boutons.First(Function(B) B.Text = "No").PerformClick() Else Boutons.First().PerformClick()
+                    Else
+                        Return False
                     End If
-                Next
-            End Sub
-        Minuteur.Start()
-        Try
-            Action()
-        Finally
-            Minuteur.Dispose()
-        End Try
+                    Return True
+                End Function, Action, DialogResult.No)
     End Sub
 
     Private Function Eml() As String

@@ -3,7 +3,7 @@
 ''' survol de la souris, CouleurClick quand il est enfoncé. Son événement Click ne passe que sender.
 ''' </summary>
 Public Class AllarexBoutonPopup
-    Inherits System.Windows.Forms.UserControl
+    Inherits AllarexBouton
 
     Public Shadows Event Click(ByVal sender As Object)
 
@@ -11,14 +11,9 @@ Public Class AllarexBoutonPopup
     Private pCouleurFond As Color = Color.FromArgb(173, 173, 214)
     Private pCouleurBordure As Color = Color.FromArgb(0, 0, 132)
     Private pCouleurClick As Color = Color.FromArgb(132, 132, 198)
-    Private pToolTipText As String
-    Private pToolTip As ToolTip
-    Private Survol As Boolean
-    Private Enfonce As Boolean
 
     Public Sub New()
         MyBase.New()
-        Me.SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.UserPaint Or ControlStyles.ResizeRedraw, True)
         Me.Size = New Size(24, 24)
     End Sub
 
@@ -62,49 +57,9 @@ Public Class AllarexBoutonPopup
         End Set
     End Property
 
-    Public Property ToolTipText() As String
-        Get
-            Return pToolTipText
-        End Get
-        Set(ByVal Valeur As String)
-            pToolTipText = Valeur
-            If pToolTip Is Nothing AndAlso Not String.IsNullOrEmpty(Valeur) Then pToolTip = New ToolTip()
-            If Not pToolTip Is Nothing Then pToolTip.SetToolTip(Me, Valeur)
-        End Set
-    End Property
-
     Protected Overrides Sub OnClick(ByVal e As EventArgs)
         MyBase.OnClick(e)
         RaiseEvent Click(Me)
-    End Sub
-
-    Protected Overrides Sub OnMouseEnter(ByVal e As EventArgs)
-        Survol = True
-        Me.Invalidate()
-        MyBase.OnMouseEnter(e)
-    End Sub
-
-    Protected Overrides Sub OnMouseLeave(ByVal e As EventArgs)
-        Survol = False
-        Enfonce = False
-        Me.Invalidate()
-        MyBase.OnMouseLeave(e)
-    End Sub
-
-    Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
-        If e.Button = MouseButtons.Left Then Enfonce = True : Me.Invalidate()
-        MyBase.OnMouseDown(e)
-    End Sub
-
-    Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
-        Enfonce = False
-        Me.Invalidate()
-        MyBase.OnMouseUp(e)
-    End Sub
-
-    Protected Overrides Sub OnEnabledChanged(ByVal e As EventArgs)
-        Me.Invalidate()
-        MyBase.OnEnabledChanged(e)
     End Sub
 
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
@@ -128,11 +83,6 @@ Public Class AllarexBoutonPopup
                 ControlPaint.DrawImageDisabled(g, pImageBouton, x, y, Me.BackColor)
             End If
         End If
-    End Sub
-
-    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        If disposing AndAlso Not pToolTip Is Nothing Then pToolTip.Dispose()
-        MyBase.Dispose(disposing)
     End Sub
 
 End Class

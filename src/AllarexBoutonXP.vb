@@ -4,7 +4,7 @@
 ''' chaque Click qui la ferme (des boutons Actualiser ou Ajouter portent Cancel). Il peut servir de CancelButton.
 ''' </summary>
 Public Class AllarexBoutonXP
-    Inherits System.Windows.Forms.UserControl
+    Inherits AllarexBouton
     Implements System.Windows.Forms.IButtonControl
 
     Enum EtatDuBouton
@@ -27,14 +27,9 @@ Public Class AllarexBoutonXP
     Private pBouton_State As EtatDuBouton = EtatDuBouton.Normal
     Private pCommandArgument As String
     Private pDialogResult As System.Windows.Forms.DialogResult = System.Windows.Forms.DialogResult.None
-    Private pToolTipText As String
-    Private pToolTip As ToolTip
-    Private Survol As Boolean
-    Private Enfonce As Boolean
 
     Public Sub New()
         MyBase.New()
-        Me.SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.UserPaint Or ControlStyles.ResizeRedraw, True)
         Me.Size = New Size(80, 32)
     End Sub
 
@@ -126,17 +121,6 @@ Public Class AllarexBoutonXP
         End Set
     End Property
 
-    Public Property ToolTipText() As String
-        Get
-            Return pToolTipText
-        End Get
-        Set(ByVal Valeur As String)
-            pToolTipText = Valeur
-            If pToolTip Is Nothing AndAlso Not String.IsNullOrEmpty(Valeur) Then pToolTip = New ToolTip()
-            If Not pToolTip Is Nothing Then pToolTip.SetToolTip(Me, Valeur)
-        End Set
-    End Property
-
     Public Sub NotifyDefault(ByVal value As Boolean) Implements IButtonControl.NotifyDefault
     End Sub
 
@@ -149,35 +133,6 @@ Public Class AllarexBoutonXP
         ' e-commerce import) would otherwise get every later click of the screen.
         Me.Capture = False
         MyBase.OnClick(e)
-    End Sub
-
-    Protected Overrides Sub OnMouseEnter(ByVal e As EventArgs)
-        Survol = True
-        Me.Invalidate()
-        MyBase.OnMouseEnter(e)
-    End Sub
-
-    Protected Overrides Sub OnMouseLeave(ByVal e As EventArgs)
-        Survol = False
-        Enfonce = False
-        Me.Invalidate()
-        MyBase.OnMouseLeave(e)
-    End Sub
-
-    Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
-        If e.Button = MouseButtons.Left Then Enfonce = True : Me.Invalidate()
-        MyBase.OnMouseDown(e)
-    End Sub
-
-    Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
-        Enfonce = False
-        Me.Invalidate()
-        MyBase.OnMouseUp(e)
-    End Sub
-
-    Protected Overrides Sub OnEnabledChanged(ByVal e As EventArgs)
-        Me.Invalidate()
-        MyBase.OnEnabledChanged(e)
     End Sub
 
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
@@ -233,11 +188,6 @@ Public Class AllarexBoutonXP
         ' Texte blanc sur un fond foncé, de la couleur du thème sur un fond clair.
         Dim Encre As Color = If(Fond.GetBrightness() > 0.6, Color.FromArgb(0, 97, 140), Color.White)
         TextRenderer.DrawText(g, pTexte, Me.Font, Zone, If(Me.Enabled, Encre, Color.Gainsboro), Format)
-    End Sub
-
-    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        If disposing AndAlso Not pToolTip Is Nothing Then pToolTip.Dispose()
-        MyBase.Dispose(disposing)
     End Sub
 
 End Class

@@ -9,6 +9,8 @@ Public Class ClsDatabase
     Friend dbRead As OleDbDataReader
 
     Public SQL As String = ""
+    ' Valeurs des marqueurs ? du prochain SQL, dans leur ordre (Parametre).
+    Private Parametres As New List(Of Object)
 
     ''' <summary>
     ''' A failed open does not throw: the error message goes into Retour and the instance keeps an
@@ -25,10 +27,23 @@ Public Class ClsDatabase
         End Try
     End Sub
 
+    ' Donne au prochain SQL la valeur de son marqueur ? suivant.
+    Public Sub Parametre(ByVal Valeur As Object)
+        Parametres.Add(Valeur)
+    End Sub
+
+    Private Sub Lier()
+        For Each Valeur As Object In Parametres
+            dbComm.Parameters.AddWithValue("?", Valeur)
+        Next
+        Parametres.Clear()
+    End Sub
+
     ' Exécution simple
     Public Sub Execute()
         If SQL = "" Then Exit Sub
         dbComm = New OleDbCommand(SQL, dbConn)
+        Lier()
         dbComm.ExecuteNonQuery()
         ' Libère les ressources
         dbComm.Dispose()
@@ -44,6 +59,7 @@ Public Class ClsDatabase
 
         Dim Result As String
         dbComm = New OleDbCommand(SQL, dbConn)
+        Lier()
         dbComm.ExecuteNonQuery()
         ' The highest key is read right after the insert, on the same connection.
         dbComm = New OleDbCommand("SELECT MAX(" & Champ & ") FROM " & Table, dbConn)
@@ -67,6 +83,7 @@ Public Class ClsDatabase
         If SQL = "" Then Exit Sub
 
         dbComm = New OleDbCommand(SQL, dbConn)
+        Lier()
         ' The reader stays open until Reader_Close. Step through the rows with Reader_Next.
         dbRead = dbComm.ExecuteReader()
     End Sub

@@ -151,7 +151,10 @@ Public Class frmConf_Taxe
         ' yet, so they are inserted afterwards.
         Dim sSuppr As String = "DELETE * FROM TVA WHERE TVA_ID<>0"
         For i = 1 To TabTVA.Rows - 1
-            If CStr(TabTVA.Item(i, Col_TVA_ID)) <> "0" Then sSuppr &= " AND TVA_ID<>" & CLng(TabTVA.Item(i, Col_TVA_ID)).ToString(System.Globalization.CultureInfo.InvariantCulture)
+            If CStr(TabTVA.Item(i, Col_TVA_ID)) <> "0" Then
+                sSuppr &= " AND TVA_ID<>?"
+                DB.Parametre(CLng(TabTVA.Item(i, Col_TVA_ID)))
+            End If
         Next
         DB.SQL = sSuppr
         DB.Execute()

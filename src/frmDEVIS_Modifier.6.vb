@@ -932,7 +932,8 @@ REFERENCE_RECOMMENCER:
         If CType(TabCorp_Structure(e.Col), sTabCorp_Colonne).Type <> eTabCorp_TypeColonne.ART_Num Then Exit Sub
         If Lignes(e.Row).ART_ID <> 0 Or Trim(Lignes(e.Row).ART_Num) = "" Then Exit Sub
         DB = New ClsDatabase
-        DB.SQL = "SELECT ART_ID FROM ART WHERE ART_Reference='" & Replace(Lignes(e.Row).ART_Num, "'", "''") & "'"
+        DB.SQL = "SELECT ART_ID FROM ART WHERE ART_Reference=?"
+        DB.Parametre(Lignes(e.Row).ART_Num)
         DB.Reader()
         If DB.Reader_Next Then
             Dim ART_ID As String = DB.Read("ART_ID")

@@ -132,7 +132,7 @@ Public Class frmPrincipal
         Entree(Statistiques, "Détail des factures du mois", Sub()
                                                                 Dim Debut As New Date(Now.Year, Now.Month, 1)
                                                                 Dim Fin As Date = Debut.AddMonths(1).AddDays(-1)
-                                                                Dim Detail As New clsStats_Detail("SELECT FACT_Num, FACT_Date, CLIENT_Nom, FACT_PIED_Montant FROM FACT, FACT_PIED WHERE FACT.FACT_ID=FACT_PIED.FACT_ID AND FACT_PIED_Type='TOTALHTNET' AND FACT_Date BETWEEN #" & FormatDateSQL(Debut) & "# AND #" & FormatDateSQL(Fin) & "# ORDER BY FACT_Date, FACT_Num", "Détail des factures", Debut, Fin)
+                                                                Dim Detail As New clsStats_Detail("SELECT FACT_Num, FACT_Date, CLIENT_Nom, FACT_PIED_Montant FROM FACT, FACT_PIED WHERE FACT.FACT_ID=FACT_PIED.FACT_ID AND FACT_PIED_Type='TOTALHTNET' AND YEAR(FACT_Date)=YEAR(NOW()) AND MONTH(FACT_Date)=MONTH(NOW()) ORDER BY FACT_Date, FACT_Num", "Détail des factures", Debut, Fin)
                                                                 Detail.Add("FACT_Num", "Numéro", clsStats_Detail.eFormat.Chaines)
                                                                 Detail.Add("FACT_Date", "Date", clsStats_Detail.eFormat.Dates)
                                                                 Detail.Add("CLIENT_Nom", "Client", clsStats_Detail.eFormat.Chaines)
@@ -191,7 +191,8 @@ Public Class frmPrincipal
 
         Num = InputBox("Numéro du devis :", Titre, Num)
         If Num <> "" Then
-            DB.SQL = "SELECT DEVIS_ID FROM DEVIS WHERE DEVIS_Num='" & Replace(Num, "'", "''") & "'"
+            DB.SQL = "SELECT DEVIS_ID FROM DEVIS WHERE DEVIS_Num=?"
+            DB.Parametre(Num)
             DB.Reader()
             If DB.Reader_Next Then DEVIS_ID = DB.Read("DEVIS_ID")
             DB.Reader_Close()

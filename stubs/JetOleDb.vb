@@ -68,15 +68,18 @@ Namespace JetStandIn
     Public Class OleDbCommand
         Private Texte As String
         Private Connexion As OleDbConnection
-        Private Commande As SqliteCommand
+        Private Commande As New SqliteCommand
 
         Public Sub New(ByVal CommandText As String, ByVal Connection As OleDbConnection)
             Texte = CommandText
             Connexion = Connection
         End Sub
 
+        Public ReadOnly Property Parameters() As New OleDbParameterCollection(Commande.Parameters)
+
         Private Function Preparer() As SqliteCommand
-            Commande = New SqliteCommand(JetSql.Traduire(Texte), Connexion.Base)
+            Commande.CommandText = JetSql.Traduire(Texte)
+            Commande.Connection = Connexion.Base
             Connexion.Commandes.Add(Commande)
             Return Commande
         End Function
@@ -116,9 +119,23 @@ Namespace JetStandIn
         End Sub
 
         Public Sub Dispose()
-            If Commande Is Nothing Then Exit Sub
             Commande.Dispose()
             Connexion.Commandes.Remove(Commande)
+        End Sub
+    End Class
+
+    ' Jet's parameters are positional: each value fills the next ? marker, whatever its name.
+    Public Class OleDbParameterCollection
+        Private Liste As SqliteParameterCollection
+
+        Friend Sub New(ByVal Liste As SqliteParameterCollection)
+            Me.Liste = Liste
+        End Sub
+
+        Public Sub AddWithValue(ByVal parameterName As String, ByVal value As Object)
+            ' Dates are stored as text in JetSql.FormatDate.
+            If TypeOf value Is Date Then value = CDate(value).ToString(JetSql.FormatDate, CultureInfo.InvariantCulture)
+            Liste.Add(New SqliteParameter With {.Value = value})
         End Sub
     End Class
 
@@ -215,7 +232,7 @@ Namespace JetStandIn
 
         Public Sub Enregistrer()
             If Enregistre Then Exit Sub
-            For Each T As Type In New Type() {GetType(JetYear), GetType(JetMonth), GetType(JetDay), GetType(JetNoCase), GetType(JetLike)}
+            For Each T As Type In New Type() {GetType(JetYear), GetType(JetMonth), GetType(JetDay), GetType(JetNow), GetType(JetNoCase), GetType(JetLike)}
                 SqliteFunction.RegisterFunction(T)
             Next
             Enregistre = True
@@ -253,6 +270,15 @@ Namespace JetStandIn
         Inherits JetPartieDate
         Protected Overrides Function Partie(ByVal D As Date) As Integer
             Return D.Day
+        End Function
+    End Class
+
+    ' NOW(): the local date and time, stored as dates are.
+    <SqliteFunction(Name:="NOW", Arguments:=0, FuncType:=FunctionType.Scalar)>
+    Friend Class JetNow
+        Inherits SqliteFunction
+        Public Overrides Function Invoke(ByVal args() As Object) As Object
+            Return Now.ToString(JetSql.FormatDate, CultureInfo.InvariantCulture)
         End Function
     End Class
 

@@ -1,4 +1,5 @@
 Imports System.Windows.Forms
+Imports System.Linq
 Imports C1.Win.C1FlexGrid.Classic
 
 ''' <summary>
@@ -22,12 +23,12 @@ Public Class DevisFactureTests
     End Sub
 
     ''' <summary>
-    ''' Deux articles : CH, chaise à 100 HT au taux normal (20 %), et LV, livre à 20 HT au taux
+    ''' Deux articles : CH, chaise à 100 HT au taux normal (20 %), et L'V, livre à 20 HT au taux
     ''' réduit (5,5 %).
     ''' </summary>
     Private Shared Sub Articles()
         Executer("INSERT INTO ART (ART_ID, ART_Reference, ART_Libelle, ART_ReferenceFRS, ART_Commentaire, TVA_ID, UNITE_ID, ART_FAM_ID, ART_Actif, ART_IsStock, ART_Stock, ART_IsStock_Alerte, ART_Stock_Alerte) VALUES (1, 'CH', 'Chaise', '', '', 4, 1, 1, 0, 0, 0, 0, 0)")
-        Executer("INSERT INTO ART (ART_ID, ART_Reference, ART_Libelle, ART_ReferenceFRS, ART_Commentaire, TVA_ID, UNITE_ID, ART_FAM_ID, ART_Actif, ART_IsStock, ART_Stock, ART_IsStock_Alerte, ART_Stock_Alerte) VALUES (2, 'LV', 'Livre', '', '', 2, 1, 1, 0, 0, 0, 0, 0)")
+        Executer("INSERT INTO ART (ART_ID, ART_Reference, ART_Libelle, ART_ReferenceFRS, ART_Commentaire, TVA_ID, UNITE_ID, ART_FAM_ID, ART_Actif, ART_IsStock, ART_Stock, ART_IsStock_Alerte, ART_Stock_Alerte) VALUES (2, 'L''V', 'Livre', '', '', 2, 1, 1, 0, 0, 0, 0, 0)")
         Executer("INSERT INTO ART_PRIX (ART_ID, ART_QTE_MIN, ART_QTE_MAX, ART_PRIX) VALUES (1, -1, -1, 100)")
         Executer("INSERT INTO ART_PRIX (ART_ID, ART_QTE_MIN, ART_QTE_MAX, ART_PRIX) VALUES (2, -1, -1, 20)")
     End Sub
@@ -64,7 +65,7 @@ Public Class DevisFactureTests
                                      D.cmdTab_corp.PerformClick()
                                      Application.DoEvents()
                                      Saisir(D.TabCorp, 1, Col_Ref, "CH")
-                                     Saisir(D.TabCorp, 2, Col_Ref, "LV")
+                                     Saisir(D.TabCorp, 2, Col_Ref, "L'V")
                                      Saisir(D.TabCorp, 2, Col_Qte, "3")
                                      Saisir(D.TabCorp, 3, Col_Nom, "Livraison offerte")
                                      D.cmdAjouter.PerformClick()
@@ -183,6 +184,33 @@ Public Class DevisFactureTests
         Assert.Equal(1, Facture.FactureEnCours.Fact_Type)
         Assert.Equal("FACT000001", Facture.FactureEnCours.Fact_Num)
         Assert.Equal(120D, New clsRegl().SommeReglement(Facture.FactureEnCours.Fact_ID, clsRegl.eReglDet_Document_Type.CLT_Facture, True))
+    End Sub
+
+    ' Devis > Ouvrir un devis : le numéro saisi, apostrophe comprise, ouvre son devis ; un numéro
+    ' inconnu est refusé.
+    <Fact>
+    Public Sub DevisOuvertParSonNumero()
+        BaseDeTest.Nouvelle()
+        Articles()
+        Dim DEVIS_ID As String = DevisDeDeuxArticles()
+        Executer("UPDATE DEVIS SET DEVIS_Num='D''1' WHERE DEVIS_ID=" & DEVIS_ID)
+        Dim Principal As New frmPrincipal
+        Dim Entree As ToolStripItem = Principal.MainMenuStrip.Items.Cast(Of ToolStripMenuItem)().First(Function(x) x.Text = "Devis").DropDownItems.Cast(Of ToolStripItem)().First(Function(x) x.Text = "Ouvrir un devis")
+        Dim Ouvert As String = ""
+        Dim Ouvrir = Function(Num As String) Piloter(Function(F)
+                                                         If TypeOf F Is frmDEVIS_Modifier Then
+                                                             Ouvert = CType(F, frmDEVIS_Modifier).Lignes(2).ART_Nom
+                                                             CType(F, frmDEVIS_Modifier).cmdAnnuler.PerformClick()
+                                                         Else
+                                                             F.Controls.OfType(Of TextBox)().First().Text = Num
+                                                             F.AcceptButton.PerformClick()
+                                                         End If
+                                                         Return True
+                                                     End Function, Sub() Entree.PerformClick(), Delai:=Delai)
+        Assert.Empty(Ouvrir("D'1"))
+        Assert.Equal("Livre", Ouvert)
+        Assert.Equal({"Le devis D'2 n'existe pas !"}, Ouvrir("D'2"))
+        Principal.Dispose()
     End Sub
 
     <Fact>

@@ -220,6 +220,27 @@ Public Class ExportStatsTests
         Fenetre.Close()
     End Sub
 
+    ' Statistiques > Détail des factures du mois : les factures de ce mois, aucune du mois d'avant.
+    <Fact>
+    Public Sub DetailDesFacturesDuMois()
+        BaseDeTest.Nouvelle()
+        ImporterArticles()
+        Dim Client As New ClsClient
+        Client.Ajouter("Martin et Fils", "12 avenue Basse", "1")
+        Facturer(Client.ClientEnCours.Client_ID, Now.AddMonths(-1), 0, "ART000002", 1)
+        Facturer(Client.ClientEnCours.Client_ID, Now, 0, "ART000001", 2)
+        Dim Principal As New frmPrincipal
+        Dim Montants As New List(Of String)
+        Assert.Empty(Piloter(Function(F As Form)
+                                 Dim D = DirectCast(F, frmStats_Detail)
+                                 Montants.AddRange(Enumerable.Range(1, D.TabDetail.Rows - 1).Select(Function(r) CStr(D.TabDetail(r, 3))))
+                                 D.Close()
+                                 Return True
+                             End Function, Sub() Principal.MainMenuStrip.Items.Cast(Of ToolStripMenuItem)().First(Function(x) x.Text = "Statistiques").DropDownItems.Cast(Of ToolStripItem)().First(Function(x) x.Text = "Détail des factures du mois").PerformClick()))
+        Principal.Dispose()
+        Assert.Equal({"51"}, Montants)
+    End Sub
+
     <Fact>
     Public Sub TvaCollecteeParTaux()
         BaseAvecFactures()

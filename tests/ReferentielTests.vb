@@ -39,13 +39,16 @@ Public Class ReferentielTests
         Return Retour
     End Function
 
-    ' Taux de TVA (Paramètres) : un taux déjà pris est refusé, puis le nouveau taux est gardé.
+    ' Taux de TVA (Paramètres) : un taux déjà pris est refusé, puis le nouveau taux est gardé ; le
+    ' taux ôté de la grille est supprimé, les autres restent.
     <Fact>
     Public Sub TauxDeTVA_AjouteEtRefuseUnTauxEnDouble()
         BaseDeTest.Nouvelle()
         Dim TVA As New clsTVA
         Dim Messages = Piloter(Function(F As Form)
                                    Dim M = DirectCast(F, frmConf_Taxe)
+                                   M.TabTVA.Row = Ligne(M.TabTVA, 2, "Taux intermédiaire")
+                                   Cliquer(M.CmdReferenceSupprimer)
                                    Cliquer(M.CmdReferenceAjouter)
                                    Saisir(M.TabTVA, "Taux particulier")
                                    M.TabTVA.StartEditing(M.TabTVA.Rows - 1, 3)
@@ -55,8 +58,10 @@ Public Class ReferentielTests
                                    Cliquer(M.CmdModifier)
                                    Return True
                                End Function, Sub() Assert.True(TVA.Afficher()))
-        Assert.Equal({"Vous ne pouvez pas créer plusieurs types de taxe avec le même taux !"}, Messages)
+        Assert.Equal({"Etes-vous sûr de vouloir supprimer ce taux ?", "Vous ne pouvez pas créer plusieurs types de taxe avec le même taux !"}, Messages)
         Assert.Equal("Taux particulier", TVA.GetLibelle(TVA.GetID(2.1D)))
+        Assert.Equal(4, CInt(Valeur("SELECT COUNT(*) FROM TVA")))
+        Assert.Equal(0, CInt(Valeur("SELECT COUNT(*) FROM TVA WHERE TVA_Taux=10")))
         Assert.Equal(20D, TVA.GetTaux(TVA.GetID_Defaut()))
     End Sub
 

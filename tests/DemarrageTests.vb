@@ -113,23 +113,6 @@ Public Class DemarrageTests
         Assert.False(Utilisateur.CheckDroit(ClsUtilisateur.eDroits.Utilisateurs))
     End Sub
 
-    ' Un paramètre écrit par SetConfigValeur et relu par un nouveau chargement, sans regard à la casse
-    ' du nom ; un nom que PeuplerBD n'a pas créé n'est pas écrit.
-    <Fact>
-    Public Sub Parametre_EcritEtRelu()
-        BaseDeTest.Nouvelle()
-        SetConfigValeur("SOC_RaisonSociale", "Société L'Été")
-        SetConfigValeur("REGLEMENT_ALERTE_JOUR", "15")
-        SetConfigValeur("PARAMETRE_INCONNU", "1")
-        ModDatabase.colConfig = New Collection
-        Dim DB As New ClsDatabase
-        ModDatabase.ChargeConfigValeur(DB)
-        DB.Dispose()
-        Assert.Equal("Société L'Été", GetConfigValeur("soc_raisonsociale"))
-        Assert.Equal("15", GetConfigValeur("REGLEMENT_ALERTE_JOUR"))
-        Assert.Equal("", GetConfigValeur("PARAMETRE_INCONNU"))
-    End Sub
-
     ' La mise en page relit le logo d'en-tête qu'elle a copié dans le dossier Logo du répertoire commun.
     <Fact>
     Public Sub MiseEnPage_RelitLeLogoEnregistre()

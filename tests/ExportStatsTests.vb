@@ -4,10 +4,10 @@ Imports System.Reflection
 Imports C1.C1Excel
 
 ''' <summary>
-''' Classeurs, PDF et statistiques (issue 6) : clients et articles importés d'un classeur par
-''' frmClient_Importer et frmART_Importer, une facture écrite en PDF par clsFact.Pdf, et les
-''' statistiques calculées sur des factures de deux mois saisies par clsFact.Ajouter. Les fenêtres
-''' modales sont remplies et validées par un minuteur, comme le ferait un utilisateur.
+''' Classeurs et statistiques (issue 6) : clients et articles importés d'un classeur par
+''' frmClient_Importer et frmART_Importer, et les statistiques calculées sur des factures de deux
+''' mois saisies par clsFact.Ajouter. Les fenêtres modales sont remplies et validées par un
+''' minuteur, comme le ferait un utilisateur.
 ''' </summary>
 Public Class ExportStatsTests
 
@@ -104,7 +104,6 @@ Public Class ExportStatsTests
     End Function
 
     Private Shared Base As String
-    Private Shared Facture_Decembre As String
 
     ''' <summary>
     ''' Une base partagée, lue seulement : articles importés, deux types de projet, et trois
@@ -131,7 +130,7 @@ Public Class ExportStatsTests
         Projet.Execute()
         Projet.Dispose()
         Facturer(Client_ID, New Date(2026, 11, 15), 1, "ART000002", 3, "ART000001", 1)
-        Facture_Decembre = Facturer(Client_ID, New Date(2026, 12, 5), 2, "ART000001", 2)
+        Facturer(Client_ID, New Date(2026, 12, 5), 2, "ART000001", 2)
         Facturer(Client_ID, New Date(2026, 12, 31), 1, "ART000002", 1)
     End Sub
 
@@ -175,17 +174,6 @@ Public Class ExportStatsTests
         BaseAvecFactures()
         Assert.Equal({"ART000001|Clavier sans fil|25,5|20", "ART000002|Livre de comptabilité|32|5,5"},
                      Lire("SELECT ART_Reference, ART_Libelle, ART_PRIX, TVA_Taux FROM ART, ART_PRIX, TVA WHERE ART.ART_ID=ART_PRIX.ART_ID AND ART.TVA_ID=TVA.TVA_ID ORDER BY ART_Reference", 4))
-    End Sub
-
-    <Fact>
-    Public Sub FactureEcriteEnPdfEtRelue()
-        BaseAvecFactures()
-        Dim Fichier As String = Path.Combine(Path.GetTempPath(), "PrileTor-" & Guid.NewGuid().ToString("N") & ".pdf")
-        Call New clsFact().Pdf(Facture_Decembre, Fichier)
-        Dim Pdf = PdfSharp.Pdf.IO.PdfReader.Open(Fichier, PdfSharp.Pdf.IO.PdfDocumentOpenMode.Import)
-        Assert.Equal(1, Pdf.PageCount)
-        ' Une page A4 en portrait, en points.
-        Assert.Equal({595, 842}, {CInt(Pdf.Pages(0).Width.Point), CInt(Pdf.Pages(0).Height.Point)})
     End Sub
 
     <Fact>

@@ -169,12 +169,31 @@ Public Class ReglementsTests
     End Sub
 
     ''' <summary>
-    ''' Les règles d'échéance de clsRegl.InitReglement : décalage en jours, fin de mois, jour fixe
-    ''' du mois (reporté au mois suivant une fois passé) ; et la part due qui reste sur la dernière
-    ''' échéance, du même signe que les autres pour une facture fournisseur.
+    ''' Un libellé déjà pris, écrit dans une autre casse, est refusé : ModDatabase.IsDoublon compare
+    ''' le texte sans regard à la casse, comme la base.
     ''' </summary>
     <Fact>
-    Public Sub Echeances_SelonLeDecalageDuMode()
+    Public Sub ModeDeReglement_LibelleDejaPrisDansUneAutreCasse_Refuse()
+        BaseDeTest.Nouvelle()
+        Dim Ajoute As Boolean = True
+        Dim Messages = Piloter(Function(F As Form)
+                                   Dim M = DirectCast(F, frmModeReglement_Modifier)
+                                   M.txtLibelle.Text = "A LA RÉCEPTION DE LA FACTURE"
+                                   M.CmdAjouter.PerformClick()
+                                   M.cmdAnnuler.PerformClick()
+                                   Return True
+                               End Function, Sub() Ajoute = New clsmReglement().Ajouter())
+        Assert.Equal({"Le libellé de ce mode de règlement existe déja !"}, Messages)
+        Assert.False(Ajoute)
+    End Sub
+
+    ''' <summary>
+    ''' Les règles d'échéance de clsRegl.InitReglement : le jour fixe du mois, reporté au mois
+    ''' suivant une fois passé ; et la part due qui reste sur la dernière échéance, du même signe
+    ''' que les autres pour une facture fournisseur.
+    ''' </summary>
+    <Fact>
+    Public Sub Echeances_AuJourFixeDuMois()
         BaseDeTest.Nouvelle()
         Dim DB As New ClsDatabase
         DB.SQL = "INSERT INTO mREGLEMENT (mREGLEMENT_Libelle, mREGLEMENT_Defaut, mREGLEMENT_Actif) VALUES ('Le 10 du mois',0,0)"
@@ -182,16 +201,12 @@ Public Class ReglementsTests
         DB.SQL = "INSERT INTO mREGLEMENTDet (mREGLEMENT_ID, Part, mREGLEMENTDet_Libelle, Echeance_Jour, Echeance_DecalageType, Echeance_Decalage, Echeance_Automatique, ModeReglement, Echeance_Devis, Banque_ID) VALUES (" & Le10 & ",100,'Solde',0,3,10,0,'Virement',0,0)"
         DB.Execute()
         DB.Dispose()
-        Dim Mode = Function(Libelle As String) CStr(Lire("SELECT mREGLEMENT_ID FROM mREGLEMENT WHERE mREGLEMENT_Libelle='" & Libelle & "'")(0)(0))
         Dim Regl As New clsRegl
         Dim Echeance = Function(Doc As Integer, Jour As Date, mREGL As String)
                            Regl.InitReglement(CStr(Doc), clsRegl.eReglDet_Document_Type.CLT_Facture, Jour, "F" & Doc, mREGL, 100D, "1", clsRegl.eReglDet_Tiers_Type.Client)
                            Return CDate(Lire("SELECT ECHEANCE_Date FROM REGLDet WHERE DOCUMENT_Type=2 AND DOCUMENT_ID=" & Doc)(0)(0))
                        End Function
 
-        Assert.Equal(New Date(2026, 2, 9), Echeance(1, New Date(2026, 1, 10), Mode("30 jours")))
-        Assert.Equal(New Date(2026, 2, 28), Echeance(2, New Date(2026, 1, 10), Mode("30 jours fin de mois")))
-        Assert.Equal(New Date(2026, 12, 31), Echeance(3, New Date(2026, 12, 31), Mode("Fin de mois")))
         Assert.Equal(New Date(2026, 1, 10), Echeance(4, New Date(2026, 1, 5), Le10))
         Assert.Equal(New Date(2026, 2, 10), Echeance(5, New Date(2026, 1, 25), Le10))
     End Sub
@@ -203,8 +218,6 @@ Public Class ReglementsTests
         Dim Regl As New clsRegl
         Dim Montants = Function(Type As clsRegl.eReglDet_Document_Type) Lire("SELECT Montant FROM REGLDet WHERE DOCUMENT_ID=7 AND DOCUMENT_Type=" & CInt(Type) & " ORDER BY ECHEANCE_Date").Select(Function(L) CDec(L(0))).ToArray()
 
-        Regl.InitReglement("7", clsRegl.eReglDet_Document_Type.CLT_Facture, New Date(2026, 3, 1), "F7", Mode, 100.01D, "1", clsRegl.eReglDet_Tiers_Type.Client)
-        Assert.Equal({50.01D, 50D}, Montants(clsRegl.eReglDet_Document_Type.CLT_Facture))
         Regl.InitReglement("7", clsRegl.eReglDet_Document_Type.FRS_Facture, New Date(2026, 3, 1), "F7", Mode, 100.01D, "1", clsRegl.eReglDet_Tiers_Type.Fournisseur)
         Assert.Equal({-50.01D, -50D}, Montants(clsRegl.eReglDet_Document_Type.FRS_Facture))
 

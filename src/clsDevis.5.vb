@@ -384,19 +384,19 @@ Partial Public Class clsDevis
         If ShowLogoSuite = True Or Print_Page = 1 Then
 
             Dim MargeHaut As String = GetConfigValeur("CONFIG_MP_MARGE_HAUT_TYPE")
-            ' Header type 1 leaves a blank top area of the configured height on the printer
-            ' and falls back to type 2 otherwise. Type 2 is the company name and address as
+            ' Header type 2 leaves a blank top area of the configured height on the printer
+            ' and falls back to type 1 otherwise. Type 1 is the company name and address as
             ' text. Type 3 is a full-width image. Type 4 is a logo with the text to its right.
             ' Any other value prints nothing.
             Select Case MargeHaut
-                Case "1"
+                Case "2"
                     If (Print_Methode = ePrint_Methode.Imprimante) Then
                         Y = CSng(GetConfigValeur("CONFIG_MP_MARGE_HAUT_MM"))
                     Else
                         GoTo SOC_HEADER_LINE
                     End If
 
-                Case "2"
+                Case "1"
                     'bloc de text raison sociale + adresse 
 SOC_HEADER_LINE:
                     Dim SOC_HEADER_LINE_1_Font As Font
@@ -608,57 +608,57 @@ SOC_HEADER_LINE:
             Select Case Curr_Ref.Devis_Ref_Type
                 Case 1
                     ' Labels are composed for a quote or an order depending on Devis_Type.
-                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                     Str &= " : "
-                    Str &= FormatCompoLibelle(DevisEnCours.Devis_Num, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str &= FormatCompoLibelle(DevisEnCours.Devis_Num, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                 Case 2
-                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                     Str &= " : "
-                    Str &= FormatCompoLibelle(FormatDate(DevisEnCours.Devis_Date), IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str &= FormatCompoLibelle(FormatDate(DevisEnCours.Devis_Date), IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                 Case 3
-                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                     Str &= " : "
-                    Str &= FormatCompoLibelle(DevisEnCours.Client_Num, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str &= FormatCompoLibelle(DevisEnCours.Client_Num, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                 Case 4
-                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                     Str &= " : "
-                    Str &= FormatCompoLibelle(Curr_Ref.Devis_Ref_Valeur, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str &= FormatCompoLibelle(Curr_Ref.Devis_Ref_Valeur, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                 Case 5
-                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                     Str &= " : "
-                    Str &= FormatCompoLibelle(Curr_Ref.Devis_Ref_Valeur, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str &= FormatCompoLibelle(Curr_Ref.Devis_Ref_Valeur, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                 'Ajout de la Date en Mois 
                 Case 6
-                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                     Str &= " : "
-                    Str &= FormatCompoLibelle(FormatMois(DevisEnCours.Devis_Date), IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str &= FormatCompoLibelle(FormatMois(DevisEnCours.Devis_Date), IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                 'Ajout de la Date en Trimestre
                 Case 7
-                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                     Str &= " : "
-                    Str &= FormatCompoLibelle(FormatTrimestre(DevisEnCours.Devis_Date), IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str &= FormatCompoLibelle(FormatTrimestre(DevisEnCours.Devis_Date), IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                 Case 8
-                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                     Str &= " : "
-                    Str &= FormatCompoLibelle(FormatAnnee(DevisEnCours.Devis_Date), IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str &= FormatCompoLibelle(FormatAnnee(DevisEnCours.Devis_Date), IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                 'Ajout de la Date en Semestre
                 Case 9
-                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                     Str &= " : "
-                    Str &= FormatCompoLibelle(FormatSemestreLong(DevisEnCours.Devis_Date), IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str &= FormatCompoLibelle(FormatSemestreLong(DevisEnCours.Devis_Date), IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                 Case 10
-                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                 Case 11
-                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                     Str &= " : "
                     ' A project type of -1 prints the label and colon with no value.
                     If DevisEnCours.PROJET_TYPE_ID <> -1 Then
                         Str &= DevisEnCours.PROJET_TYPE_Nom
                     End If
                 Case Else
-                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str = FormatCompoLibelle(Curr_Ref.Devis_Ref_Libelle, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
                     Str &= " : "
-                    Str &= FormatCompoLibelle(Curr_Ref.Devis_Ref_Valeur, IIf(DevisEnCours.Devis_Type = 0, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
+                    Str &= FormatCompoLibelle(Curr_Ref.Devis_Ref_Valeur, IIf(DevisEnCours.Devis_Type = sDevis.eDevis_Type.Devis, CompoDocument.Devis, CompoDocument.Commande), DevisEnCours.Devis_Date)
             End Select
             ' References are limited to the left half of the page (105 mm from the edge),
             ' beside the address.

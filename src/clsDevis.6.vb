@@ -38,6 +38,12 @@ Partial Public Class clsDevis
       Dim Devis_TVA As Collection
       Dim PROJET_TYPE_ID As Integer
       Dim PROJET_TYPE_Nom As String
+
+      ' Valeurs de Devis_Type (DEVIS_Type) : un devis ou une commande.
+      Public Enum eDevis_Type
+         Devis = 0
+         Commande = 1
+      End Enum
    End Structure
 
    Public Structure sDevis_Detail

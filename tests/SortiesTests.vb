@@ -166,4 +166,49 @@ Public Class SortiesTests
         Assert.Equal("DEVIS / devis / Devis : 5 avenue des Lilas 69001 LYON", File.ReadAllText(Fusionne))
     End Sub
 
+    ''' <summary>
+    ''' L'en-tête de page d'un devis et d'une facture selon le réglage de la mise en page
+    ''' (CONFIG_MP_MARGE_HAUT_TYPE) : 1, le nom et l'adresse de la société en haut de la page ; 2, le
+    ''' haut laissé blanc pour le papier à en-tête. La page est celle du document que l'aperçu avant
+    ''' impression reçoit, rendue par un contrôleur d'aperçu.
+    ''' </summary>
+    <Fact>
+    Public Sub EnTeteDeLaSocieteSelonLeReglage_DevisEtFacture()
+        SetConfigValeur("SOC_RAISONSOCIALE", "Menuiserie Martin")
+        SetConfigValeur("SOC_ADRESSE", "3 rue des Forges")
+        Dim CLIENT_ID As String = Client("")
+        Dim Devis_ID As String = Document("DEVIS", "DEVIS000007", CLIENT_ID)
+        Dim Fact_ID As String = Document("FACT", "FACT000042", CLIENT_ID)
+        Dim Apercus As New Dictionary(Of String, Action) From {{"Devis", Sub() Call New clsDevis().Imprimer(Devis_ID)}, {"Facture", Sub() Call New clsFact().Imprimer(Fact_ID)}}
+        For Each Reglage As String In {"1", "2"}
+            SetConfigValeur("CONFIG_MP_MARGE_HAUT_TYPE", Reglage)
+            For Each Apercu In Apercus
+                Dim Encre As Boolean
+                Piloter(Function(F)
+                            If TypeOf F IsNot frmPrint_Apercu Then Return False
+                            Encre = HautDePageEncre(CType(F, frmPrint_Apercu).Apercu.Document)
+                            F.Close()
+                            Return True
+                        End Function, Apercu.Value)
+                Assert.True(Encre = (Reglage = "1"), Apercu.Key & ", réglage " & Reglage & " : " & If(Encre, "en-tête imprimé", "haut de page blanc"))
+            Next
+        Next
+    End Sub
+
+    ''' <summary>Vrai si la bande de 10 à 30 mm du haut de la page 1, moitié gauche, porte de l'encre.</summary>
+    Private Shared Function HautDePageEncre(ByVal Doc As Drawing.Printing.PrintDocument) As Boolean
+        Dim Apercu As New Drawing.Printing.PreviewPrintController
+        Doc.PrintController = Apercu
+        Doc.Print()
+        Dim Page As Drawing.Bitmap = Apercu.GetPreviewPageInfo()(0).Image
+        ' L'aperçu dessine la page à 96 points par pouce.
+        Dim mm As Single = 96 / 25.4F
+        For y As Integer = CInt(10 * mm) To CInt(30 * mm)
+            For x As Integer = CInt(10 * mm) To CInt(100 * mm)
+                If Page.GetPixel(x, y).GetBrightness() < 0.5 Then Return True
+            Next
+        Next
+        Return False
+    End Function
+
 End Class

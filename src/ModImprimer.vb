@@ -51,7 +51,7 @@ Module ModImprimer
 				F.Alignment = StringAlignment.Center
 		End Select
 
-		Dim Unite As GraphicsUnit = e.Graphics.PageUnit
+		Dim Etat As Drawing2D.GraphicsState = e.Graphics.Save()
 		Dim k As Single = Echelle_Texte(e.Graphics)
 
 		' Ajustement du retour a la ligne, si ce dernier est trop haut
@@ -81,7 +81,7 @@ Module ModImprimer
 		Else
 			ImprimerLigne = False
 		End If
-		e.Graphics.PageUnit = Unite
+		e.Graphics.Restore(Etat)
 		Localisation = Nothing
 		F.Dispose()
 		r = Nothing
@@ -123,7 +123,7 @@ Module ModImprimer
 				F.Alignment = StringAlignment.Center
 		End Select
 
-		Dim Unite As GraphicsUnit = e.Graphics.PageUnit
+		Dim Etat As Drawing2D.GraphicsState = e.Graphics.Save()
 		Dim k As Single = Echelle_Texte(e.Graphics)
 
 		' Ajustement du retour a la ligne, si ce dernier est trop haut
@@ -131,7 +131,7 @@ Module ModImprimer
 		Dimension = New SizeF(Largeur * k, Print_Page_Hauteur * k)
 
 		e.Graphics.MeasureString(Texte, Police, Dimension, F, LigneCharWidth, LigneCharHeight)
-		e.Graphics.PageUnit = Unite
+		e.Graphics.Restore(Etat)
 
 		Dimension = New SizeF(Largeur, LigneCharHeight * FontHeight)
 		r = New RectangleF(Localisation, Dimension)
@@ -150,15 +150,18 @@ Module ModImprimer
 	''' <summary>
 	''' libgdiplus (Mono) ne tient pas compte de PageUnit pour le texte : il le mesure et le place
 	''' dans les unités de la surface, pixels d'une image (aperçu, 96 ppp) ou points d'une
-	''' imprimante (qui annonce pourtant sa résolution). Sous Mono une page en millimètres passe
-	''' donc dans ces unités le temps d'écrire, et la valeur rendue y convertit les millimètres ;
-	''' ailleurs rien ne change (1).
+	''' imprimante (qui annonce pourtant sa résolution), avec des polices dont la taille est comptée
+	''' en pixels de 96 ppp. Sous Mono une page en millimètres passe donc le temps d'écrire en
+	''' pixels, sur une imprimante en points réduits de 72/96 (la police y garde sa taille), et la
+	''' valeur rendue y convertit les millimètres ; l'appelant remet ensuite l'état du Graphics
+	''' (Save, Restore). Ailleurs rien ne change (1).
 	''' </summary>
 	Friend Function Echelle_Texte(ByVal g As Graphics) As Single
 		If Type.GetType("Mono.Runtime") Is Nothing OrElse g.PageUnit <> GraphicsUnit.Millimeter Then Return 1
 		If g.DpiY > 96 Then
 			g.PageUnit = GraphicsUnit.Point
-			Return 72 / 25.4F
+			g.ScaleTransform(72 / 96, 72 / 96)
+			Return 96 / 25.4F
 		End If
 		g.PageUnit = GraphicsUnit.Pixel
 		Return g.DpiY / 25.4F
@@ -197,6 +200,10 @@ Module ModImprimer
 		Gauche = 1
 		Droite = 2
 		Center = 3
+		' Les mêmes alignements sous les noms qu'emploient clsArt et clsFrs.
+		Left = 1
+		Right = 2
+		Centre = 3
 	End Enum
 
 	''' <summary>

@@ -244,6 +244,8 @@ Partial Public Class clsDevis
         ' From here on, any error is skipped and execution continues with the next line.
         On Error Resume Next
         Dim iLoop As Integer
+        ' Le document est créé avant d'y régler le format A4 et les marges, qu'il garde.
+        Printer = New PrintDocument
         'Récupération du format A4
         For iLoop = 0 To (Printer.PrinterSettings.PaperSizes.Count - 1)
             ' The first A4 size the printer offers is used. If there is none, the paper size is
@@ -285,8 +287,6 @@ Partial Public Class clsDevis
 
         Print_MontantTTC_Inter = 0
         Print_MontantHT_Inter = 0
-
-        Printer = New PrintDocument
 
         ' Worked example: if the printable bottom converts to 280 while the page height is 300 and
         ' the bottom margin 15, then 280 < 285, so the bottom margin becomes 300 - 280 + 2 = 22,

@@ -515,7 +515,7 @@ Fin:
         End Select
 
 
-        Dim Unite As GraphicsUnit = e.Graphics.PageUnit
+        Dim Etat As Drawing2D.GraphicsState = e.Graphics.Save()
         Dim k As Single = Echelle_Texte(e.Graphics)
         Pointage = New PointF(X * k, Y * k)
         Sizef = New SizeF(Largeur * k, Hauteur * k)
@@ -536,7 +536,7 @@ Fin:
             ' on a new page.
             ImprimerLigne = False
         End If
-        e.Graphics.PageUnit = Unite
+        e.Graphics.Restore(Etat)
         Pointage = Nothing
         StrFormat.Dispose()
         Rect = Nothing
@@ -584,7 +584,7 @@ Fin:
             End Select
 
 
-            Dim Unite As GraphicsUnit = E.Graphics.PageUnit
+            Dim Etat As Drawing2D.GraphicsState = E.Graphics.Save()
             Dim k As Single = Echelle_Texte(E.Graphics)
             Pointage = New PointF(Colonne(X).X1, Y)
             Sizef = New SizeF(Colonne(X).Largeur * k, (Print_Page_Hauteur - Y) * k)
@@ -596,7 +596,7 @@ Fin:
             Else
                 E.Graphics.MeasureString(CStr(Tab(Row, Colonne(X).Flex_Col)), Police, Sizef, StrFormat, CharFitted, LinesFilled)
             End If
-            E.Graphics.PageUnit = Unite
+            E.Graphics.Restore(Etat)
 
             If LinesFilled * H + Y < Print_Page_Hauteur Then
                 Sizef = New SizeF(Colonne(X).Largeur, LinesFilled * H)

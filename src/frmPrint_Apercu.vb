@@ -90,8 +90,11 @@ Public Class frmPrint_Apercu
     End Sub
 
     Private Sub AllarexBoutonXP2_Click(sender As Object, e As EventArgs) Handles AllarexBoutonXP2.Click
-        Apercu.Document.Print()
+        ' Sous Mono l'aperçu laisse au document son contrôleur d'aperçu, qui ne ferait que redessiner
+        ' l'aperçu : l'aperçu fermé, le document repart vers l'imprimante.
         Me.Close()
+        Apercu.Document.PrintController = New Printing.StandardPrintController
+        Apercu.Document.Print()
     End Sub
 
     Private Sub Apercu_MouseMove(sender As Object, e As MouseEventArgs) Handles Apercu.MouseMove

@@ -233,4 +233,36 @@ Public Class ExportStatsTests
         Fenetre.Close()
     End Sub
 
+    ''' <summary>
+    ''' La grille et le graphique de l'évolution du chiffre d'affaires, imprimés par le bouton
+    ''' Imprimer de l'aperçu : chacun arrive à l'imprimante par défaut et y devient un travail terminé.
+    ''' </summary>
+    <Fact>
+    Public Sub EvolutionDuCA_GrilleEtGraphiqueImprimesDepuisLApercu()
+        BaseAvecFactures()
+        Dim Fenetre = Statistique(Of frmStats_Evolution_CA)(New Date(2026, 11, 1), New Date(2026, 12, 31))
+        For Each Imprimer As Action In {Sub() Cliquer(Fenetre.cmdImprimerCA), Sub() Chart_Imprimer(Fenetre.Chart)}
+            Dim Avant As List(Of String) = TravauxTermines()
+            Assert.Empty(Piloter(Function(F)
+                                     If TypeOf F IsNot frmPrint_Apercu Then Return False
+                                     CType(F, frmPrint_Apercu).AllarexBoutonXP2.PerformClick()
+                                     Return True
+                                 End Function, Imprimer))
+            Dim Fin As Date = Now.AddSeconds(30)
+            Do While TravauxTermines().Except(Avant).Count = 0 AndAlso Now < Fin
+                Threading.Thread.Sleep(500)
+            Loop
+            Assert.NotEmpty(TravauxTermines().Except(Avant))
+        Next
+        Fenetre.Close()
+    End Sub
+
+    ''' <summary>Les numéros des travaux terminés des imprimantes (lpstat -W completed).</summary>
+    Private Shared Function TravauxTermines() As List(Of String)
+        Dim Lpstat As Process = Process.Start(New ProcessStartInfo("lpstat", "-W completed -o") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim Travaux = Lpstat.StandardOutput.ReadToEnd().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(Ligne) Ligne.Split(" "c)(0)).ToList()
+        Lpstat.WaitForExit()
+        Return Travaux
+    End Function
+
 End Class

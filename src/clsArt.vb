@@ -847,10 +847,10 @@ hell:
         Dim Print_X_Tableau_Premiere_Colonne As Single = 10
         Dim Print_Sous_Total_HT As Single = 0
 
-        ImprimerLigne(ModDatabase.GetConfigValeur("SOC_RAISONSOCIALE") & " - Impression du " & ModDate.FormatDate(Now) & " - Page : " & Print_Page, Font10, Printer_Alignement.Droite, e, Print_X, Print_Y_Max - 10, Print_Tableau_Largeur, Print_Y_Max)
+        ImprimerLigne(ModDatabase.GetConfigValeur("SOC_RAISONSOCIALE") & " - Impression du " & ModDate.FormatDate(Now) & " - Page : " & Print_Page, Font10, Printer_Alignement.Right, e, Print_X, Print_Y_Max - 10, Print_Tableau_Largeur, Print_Y_Max)
         Print_Page += 1
         If Print_Etape = 1 Then
-            If ImprimerLigne("Fiche Article", Font14b, Printer_Alignement.Gauche, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max) = False Then
+            If ImprimerLigne("Fiche Article", Font14b, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max) = False Then
                 e.HasMorePages = True
                 Exit Sub
             Else
@@ -859,7 +859,7 @@ hell:
             End If
         End If
         If Print_Etape = 2 Then
-            If ImprimerLigne(Art.Art_Libelle, Font12i, Printer_Alignement.Gauche, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
+            If ImprimerLigne(Art.Art_Libelle, Font12i, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
                 e.HasMorePages = True
                 Exit Sub
             Else
@@ -869,7 +869,7 @@ hell:
         End If
         If Print_Etape = 3 Then
             Dim ART_Fam As New clsArt_Fam
-            If ImprimerLigne("Famille : " & ART_Fam.GetNomFamille(Art.Art_Fam_ID), Font10, Printer_Alignement.Gauche, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
+            If ImprimerLigne("Famille : " & ART_Fam.GetNomFamille(Art.Art_Fam_ID), Font10, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
                 ART_Fam = Nothing
                 e.HasMorePages = True
                 Exit Sub
@@ -881,7 +881,7 @@ hell:
 
         End If
         If Print_Etape = 4 Then
-            If ImprimerLigne("Référence : " & Art.Art_Reference, Font10, Printer_Alignement.Gauche, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
+            If ImprimerLigne("Référence : " & Art.Art_Reference, Font10, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
                 e.HasMorePages = True
                 Exit Sub
             Else
@@ -891,7 +891,7 @@ hell:
 
         End If
         If Print_Etape = 5 Then
-            If ImprimerLigne("Référence Fournisseur : " & Art.Art_ReferenceFRS, Font10, Printer_Alignement.Gauche, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
+            If ImprimerLigne("Référence Fournisseur : " & Art.Art_ReferenceFRS, Font10, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
                 e.HasMorePages = True
                 Exit Sub
             Else
@@ -902,7 +902,7 @@ hell:
         End If
         If Print_Etape = 6 Then
             Dim ART_Unite As New clsUnite
-            If ImprimerLigne("Unité : " & ART_Unite.GetLibelle(Art.Unite_ID), Font10, Printer_Alignement.Gauche, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
+            If ImprimerLigne("Unité : " & ART_Unite.GetLibelle(Art.Unite_ID), Font10, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
 
                 e.HasMorePages = True
                 ART_Unite = Nothing
@@ -916,7 +916,7 @@ hell:
         End If
         If Print_Etape = 7 Then
             Dim ART_TVA As New clsTVA
-            If ImprimerLigne("Taux de TVA par défaut : " & ART_TVA.GetLibelle(Art.TVA_ID), Font10, Printer_Alignement.Gauche, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
+            If ImprimerLigne("Taux de TVA par défaut : " & ART_TVA.GetLibelle(Art.TVA_ID), Font10, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
                 e.HasMorePages = True
                 ART_TVA = Nothing
                 Exit Sub
@@ -927,7 +927,7 @@ hell:
             End If
         End If
         If Print_Etape = 8 Then
-            If ImprimerLigne("Commentaires : " & Art.Art_Commentaire, Font10, Printer_Alignement.Gauche, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
+            If ImprimerLigne("Commentaires : " & Art.Art_Commentaire, Font10, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
                 e.HasMorePages = True
                 Exit Sub
             Else
@@ -938,7 +938,7 @@ hell:
         End If
         If Print_Etape = 9 Then
             For i = Print_SousEtape To Art.Art_Caract.Count
-                If ImprimerLigne(CType(Art.Art_Caract.Item(i), sArt_Caract).Art_Caract & " : " & CType(Art.Art_Caract.Item(i), sArt_Caract).Art_Valeur, Font10, Printer_Alignement.Gauche, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
+                If ImprimerLigne(CType(Art.Art_Caract.Item(i), sArt_Caract).Art_Caract & " : " & CType(Art.Art_Caract.Item(i), sArt_Caract).Art_Valeur, Font10, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
                     e.HasMorePages = True
                     Exit Sub
                 Else
@@ -951,14 +951,14 @@ hell:
         If Print_Etape = 10 Then
             For i = Print_SousEtape To Art.Art_Prix.Count
                 If CType(Art.Art_Prix.Item(i), sArt_Prix).Art_Qte_Min = -1 Then
-                    If ImprimerLigne("Prix unitaire HT : " & ModNombre.FormatNombre(CType(Art.Art_Prix.Item(i), sArt_Prix).Art_Prix) & " " & ModDatabase.GetConfigValeur("CONF_TAXE_MONNAIE_SIGLE"), Font10, Printer_Alignement.Gauche, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
+                    If ImprimerLigne("Prix unitaire HT : " & ModNombre.FormatNombre(CType(Art.Art_Prix.Item(i), sArt_Prix).Art_Prix) & " " & ModDatabase.GetConfigValeur("CONF_TAXE_MONNAIE_SIGLE"), Font10, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
                         e.HasMorePages = True
                         Exit Sub
                     Else
                         Print_Y += Font10.GetHeight(e.Graphics)
                     End If
                 Else
-                    If ImprimerLigne("Prix unitaire HT (de " & ModNombre.FormatNombre(CType(Art.Art_Prix.Item(i), sArt_Prix).Art_Qte_Min) & " à " & ModNombre.FormatNombre(CType(Art.Art_Prix.Item(i), sArt_Prix).Art_Qte_Max) & ") : " & ModNombre.FormatNombre(CType(Art.Art_Prix.Item(i), sArt_Prix).Art_Prix) & " " & ModDatabase.GetConfigValeur("CONF_TAXE_MONNAIE_SIGLE"), Font10, Printer_Alignement.Gauche, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
+                    If ImprimerLigne("Prix unitaire HT (de " & ModNombre.FormatNombre(CType(Art.Art_Prix.Item(i), sArt_Prix).Art_Qte_Min) & " à " & ModNombre.FormatNombre(CType(Art.Art_Prix.Item(i), sArt_Prix).Art_Qte_Max) & ") : " & ModNombre.FormatNombre(CType(Art.Art_Prix.Item(i), sArt_Prix).Art_Prix) & " " & ModDatabase.GetConfigValeur("CONF_TAXE_MONNAIE_SIGLE"), Font10, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
                         e.HasMorePages = True
                         Exit Sub
                     Else

@@ -1,4 +1,4 @@
-Imports PrileTor.ModCombo
+Imports ClassComboVariables.ModCombo
 
 Partial Public Class clsFact
 

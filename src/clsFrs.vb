@@ -610,7 +610,7 @@ Public Class clsFrs
         e.Graphics.PageUnit = GraphicsUnit.Millimeter
 
         ' Entête
-        ImprimerLigne(ModDatabase.GetConfigValeur("SOC_RAISONSOCIALE") & " - Impression du " & FormatDate(Now) & " - Page : " & Print_Page, Font_ArtDescription, Printer_Alignement.Center, e, Print_L, Print_Y, Print_Tl, Print_Ptl)
+        ImprimerLigne(ModDatabase.GetConfigValeur("SOC_RAISONSOCIALE") & " - Impression du " & FormatDate(Now) & " - Page : " & Print_Page, Font_ArtDescription, Printer_Alignement.Centre, e, Print_L, Print_Y, Print_Tl, Print_Ptl)
         Print_Page += 1
 
         ' Titre Facture

@@ -826,7 +826,8 @@ Partial Public Class frmFACT_Modifier
                 tva = Nothing
                 'Raffraichir
                 If Raffraichir = True Then Raffraichir_Montants = True
-                ' A rate change recalculates the footer but leaves the row heights as they are.
+                ' A rate change redraws the line's amounts but does not ask for the invoice total
+                ' to be refreshed.
                 If Raffraichir = True Then Raffraichir_Total = False
 
             Case eTabCorp_TypeColonne.Unite

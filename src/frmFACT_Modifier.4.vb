@@ -38,7 +38,7 @@ Partial Public Class frmFACT_Modifier
 
 #Region "TAB CORP"
 
-    Private Sub TabCorp_BeforeEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles TabCorp.BeforeEdit
+    Private Sub TabCorp_BeforeEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs)
         If Not TABCorp_CanEdit(e.Col, e.Row) Then e.Cancel = True : Exit Sub
     End Sub
 
@@ -74,7 +74,7 @@ Partial Public Class frmFACT_Modifier
     End Function
 
 
-    Private Sub TabCorp_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles TabCorp.Paint
+    Private Sub TabCorp_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
         ' Repositioning on every paint keeps the buttons over their cells after scrolling or
         ' resizing.
         TabCorp_Bouton_Raffraichir()
@@ -138,7 +138,7 @@ Partial Public Class frmFACT_Modifier
         '
     End Sub
     '
-    Private Sub TabCorp_KeyUpEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.KeyEditEventArgs) Handles TabCorp.KeyUpEdit
+    Private Sub TabCorp_KeyUpEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.KeyEditEventArgs)
 
         If (e.Control Or e.Shift) And e.KeyCode = Keys.Enter Then
 
@@ -436,7 +436,7 @@ Partial Public Class frmFACT_Modifier
 
     End Sub
 
-    Private Sub TabCorp_Click(sender As Object, e As EventArgs) Handles TabCorp.Click
+    Private Sub TabCorp_Click(sender As Object, e As EventArgs)
         '
         If TabCorp.Row < 1 Or TabCorp.Col < 1 Then Exit Sub
         ' Number and name cells open only on double-click, so a single click can still select
@@ -485,7 +485,7 @@ Partial Public Class frmFACT_Modifier
         TabCorp.StartEditing(Row, Col)
     End Sub
 
-    Private Sub TabCorp_DoubleClick(sender As Object, e As EventArgs) Handles TabCorp.DoubleClick
+    Private Sub TabCorp_DoubleClick(sender As Object, e As EventArgs)
         '
         Dim Col, Row As Integer
 

@@ -535,6 +535,12 @@ Suivant:
 		' elle garde ici sa taille dessinée.
 		Me.AutoSize = False
 		Tab_Afficher(0)
+		' Les gestionnaires de la grille du corps écrits sans Handles (frmFACT_Modifier.4) y sont branchés.
+		AddHandler TabCorp.BeforeEdit, AddressOf TabCorp_BeforeEdit
+		AddHandler TabCorp.Paint, AddressOf TabCorp_Paint
+		AddHandler TabCorp.KeyUpEdit, AddressOf TabCorp_KeyUpEdit
+		AddHandler TabCorp.Click, AddressOf TabCorp_Click
+		AddHandler TabCorp.DoubleClick, AddressOf TabCorp_DoubleClick
 		Tab_Commentaire_Afficher(0)
 		frmFACT_Modifier_SizeChanged(sender, e)
 	End Sub

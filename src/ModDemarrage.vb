@@ -32,6 +32,9 @@ Module ModDemarrage
         UtilisateurEncours.Identification()
         If Quitte Then Exit Sub
 
+        ' Sauvegarde automatique (frmbackup) quand sa périodicité est écoulée.
+        Sauvegarde_Echue()
+
         ' Alertes de règlement en retard au lancement (frmConf_Regl_Alerte).
         If GetConfigValeur("REGLEMENT_ALERTE") = "1" Then Call New clsRegl().REGL_Alerte(False)
         ' Echéances d'abonnements à facturer : la fenêtre ne s'ouvre que s'il y en a.
@@ -41,6 +44,30 @@ Module ModDemarrage
         If GetConfigValeur("CONF_ECOMMERCE") = "1" Then Call New clsFact().Ecommerce_Synchroniser()
 
         Application.Run(New frmPrincipal)
+    End Sub
+
+    ''' <summary>
+    ''' Sauvegarde automatique : quand les sauvegardes sont activées sur ce poste (frmbackup) et que
+    ''' la périodicité est écoulée depuis la dernière (lastbackup, jj/mm/aaaa), la sauvegarde est
+    ''' faite comme par le bouton Sauvegarder de frmbackup, avec ses réglages.
+    ''' </summary>
+    Public Sub Sauvegarde_Echue()
+        Dim Config As New ClsConfigXML
+        Dim Derniere As String = Config.GetValue("backup", "lastbackup")
+        Dim Echeance As Date = Date.MinValue
+        If ModDate.iSDate(Derniere) Then Echeance = Date.ParseExact(Derniere, "d/M/yyyy", Globalization.CultureInfo.InvariantCulture)
+        Select Case Config.GetValue("backup", "periode")
+            Case "Journalière" : Echeance = Echeance.AddDays(1)
+            Case "Hebdomadaire" : Echeance = Echeance.AddDays(7)
+            Case "Mensuelle" : Echeance = Echeance.AddMonths(1)
+            Case Else : Exit Sub
+        End Select
+        If Config.GetValue("backup", "isbackup") <> "1" OrElse Echeance > Date.Today Then Exit Sub
+
+        Dim Sauvegarde As New frmbackup
+        Sauvegarde.Show()
+        Sauvegarde.cmdSauvegarder.PerformClick()
+        Sauvegarde.Dispose()
     End Sub
 
 End Module

@@ -305,13 +305,14 @@ Public Module ModGeneral
 
 #Region "Télécopie"
     ''' <summary>
-    ''' Demande le destinataire (prérempli avec Nom et Numero) puis envoie Document au serveur de
-    ''' télécopie choisi.
+    ''' Demande le destinataire (prérempli avec Nom et Numero, le serveur avec celui que l'assistant
+    ''' de premier lancement a enregistré) puis envoie Document au serveur de télécopie choisi.
     ''' </summary>
     Public Sub Faxer(ByVal Document As String, ByVal Nom As String, ByVal Numero As String)
         Dim Frm As New frmFAX_Destinataire
         Frm.txtDestinataire.Text = Nom
         Frm.txtNumero.Text = Numero
+        Frm.txtServeurFax.Text = GetConfigValeur("CONFIG_SERVEUR_FAX")
         If Frm.ShowDialog() = DialogResult.OK Then
             Dim Fax As New FaxService.FaxServer
             Fax.Connect(Frm.txtServeurFax.Text)

@@ -57,6 +57,10 @@ Public Class frmPrincipal
                                          Dim Client As New ClsClient
                                          If Client.SelectionnerClient() Then Client.Supprimer(Client.ClientEnCours.Client_ID)
                                      End Sub)
+        Entree(Clients, "Imprimer une fiche", Sub()
+                                                  Dim Client As New ClsClient
+                                                  If Client.SelectionnerClient() Then Client.Imprimer(Client.ClientEnCours.Client_ID)
+                                              End Sub)
         Entree(Clients, "Importer", Sub() Call New ClsClient().Importer())
         Entree(Clients, "Exporter (.xls)", Sub() Call New ClsClient().CLT_Exporter_XLS())
 
@@ -66,11 +70,23 @@ Public Class frmPrincipal
                                                If Fournisseur.SelectionnerFRS() Then Fournisseur.Modifier(Fournisseur.FrsEnCours.Frs_ID)
                                            End Sub)
         Entree(Fournisseurs, "Ajouter", Sub() Call New clsFrs().Ajouter())
+        Entree(Fournisseurs, "Supprimer", Sub()
+                                              Dim Fournisseur As New clsFrs
+                                              If Fournisseur.SelectionnerFRS() Then Fournisseur.Supprimer(Fournisseur.FrsEnCours.Frs_ID)
+                                          End Sub)
+        Entree(Fournisseurs, "Imprimer une fiche", Sub()
+                                                       Dim Fournisseur As New clsFrs
+                                                       If Fournisseur.SelectionnerFRS() Then Fournisseur.Imprimer(Fournisseur.FrsEnCours.Frs_ID)
+                                                   End Sub)
         Entree(Fournisseurs, "Factures fournisseurs", Sub() Call New clsFRS_Fact().AfficherFacture())
 
         Dim Articles As ToolStripMenuItem = Rubrique("Articles", ClsUtilisateur.eDroits.Articles)
         Entree(Articles, "Rechercher", Sub() Call New clsArt().Selectionner())
         Entree(Articles, "Ajouter", Sub() Call New clsArt().Ajouter())
+        Entree(Articles, "Imprimer une fiche", Sub()
+                                                   Dim Article As New clsArt
+                                                   If Article.Selectionner() Then Article.Imprimer(Article.Art.Art_ID)
+                                               End Sub)
         Entree(Articles, "Importer", Sub() Call New clsArt().Importer())
         Entree(Articles, "Stock", Sub() Call New clsArt().Stock_Afficher())
         Entree(Articles, "Entrées de stock", Sub() Call New clsArt().ART_Stock_Entree_Gestion())
@@ -88,6 +104,10 @@ Public Class frmPrincipal
                                                             Dim FACT_ID As String = Facture.TransfertDevis(DEVIS_ID)
                                                             If FACT_ID <> "0" Then Facture.AfficheAction(FACT_ID)
                                                         End Sub)
+        Entree(Devis, "Supprimer un devis", Sub()
+                                                Dim DEVIS_ID As String = Devis_Choisir("Supprimer un devis")
+                                                If DEVIS_ID <> "" Then Call New clsDevis().Supprimer(DEVIS_ID)
+                                            End Sub)
 
         Dim Factures As ToolStripMenuItem = Rubrique("Factures", ClsUtilisateur.eDroits.Facturation)
         Entree(Factures, "Nouvelle facture ou avoir", Sub() Call New clsFact().Ajouter())
@@ -95,11 +115,19 @@ Public Class frmPrincipal
                                                    Dim Facture As New clsFact
                                                    If Facture.SelectionnerFacture() Then Facture.Modifier(Facture.FactureEnCours.Fact_ID)
                                                End Sub)
+        Entree(Factures, "Supprimer une facture", Sub()
+                                                      Dim Facture As New clsFact
+                                                      If Facture.SelectionnerFacture() Then Facture.Supprimer(Facture.FactureEnCours.Fact_ID)
+                                                  End Sub)
 
         Dim Reglements As ToolStripMenuItem = Rubrique("Règlements", ClsUtilisateur.eDroits.Règlements)
         Entree(Reglements, "Règlement client", Sub() Call New clsRegl().AjouterReglementClient())
         Entree(Reglements, "Règlement fournisseur", Sub() Call New clsRegl().AjouterReglementFrs())
         Entree(Reglements, "Autre règlement", Sub() Call New clsRegl().AjouterReglementDivers())
+        Entree(Reglements, "Modifier un autre règlement", Sub()
+                                                              Dim REGL_ID As String = ReglDivers_Choisir("Modifier un autre règlement")
+                                                              If REGL_ID <> "" Then Call New clsRegl().Modifier(REGL_ID)
+                                                          End Sub)
         Entree(Reglements, "Historique client", Sub() Call New clsRegl().HistoriqueClient())
         Entree(Reglements, "Historique fournisseur", Sub() Call New clsRegl().HistoriqueFrs())
         Entree(Reglements, "Relevé client", Sub()
@@ -180,26 +208,45 @@ Public Class frmPrincipal
     ''' si l'on annule ou si le numéro ne correspond à aucun devis.
     ''' </summary>
     Private Function Devis_Choisir(ByVal Titre As String) As String
+        Return Choisir("Numéro du devis :", Titre, "SELECT TOP 1 DEVIS_Num FROM DEVIS ORDER BY DEVIS_ID DESC", "SELECT DEVIS_ID FROM DEVIS WHERE DEVIS_Num=?", "Le devis ")
+    End Function
+
+    ''' <summary>
+    ''' Demande le libellé d'un autre règlement (tiers Divers ; celui du dernier est proposé) et rend
+    ''' l'identifiant du dernier qui le porte, ou "" si l'on annule ou si aucun ne le porte.
+    ''' </summary>
+    Private Function ReglDivers_Choisir(ByVal Titre As String) As String
+        Return Choisir("Libellé du règlement :", Titre, "SELECT TOP 1 REGL_Libelle FROM REGL, REGLDet WHERE REGL.REGL_ID=REGLDet.REGL_ID AND TIERS_Type=? ORDER BY REGL.REGL_ID DESC", "SELECT TOP 1 REGL.REGL_ID FROM REGL, REGLDet WHERE REGL.REGL_ID=REGLDet.REGL_ID AND TIERS_Type=? AND REGL_Libelle=? ORDER BY REGL.REGL_ID DESC", "Le règlement ", CInt(clsRegl.eReglDet_Tiers_Type.Divers))
+    End Function
+
+    ''' <summary>
+    ''' Demande Question (la valeur que SQL_Dernier lit est proposée) et rend ce que SQL_Choisi lit
+    ''' pour la réponse, ou "" si l'on annule ou si rien n'y correspond. Les marqueurs ? des deux SQL
+    ''' reçoivent Valeurs, puis, dans SQL_Choisi, la réponse.
+    ''' </summary>
+    Private Function Choisir(ByVal Question As String, ByVal Titre As String, ByVal SQL_Dernier As String, ByVal SQL_Choisi As String, ByVal Absent As String, ByVal ParamArray Valeurs() As Object) As String
         Dim DB As New ClsDatabase
         Dim Num As String = ""
-        Dim DEVIS_ID As String = ""
+        Dim ID As String = ""
 
-        DB.SQL = "SELECT TOP 1 DEVIS_Num FROM DEVIS ORDER BY DEVIS_ID DESC"
+        DB.SQL = SQL_Dernier
+        For Each Valeur As Object In Valeurs : DB.Parametre(Valeur) : Next
         DB.Reader()
-        If DB.Reader_Next Then Num = DB.Read("DEVIS_Num")
+        If DB.Reader_Next Then Num = DB.Read(0)
         DB.Reader_Close()
 
-        Num = InputBox("Numéro du devis :", Titre, Num)
+        Num = InputBox(Question, Titre, Num)
         If Num <> "" Then
-            DB.SQL = "SELECT DEVIS_ID FROM DEVIS WHERE DEVIS_Num=?"
+            DB.SQL = SQL_Choisi
+            For Each Valeur As Object In Valeurs : DB.Parametre(Valeur) : Next
             DB.Parametre(Num)
             DB.Reader()
-            If DB.Reader_Next Then DEVIS_ID = DB.Read("DEVIS_ID")
+            If DB.Reader_Next Then ID = DB.Read(0)
             DB.Reader_Close()
-            If DEVIS_ID = "" Then MsgBox("Le devis " & Num & " n'existe pas !")
+            If ID = "" Then MsgBox(Absent & Num & " n'existe pas !")
         End If
         DB.Dispose()
-        Return DEVIS_ID
+        Return ID
     End Function
 
 End Class

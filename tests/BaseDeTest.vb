@@ -7,7 +7,7 @@ Imports System.Windows.Forms
 ''' <summary>
 ''' Une base neuve pour chaque test : la base vide du programme (Ressources\bd.mdb) remplie une fois
 ''' par PeuplerBD, l'étape de l'assistant de premier lancement, puis copiée. Et ce que les tests
-''' partagent : Piloter, qui répond aux fenêtres que le programme ouvre, et ConfigTemporaire.
+''' partagent : Piloter, qui répond aux fenêtres que le programme ouvre, Menu, Saisie et ConfigTemporaire.
 ''' </summary>
 Public Module BaseDeTest
 
@@ -87,6 +87,19 @@ Public Module BaseDeTest
         End Try
         Assert.Equal("", Erreur)
         Return Messages
+    End Function
+
+    ''' <summary>Clique l'entrée Entree de la rubrique Rubrique du menu de la fenêtre principale.</summary>
+    Public Sub Menu(ByVal Principal As frmPrincipal, ByVal Rubrique As String, ByVal Entree As String)
+        Dim Item = Principal.MainMenuStrip.Items.Cast(Of ToolStripMenuItem)().First(Function(x) x.Text = Rubrique)
+        Item.DropDownItems.Cast(Of ToolStripItem)().First(Function(x) x.Text = Entree).PerformClick()
+    End Sub
+
+    ''' <summary>Valide la boîte de saisie (InputBox) F avec Texte, ou avec ce qu'elle propose si Texte est Nothing.</summary>
+    Public Function Saisie(ByVal F As Form, ByVal Texte As String) As Boolean
+        If Texte IsNot Nothing Then F.Controls.OfType(Of TextBox)().Single().Text = Texte
+        F.AcceptButton.PerformClick()
+        Return True
     End Function
 
     ''' <summary>

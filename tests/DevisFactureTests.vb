@@ -79,6 +79,20 @@ Public Class DevisFactureTests
         Return Devis.DevisEnCours.Devis_ID
     End Function
 
+    ''' <summary>Les valeurs de la première colonne que SQL lit.</summary>
+    Private Shared Function Lire(ByVal SQL As String) As List(Of String)
+        Dim Valeurs As New List(Of String)
+        Dim DB As New ClsDatabase
+        DB.SQL = SQL
+        DB.Reader()
+        While DB.Reader_Next
+            Valeurs.Add(CStr(DB.Read(0)))
+        End While
+        DB.Reader_Close()
+        DB.Dispose()
+        Return Valeurs
+    End Function
+
     Private Shared Function Pied(ByVal Devis As clsDevis, ByVal Type As String) As Decimal
         For Each P As clsDevis.sDevis_Pied In Devis.DevisEnCours.Devis_Pied
             If P.Devis_Pied_Type = Type Then Return P.Devis_Pied_Montant
@@ -200,6 +214,57 @@ Public Class DevisFactureTests
                                                          End Function, Sub() Retour = Devis.Ajouter(), DialogResult.OK, Delai))
         Assert.False(Retour)
         Assert.Contains("Vous devez saisir le nom du client !", Message)
+    End Sub
+
+    ' Devis > Supprimer un devis : le numéro est demandé comme pour "Ouvrir un devis" ; un devis qui
+    ' n'est pas le dernier est refusé, le dernier est supprimé avec ses lignes une fois confirmé.
+    <Fact>
+    Public Sub DevisSupprimeDepuisLeMenu_SeulLeDernier()
+        BaseDeTest.Nouvelle()
+        Articles()
+        Dim Premier As String = DevisDeDeuxArticles()
+        Dim Dernier As String = DevisDeDeuxArticles()
+        Dim Principal As New frmPrincipal
+        Dim Numero As String = "DEVIS000001"
+        Dim Supprimer = Function() Piloter(Function(F) Saisie(F, Numero), Sub() Menu(Principal, "Devis", "Supprimer un devis"), Delai:=Delai)
+
+        Assert.Equal({"Vous ne pouvez supprimer que le dernier devis émis !"}, Supprimer())
+        Numero = Nothing
+        Assert.Equal({"Etes-vous sûr de vouloir supprimer ce devis ?"}, Supprimer())
+        Principal.Dispose()
+        Assert.Equal({Premier}, Lire("SELECT DEVIS_ID FROM DEVIS"))
+        Assert.Empty(Lire("SELECT DEVIS_ID FROM DEVIS_DETAIL WHERE DEVIS_ID=" & Dernier))
+        Assert.Equal(1, Souche_GetLast(eSouche.Devis))
+    End Sub
+
+    ' Factures > Supprimer une facture, choisie dans frmFACT_Selectionner parmi celles de son
+    ' client : une facture qui n'est pas la dernière est refusée, la dernière est supprimée.
+    <Fact>
+    Public Sub FactureSupprimeeDepuisLeMenu_SeuleLaDerniere()
+        BaseDeTest.Nouvelle()
+        Articles()
+        Dim Factures As New List(Of String)
+        For Each DEVIS_ID As String In {DevisDeDeuxArticles(), DevisDeDeuxArticles()}
+            Assert.Empty(Piloter(Function(F)
+                                     If TypeOf F IsNot frmFACT_Transfert Then Return False
+                                     CType(F, frmFACT_Transfert).cmdValider.PerformClick()
+                                     Return True
+                                 End Function, Sub() Factures.Add(New clsFact().TransfertDevis(DEVIS_ID)), Delai:=Delai))
+        Next
+        Dim Principal As New frmPrincipal
+        Dim Supprimer = Function(FACT_ID As String) Piloter(Function(F)
+                                                                Dim S As frmFACT_Selectionner = F
+                                                                S.Init(Lire("SELECT CLIENT_ID FROM FACT WHERE FACT_ID=" & FACT_ID).Single())
+                                                                S.TabFact.Row = 1
+                                                                S.cmdSelectionner.PerformClick()
+                                                                Return True
+                                                            End Function, Sub() Menu(Principal, "Factures", "Supprimer une facture"), Delai:=Delai)
+
+        Assert.Equal({"Vous ne pouvez supprimer que la dernière facture émise !"}, Supprimer(Factures(0)))
+        Assert.Equal({"Etes-vous sûr de vouloir supprimer cette facture ?"}, Supprimer(Factures(1)))
+        Principal.Dispose()
+        Assert.Equal({Factures(0)}, Lire("SELECT FACT_ID FROM FACT"))
+        Assert.Empty(Lire("SELECT FACT_ID FROM FACT_DETAIL WHERE FACT_ID=" & Factures(1)))
     End Sub
 
 #End Region

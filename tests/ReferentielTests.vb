@@ -24,11 +24,6 @@ Public Class ReferentielTests
         Return Enumerable.Range(1, Grille.Rows - 1).First(Function(i) CStr(Grille(i, Col)) = Texte)
     End Function
 
-    Private Shared Sub Menu(ByVal Principal As frmPrincipal, ByVal Rubrique As String, ByVal Entree As String)
-        Dim Item = Principal.MainMenuStrip.Items.Cast(Of ToolStripMenuItem)().First(Function(x) x.Text = Rubrique)
-        Item.DropDownItems.Cast(Of ToolStripItem)().First(Function(x) x.Text = Entree).PerformClick()
-    End Sub
-
     Private Shared Function Valeur(ByVal SQL As String) As Object
         Dim DB As New ClsDatabase
         DB.SQL = SQL
@@ -341,6 +336,67 @@ Public Class ReferentielTests
         End Using
         Assert.Equal({"Vous devez saisir le numéro de livraison !", "Etes-vous sûr de vouloir supprimer cette entrée et restaurer le stock ?"}, Messages)
         Assert.Equal({15D, 18D, 36D, 10D}, Vus)
+    End Sub
+
+    ' Fournisseurs > Supprimer : sans confirmation le fournisseur reste ; confirmé, il quitte la
+    ' liste des fournisseurs actifs.
+    <Fact>
+    Public Sub Fournisseur_SupprimeDepuisLeMenu()
+        BaseDeTest.Nouvelle()
+        Dim Fournisseur As New clsFrs
+        Assert.True(Fournisseur.Ajouter("Grossiste Nord", "12 quai de la Gare", "1"))
+        Dim Principal As New frmPrincipal
+        Dim Supprimer = Function(Reponse As DialogResult) Piloter(Function(F As Form)
+                                                                      Dim S = DirectCast(F, frmFRS_Selectionner)
+                                                                      S.TabFRS.Row = 1
+                                                                      Cliquer(S.cmdSelectionner)
+                                                                      Return True
+                                                                  End Function, Sub() Menu(Principal, "Fournisseurs", "Supprimer"), Reponse)
+
+        Assert.Equal({"Etes-vous sûr de vouloir supprimer ce fournisseur ?"}, Supprimer(DialogResult.No))
+        Assert.Equal(0, CInt(Valeur("SELECT FRS_Actif FROM FRS WHERE FRS_ID=" & Fournisseur.FrsEnCours.Frs_ID)))
+        Assert.Equal({"Etes-vous sûr de vouloir supprimer ce fournisseur ?"}, Supprimer(DialogResult.Yes))
+        Principal.Dispose()
+        Assert.Equal(0, CInt(Valeur("SELECT COUNT(*) FROM FRS WHERE FRS_Actif=0")))
+    End Sub
+
+    ' Clients, Fournisseurs et Articles > Imprimer une fiche : la fiche choisie dans la fenêtre de
+    ' sélection s'ouvre en aperçu (frmPrint_Apercu), dont le document s'imprime sur une page.
+    <Fact>
+    Public Sub Fiches_ImprimeesDepuisLeMenu()
+        BaseDeTest.Nouvelle()
+        Assert.True(New ClsClient().Ajouter("Boulangerie Martin", "10 rue Neuve", "1"))
+        Assert.True(New clsFrs().Ajouter("Grossiste Nord", "12 quai de la Gare", "1"))
+        Dim DB As New ClsDatabase
+        DB.SQL = "INSERT INTO ART (ART_Reference, ART_Libelle, ART_ReferenceFRS, ART_Commentaire, TVA_ID, UNITE_ID, ART_FAM_ID, ART_Actif, ART_IsStock, ART_Stock, ART_IsStock_Alerte, ART_Stock_Alerte) VALUES ('VIS', 'Vis inox', 'GN-4040', '', 4, 1, 1, 0, 0, 0, 0, 0)"
+        DB.Execute()
+        DB.Dispose()
+        Dim Principal As New frmPrincipal
+        For Each Rubrique As String In {"Clients", "Fournisseurs", "Articles"}
+            Dim Pages As Integer = 0
+            Assert.Empty(Piloter(Function(F As Form)
+                                     If TypeOf F Is frmPrint_Apercu Then
+                                         Dim Controleur As New Drawing.Printing.PreviewPrintController
+                                         Dim Document = DirectCast(F, frmPrint_Apercu).Apercu.Document
+                                         Document.PrintController = Controleur
+                                         Document.Print()
+                                         Pages = Controleur.GetPreviewPageInfo().Length
+                                         F.Close()
+                                     ElseIf TypeOf F Is frmClient_Selectionner Then
+                                         DirectCast(F, frmClient_Selectionner).TabClient.Row = 1
+                                         Cliquer(DirectCast(F, frmClient_Selectionner).cmdSelectionner)
+                                     ElseIf TypeOf F Is frmFRS_Selectionner Then
+                                         DirectCast(F, frmFRS_Selectionner).TabFRS.Row = 1
+                                         Cliquer(DirectCast(F, frmFRS_Selectionner).cmdSelectionner)
+                                     Else
+                                         DirectCast(F, frmART_Selectionner).TabArt.Row = 1
+                                         Cliquer(DirectCast(F, frmART_Selectionner).CmdSelectionne)
+                                     End If
+                                     Return True
+                                 End Function, Sub() Menu(Principal, Rubrique, "Imprimer une fiche")))
+            Assert.Equal(1, Pages)
+        Next
+        Principal.Dispose()
     End Sub
 
 End Class

@@ -168,6 +168,38 @@ Public Class ReglementsTests
         Assert.Equal(3, Lire("SELECT FACT_ID FROM FACT WHERE FACT_ID<>" & Modele).Count)
     End Sub
 
+    ' Règlements > Modifier un autre règlement : le libellé est demandé (celui du dernier est
+    ' proposé) ; un libellé inconnu est signalé, puis le règlement qui le porte reçoit son montant.
+    <Fact>
+    Public Sub AutreReglement_ModifieDepuisLeMenu()
+        BaseDeTest.Nouvelle()
+        For Each Libelle As String In {"Loyer atelier", "Assurance"}
+            Assert.Empty(Piloter(Function(F As Form)
+                                     Dim M = DirectCast(F, frmREGL_Divers_Modifier)
+                                     M.txtREGL_Libelle.Text = Libelle
+                                     M.txtREGLDetLiibelle.Text = "Décembre"
+                                     M.txtMontant.Text = "-100,00"
+                                     M.CmdAjouter.PerformClick()
+                                     Return True
+                                 End Function, Sub() Assert.True(New clsRegl().AjouterReglementDivers())))
+        Next
+        Dim Principal As New frmPrincipal
+        Dim Choix As String = "Electricité"
+        Dim Modifier = Function() Piloter(Function(F As Form)
+                                              If TypeOf F IsNot frmREGL_Divers_Modifier Then Return Saisie(F, Choix)
+                                              Dim M = DirectCast(F, frmREGL_Divers_Modifier)
+                                              M.txtMontant.Text = "-800,00"
+                                              M.cmdModifier.PerformClick()
+                                              Return True
+                                          End Function, Sub() Menu(Principal, "Règlements", "Modifier un autre règlement"))
+
+        Assert.Equal({"Le règlement Electricité n'existe pas !"}, Modifier())
+        Choix = "Loyer atelier"
+        Assert.Empty(Modifier())
+        Principal.Dispose()
+        Assert.Equal({-800D, -100D}, Lire("SELECT Montant FROM REGL, REGLDet WHERE REGL.REGL_ID=REGLDet.REGL_ID ORDER BY REGL.REGL_ID").Select(Function(L) CDec(L(0))))
+    End Sub
+
     ''' <summary>
     ''' Les règles d'échéance de clsRegl.InitReglement : décalage en jours, fin de mois, jour fixe
     ''' du mois (reporté au mois suivant une fois passé) ; et la part due qui reste sur la dernière

@@ -221,4 +221,29 @@ Public Class SauvegardeTests
         DB.Dispose()
     End Sub
 
+    ' Le démarrage (ModDemarrage.Sauvegarde_Echue) sauvegarde dans la destination de frmbackup une
+    ' fois la périodicité (hebdomadaire, celle de la configuration neuve) écoulée depuis la
+    ' dernière sauvegarde, et pas avant ; la sauvegarde faite devient la dernière.
+    <Fact>
+    Public Sub SauvegardeAuDemarrage_SeulementALEcheance()
+        Using Temporaire As New ConfigTemporaire("auto")
+            Dim Dossier As String = Temporaire.Dossier
+            Dim Config As New ClsConfigXML
+            Assert.Equal("", Config.CreerConfigXML())
+            BaseDeTest.Nouvelle()
+            ModDatabase.SharedPath = Directory.CreateDirectory(Path.Combine(Dossier, "Shared")).FullName & "\"
+            Config.SetValue("backup", "destination", Dossier)
+            Dim Demarrer = Sub(Derniere As Date)
+                               Config.SetValue("backup", "lastbackup", FormatDate(Derniere))
+                               Assert.Empty(Piloter(Function(F) False, Sub() Sauvegarde_Echue()))
+                           End Sub
+
+            Demarrer(Today.AddDays(-6))
+            Assert.Empty(Directory.GetFiles(Dossier, "*.zip"))
+            Demarrer(Today.AddDays(-7))
+            Assert.Single(Directory.GetFiles(Dossier, "*.zip"))
+            Assert.Equal(FormatDate(Today), Config.GetValue("backup", "lastbackup"))
+        End Using
+    End Sub
+
 End Class

@@ -52,9 +52,8 @@ Public Class SortiesTests
 
     ''' <summary>
     ''' Répond comme l'utilisateur, par Piloter, aux fenêtres modales ouvertes pendant Action : dans
-    ''' frmFACT_Sortie ne coche que la sortie Choix puis valide ; donne un serveur à
-    ''' frmFAX_Destinataire ; enregistre le document fusionné sous Fichier ; répond Non aux
-    ''' messages.
+    ''' frmFACT_Sortie ne coche que la sortie Choix puis valide ; valide frmFAX_Destinataire tel
+    ''' qu'il s'ouvre ; enregistre le document fusionné sous Fichier ; répond Non aux messages.
     ''' </summary>
     Private Shared Sub Repondre(ByVal Choix As Func(Of frmFACT_Sortie, CheckBox), ByVal Action As Action, Optional ByVal Fichier As String = "")
         Piloter(Function(Fenetre)
@@ -66,7 +65,6 @@ Public Class SortiesTests
                         Next
                         Sortie.cmdValider.PerformClick()
                     ElseIf TypeOf Fenetre Is frmFAX_Destinataire Then
-                        CType(Fenetre, frmFAX_Destinataire).txtServeurFax.Text = "SRV-FAX"
                         CType(Fenetre, frmFAX_Destinataire).cmdValider.PerformClick()
                     ElseIf Fenetre.GetType().Name = "DialogForm" Then
                         Fenetre.Controls.OfType(Of ComboBox).First(Function(C) C.Text.Contains(".") AndAlso Not C.Text.Contains("*")).Text = Fichier
@@ -117,9 +115,11 @@ Public Class SortiesTests
         Assert.True(EstPdf(PieceJointe(Texte, "DEVIS000007.pdf")))
     End Sub
 
+    ' Le serveur est celui que l'assistant de premier lancement enregistre (CONFIG_SERVEUR_FAX).
     <Fact>
     Public Sub FactureFaxee_AuNumeroDuClient()
         Dim Fact_ID As String = Document("FACT", "FACT000042", Client("compta@dupont.example"))
+        SetConfigValeur("CONFIG_SERVEUR_FAX", "SRV-FAX")
 
         Repondre(Function(F) F.chkFACT_VALIDER_FAX, Sub() Call New clsFact().AfficheAction(Fact_ID))
 

@@ -209,18 +209,15 @@ Public Class DevisFactureTests
         Dim DEVIS_ID As String = DevisDeDeuxArticles()
         Executer("UPDATE DEVIS SET DEVIS_Num='D''1' WHERE DEVIS_ID=" & DEVIS_ID)
         Dim Principal As New frmPrincipal
-        Dim Entree As ToolStripItem = Principal.MainMenuStrip.Items.Cast(Of ToolStripMenuItem)().First(Function(x) x.Text = "Devis").DropDownItems.Cast(Of ToolStripItem)().First(Function(x) x.Text = "Ouvrir un devis")
         Dim Ouvert As String = ""
         Dim Ouvrir = Function(Num As String) Piloter(Function(F)
                                                          If TypeOf F Is frmDEVIS_Modifier Then
                                                              Ouvert = CType(F, frmDEVIS_Modifier).Lignes(2).ART_Nom
                                                              CType(F, frmDEVIS_Modifier).cmdAnnuler.PerformClick()
-                                                         Else
-                                                             F.Controls.OfType(Of TextBox)().First().Text = Num
-                                                             F.AcceptButton.PerformClick()
+                                                             Return True
                                                          End If
-                                                         Return True
-                                                     End Function, Sub() Entree.PerformClick(), Delai:=Delai)
+                                                         Return Saisie(F, Num)
+                                                     End Function, Sub() Menu(Principal, "Devis", "Ouvrir un devis"), Delai:=Delai)
         Assert.Empty(Ouvrir("D'1"))
         Assert.Equal("Livre", Ouvert)
         Assert.Equal({"Le devis D'2 n'existe pas !"}, Ouvrir("D'2"))

@@ -224,7 +224,7 @@ Public Class ExportStatsTests
                                  Montants.AddRange(Enumerable.Range(1, D.TabDetail.Rows - 1).Select(Function(r) CStr(D.TabDetail(r, 3))))
                                  D.Close()
                                  Return True
-                             End Function, Sub() Principal.MainMenuStrip.Items.Cast(Of ToolStripMenuItem)().First(Function(x) x.Text = "Statistiques").DropDownItems.Cast(Of ToolStripItem)().First(Function(x) x.Text = "Détail des factures du mois").PerformClick()))
+                             End Function, Sub() Menu(Principal, "Statistiques", "Détail des factures du mois")))
         Principal.Dispose()
         Assert.Equal({"51"}, Montants)
     End Sub

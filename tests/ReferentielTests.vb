@@ -376,32 +376,36 @@ Public Class ReferentielTests
         DB.SQL = "INSERT INTO ART (ART_Reference, ART_Libelle, ART_ReferenceFRS, ART_Commentaire, TVA_ID, UNITE_ID, ART_FAM_ID, ART_Actif, ART_IsStock, ART_Stock, ART_IsStock_Alerte, ART_Stock_Alerte) VALUES ('VIS', 'Vis inox', 'GN-4040', '', 4, 1, 1, 0, 0, 0, 0, 0)"
         DB.Execute()
         DB.Dispose()
-        Dim Principal As New frmPrincipal
-        For Each Rubrique As String In {"Clients", "Fournisseurs", "Articles"}
-            Dim Pages As Integer = 0
-            Assert.Empty(Piloter(Function(F As Form)
-                                     If TypeOf F Is frmPrint_Apercu Then
-                                         Dim Controleur As New Drawing.Printing.PreviewPrintController
-                                         Dim Document = DirectCast(F, frmPrint_Apercu).Apercu.Document
-                                         Document.PrintController = Controleur
-                                         Document.Print()
-                                         Pages = Controleur.GetPreviewPageInfo().Length
-                                         F.Close()
-                                     ElseIf TypeOf F Is frmClient_Selectionner Then
-                                         DirectCast(F, frmClient_Selectionner).TabClient.Row = 1
-                                         Cliquer(DirectCast(F, frmClient_Selectionner).cmdSelectionner)
-                                     ElseIf TypeOf F Is frmFRS_Selectionner Then
-                                         DirectCast(F, frmFRS_Selectionner).TabFRS.Row = 1
-                                         Cliquer(DirectCast(F, frmFRS_Selectionner).cmdSelectionner)
-                                     Else
-                                         DirectCast(F, frmART_Selectionner).TabArt.Row = 1
-                                         Cliquer(DirectCast(F, frmART_Selectionner).CmdSelectionne)
-                                     End If
-                                     Return True
-                                 End Function, Sub() Menu(Principal, Rubrique, "Imprimer une fiche")))
-            Assert.Equal(1, Pages)
-        Next
-        Principal.Dispose()
+        ' Le choix de l'article lit les colonnes à montrer dans la configuration : une neuve, à part.
+        Using Temporaire As New ConfigTemporaire("fiches")
+            Assert.Equal("", New ClsConfigXML().CreerConfigXML())
+            Dim Principal As New frmPrincipal
+            For Each Rubrique As String In {"Clients", "Fournisseurs", "Articles"}
+                Dim Pages As Integer = 0
+                Assert.Empty(Piloter(Function(F As Form)
+                                         If TypeOf F Is frmPrint_Apercu Then
+                                             Dim Controleur As New Drawing.Printing.PreviewPrintController
+                                             Dim Document = DirectCast(F, frmPrint_Apercu).Apercu.Document
+                                             Document.PrintController = Controleur
+                                             Document.Print()
+                                             Pages = Controleur.GetPreviewPageInfo().Length
+                                             F.Close()
+                                         ElseIf TypeOf F Is frmClient_Selectionner Then
+                                             DirectCast(F, frmClient_Selectionner).TabClient.Row = 1
+                                             Cliquer(DirectCast(F, frmClient_Selectionner).cmdSelectionner)
+                                         ElseIf TypeOf F Is frmFRS_Selectionner Then
+                                             DirectCast(F, frmFRS_Selectionner).TabFRS.Row = 1
+                                             Cliquer(DirectCast(F, frmFRS_Selectionner).cmdSelectionner)
+                                         Else
+                                             DirectCast(F, frmART_Selectionner).TabArt.Row = 1
+                                             Cliquer(DirectCast(F, frmART_Selectionner).CmdSelectionne)
+                                         End If
+                                         Return True
+                                     End Function, Sub() Menu(Principal, Rubrique, "Imprimer une fiche")))
+                Assert.Equal(1, Pages)
+            Next
+            Principal.Dispose()
+        End Using
     End Sub
 
 End Class

@@ -1,6 +1,6 @@
 ' Stand-in for the Jet database engine (Microsoft.Jet.OLEDB.4.0) reached through System.Data.OleDb:
-' OleDbConnection, OleDbCommand and OleDbDataReader, over SQLite through Mono.Data.Sqlite. The Jet
-' SQL that the program writes is translated to SQLite before it runs.
+' OleDbConnection, OleDbCommand (with its positional ? parameters) and OleDbDataReader, over SQLite
+' through Mono.Data.Sqlite. The Jet SQL that the program writes is translated to SQLite before it runs.
 Imports System.Data
 Imports System.Globalization
 Imports System.Text.RegularExpressions

@@ -7,7 +7,7 @@ Imports System.Windows.Forms
 ''' <summary>
 ''' Une base neuve pour chaque test : la base vide du programme (Ressources\bd.mdb) remplie une fois
 ''' par PeuplerBD, l'étape de l'assistant de premier lancement, puis copiée. Et ce que les tests
-''' partagent : Piloter, qui répond aux fenêtres que le programme ouvre, Menu, Saisie et ConfigTemporaire.
+''' partagent : Piloter, qui répond aux fenêtres que le programme ouvre, Lire, Menu, Saisie et ConfigTemporaire.
 ''' </summary>
 Public Module BaseDeTest
 
@@ -87,6 +87,20 @@ Public Module BaseDeTest
         End Try
         Assert.Equal("", Erreur)
         Return Messages
+    End Function
+
+    ''' <summary>Les lignes que SQL lit, chacune faite de ses NbColonnes premières valeurs jointes par "|".</summary>
+    Public Function Lire(ByVal SQL As String, Optional ByVal NbColonnes As Integer = 1) As List(Of String)
+        Dim Lignes As New List(Of String)
+        Dim DB As New ClsDatabase
+        DB.SQL = SQL
+        DB.Reader()
+        While DB.Reader_Next
+            Lignes.Add(String.Join("|", Enumerable.Range(0, NbColonnes).Select(Function(i) CStr(DB.Read(i)))))
+        End While
+        DB.Reader_Close()
+        DB.Dispose()
+        Return Lignes
     End Function
 
     ''' <summary>Clique l'entrée Entree de la rubrique Rubrique du menu de la fenêtre principale.</summary>

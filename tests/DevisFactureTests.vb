@@ -80,20 +80,6 @@ Public Class DevisFactureTests
         Return Devis.DevisEnCours.Devis_ID
     End Function
 
-    ''' <summary>Les valeurs de la première colonne que SQL lit.</summary>
-    Private Shared Function Lire(ByVal SQL As String) As List(Of String)
-        Dim Valeurs As New List(Of String)
-        Dim DB As New ClsDatabase
-        DB.SQL = SQL
-        DB.Reader()
-        While DB.Reader_Next
-            Valeurs.Add(CStr(DB.Read(0)))
-        End While
-        DB.Reader_Close()
-        DB.Dispose()
-        Return Valeurs
-    End Function
-
     Private Shared Function Pied(ByVal Devis As clsDevis, ByVal Type As String) As Decimal
         For Each P As clsDevis.sDevis_Pied In Devis.DevisEnCours.Devis_Pied
             If P.Devis_Pied_Type = Type Then Return P.Devis_Pied_Montant

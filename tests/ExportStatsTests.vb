@@ -21,19 +21,6 @@ Public Class ExportStatsTests
         Objet.GetType().GetMethod(Methode, Prive).Invoke(Objet, Arguments)
     End Sub
 
-    Private Shared Function Lire(ByVal SQL As String, ByVal NbColonnes As Integer) As List(Of String)
-        Dim Lignes As New List(Of String)
-        Dim DB As New ClsDatabase
-        DB.SQL = SQL
-        DB.Reader()
-        While DB.Reader_Next
-            Lignes.Add(String.Join("|", Enumerable.Range(0, NbColonnes).Select(Function(i) CStr(DB.Read(i)))))
-        End While
-        DB.Reader_Close()
-        DB.Dispose()
-        Return Lignes
-    End Function
-
     ''' <summary>Un classeur .xls : une ligne d'en-tête puis les lignes données.</summary>
     Private Shared Function Classeur(ByVal Lignes()() As Object) As String
         Dim Fichier As String = Path.Combine(Path.GetTempPath(), "PrileTor-" & Guid.NewGuid().ToString("N") & ".xls")

@@ -202,7 +202,7 @@ Public Class ClsClient
                 NewContact.Contact_Tel = MyDB.Read("CLIENT_CONTACT_Tel")
                 NewContact.Contact_Mail = MyDB.Read("CLIENT_CONTACT_Mail")
                 NewContact.Contact_Fonction = MyDB.Read("CLIENT_CONTACT_Fonction")
-                NewContact.Contact_ID = MyDB.Read("CLIENT_ID")
+                NewContact.Contact_ID = MyDB.Read("CLIENT_CONTACT_ID")
                 ClientEnCours.Client_Contact.Add(NewContact)
             Loop
             MyDB.Reader_Close()
@@ -302,7 +302,7 @@ Public Class ClsClient
             OldFiche.mREGLEMENT_ID = CType(frmClt.CmbmReglement.SelectedItem, ClsItem).ID
             OldFiche.Client_Civilite = Replace(frmClt.cmbCLT_Civilite.Text, "'", "''")
 
-            ClientEnCours.Client_TVAIntra = frmClt.txtClient_TVAIntra.TextSQL
+            OldFiche.Client_TVAIntra = frmClt.txtClient_TVAIntra.TextSQL
 
             ' On enregistre les données dans la base de données
             If frmClt.txtCLIENT_Num.ReadOnly = True Then
@@ -323,7 +323,7 @@ Public Class ClsClient
             MyDB.SQL &= ",'" & OldFiche.Client_Mail & "','" & OldFiche.Client_Web & "','" & OldFiche.Client_Tel
             MyDB.SQL &= "','" & OldFiche.Client_Fax & "'," & OldFiche.Client_Type & "," & OldFiche.Client_Etat
             MyDB.SQL &= "," & Str(ClientEnCours.Client_Remise) & "," & OldFiche.mREGLEMENT_ID & "," & OldFiche.Client_Actif & ","
-            MyDB.SQL &= "'" & ClientEnCours.Client_TVAIntra & "','" & OldFiche.Client_Civilite & "')"
+            MyDB.SQL &= "'" & OldFiche.Client_TVAIntra & "','" & OldFiche.Client_Civilite & "')"
             ClientEnCours.Client_ID = MyDB.Insert("CLIENT_ID", "CLIENT")
 
             OldFiche.Client_ID = ClientEnCours.Client_ID
@@ -682,7 +682,7 @@ Public Class ClsClient
         If ClientEnCours.Client_ID = "0" Or ClientEnCours.Client_ID = "" Then Exit Sub
 
         ' L'objet de l'imprimante
-        On Error Resume Next
+        On Error GoTo Erreur_Impression
         Printer = New Printing.PrintDocument
         Apercu = New frmPrint_Apercu
 
@@ -712,6 +712,11 @@ Public Class ClsClient
         Apercu.ShowDialog()
         Printer.Dispose()
         Apercu.Dispose()
+        Exit Sub
+
+Erreur_Impression:
+        Cursor.Current = Cursors.Default
+        MsgBox("Impression impossible : " & Err.Description, MsgBoxStyle.Exclamation)
 
     End Sub
 

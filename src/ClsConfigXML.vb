@@ -281,6 +281,7 @@ Public Class ClsConfigXML
 		DocXML.load(GetApplication_Configuration_File())
 
 		Noeud = DocXML.selectSingleNode("//root//" + LCase$(NomNoeud))
+		If Noeud Is Nothing Then Return Nothing
 
 		For Cpt = 0 To Noeud.attributes.count - 1
 			If UCase$(Noeud.attributes.item(Cpt).name) = NomAttributUpper Then
@@ -306,6 +307,10 @@ Public Class ClsConfigXML
 		DocXML.load(GetApplication_Configuration_File())
 
 		Noeud = DocXML.selectSingleNode("//root//" + LCase$(NomNoeud))
+		If Noeud Is Nothing Then
+			Noeud = DocXML.DocumentElement.AppendChild(DocXML.CreateElement(LCase$(NomNoeud)))
+			Noeud.Attributes.Append(DocXML.CreateAttribute(NomAttribut))
+		End If
 
 		For Cpt = 0 To Noeud.attributes.count - 1
 			If UCase$(Noeud.attributes.item(Cpt).name) = NomAttributUpper Then

@@ -215,6 +215,7 @@ Public Class ClsUtilisateur
             End Try
             DB.Dispose()
             DB = Nothing
+            Exit Sub
         End If
         Fenetre = New frmUtilisateur_Ident
         If Fenetre.ShowDialog <> System.Windows.Forms.DialogResult.OK Then

@@ -199,7 +199,7 @@ Public Class FrmRegl_Clt_Releve
 
             If MsgBox("Etes-vous sûr de vouloir imprimer tous les documents sélectionnés ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
-                For index = TabREGL.Row To TabREGL.RowSel
+                For index = Math.Min(TabREGL.Row, TabREGL.RowSel) To Math.Max(TabREGL.Row, TabREGL.RowSel)
 
                     If TabREGL(index, Col_Document_Type) = clsRegl.eReglDet_Document_Type.CLT_Devis Then
                         docDevis.Imprimer(TabREGL(index, Col_Document_ID), True)
@@ -245,7 +245,7 @@ Public Class FrmRegl_Clt_Releve
             ' An empty folder means the user cancelled the folder choice, and nothing is exported.
             If strDir <> "" Then
 
-                For index = TabREGL.Row To TabREGL.RowSel
+                For index = Math.Min(TabREGL.Row, TabREGL.RowSel) To Math.Max(TabREGL.Row, TabREGL.RowSel)
 
                     If TabREGL(index, Col_Document_Type) = clsRegl.eReglDet_Document_Type.CLT_Devis Then
                         FICpdf = strDir & FormatFichier(docDevis.GetDevis_Num(TabREGL(index, Col_Document_ID))) & ".pdf"

@@ -13,7 +13,7 @@ Public Class FtpConnection
         Try
             ' The progress dialog is shown and the timeout is 5000 ms. Any exception yields False
             ' without detail.
-            My.Computer.Network.UploadFile(Source, "ftp://" & HostName & "/" & Destination, Username, Password, True, 5000)
+            My.Computer.Network.UploadFile(Source, "ftp://" & HostName & ":" & Port & "/" & Destination, Username, Password, True, 5000)
 
             Return True
 
@@ -26,7 +26,7 @@ Public Class FtpConnection
 
         Try
             ' The file is downloaded to Destination, which is overwritten when it already exists.
-            My.Computer.Network.DownloadFile("ftp://" & HostName & "/" & Source, Destination, Username, Password, True, 5000, True)
+            My.Computer.Network.DownloadFile("ftp://" & HostName & ":" & Port & "/" & Source, Destination, Username, Password, True, 5000, True)
 
             Return True
 

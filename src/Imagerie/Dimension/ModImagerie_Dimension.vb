@@ -80,9 +80,17 @@ Module ModImagerie_Dimension
 			If Img_Source.Size.Width > Img_Source.Size.Height Then
 				W_Img = Largeur
 				H_Img = (Img_Source.Size.Height * Largeur) / Img_Source.Size.Width
+				If H_Img > Hauteur Then
+					W_Img = (Img_Source.Size.Width * Hauteur) / Img_Source.Size.Height
+					H_Img = Hauteur
+				End If
 			Else
 				W_Img = (Img_Source.Size.Width * Hauteur) / Img_Source.Size.Height
 				H_Img = Hauteur
+				If W_Img > Largeur Then
+					W_Img = Largeur
+					H_Img = (Img_Source.Size.Height * Largeur) / Img_Source.Size.Width
+				End If
 			End If
 
 			W_Support = Largeur
@@ -127,9 +135,9 @@ Module ModImagerie_Dimension
 		Else
 			' Sauvegarde du fichier sur le disque
 			Img_Destination.Save(Destination, Format)
-			Img_Destination.Dispose()
 		End If
 
+		Img_Destination.Dispose()
 		Img_Source.Dispose()
 	End Sub
 
@@ -191,6 +199,7 @@ Module ModImagerie_Dimension
 		G.Dispose()
 
 		img = Img_Destination.Clone
+		Img_Destination.Dispose()
 
 		Img_Source.Dispose()
 
@@ -267,9 +276,9 @@ Module ModImagerie_Dimension
 		Else
 			' Sauvegarde du fichier sur le disque
 			Img_Destination.Save(Destination, Format)
-			Img_Destination.Dispose()
 		End If
 
+		Img_Destination.Dispose()
 		Img_Source.Dispose()
 	End Sub
 
@@ -352,9 +361,9 @@ Module ModImagerie_Dimension
 		Else
 			' Sauvegarde du fichier sur le disque
 			Img_Destination.Save(Destination, Format)
-			Img_Destination.Dispose()
 		End If
 
+		Img_Destination.Dispose()
 		Img_Source.Dispose()
 	End Sub
 

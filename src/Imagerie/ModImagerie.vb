@@ -8,11 +8,18 @@ Module ModImagerie
 	''' </summary>
 	Public Function FichierToImage(ByVal Fichier As String) As Image
 		' FileMode.Open throws when the file does not exist.
-		Dim Flux As New IO.FileStream(Fichier, IO.FileMode.Open)
-		FichierToImage = Image.FromStream(Flux)
-		Flux.Close()
-		Flux.Dispose()
-		Flux = Nothing
+		Dim Flux As New IO.FileStream(Fichier, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
+		Dim Memoire As New IO.MemoryStream()
+		Try
+			Flux.CopyTo(Memoire)
+		Finally
+			Flux.Close()
+			Flux.Dispose()
+			Flux = Nothing
+		End Try
+		' The memory stream stays open for the lifetime of the returned image.
+		Memoire.Position = 0
+		FichierToImage = Image.FromStream(Memoire)
 	End Function
 
 	''' <summary>
@@ -34,6 +41,8 @@ Module ModImagerie
 		G.SmoothingMode = SmoothingMode.AntiAlias
 
 		G.FillRectangle(bg, 0, 0, 100, 100)
+		G.Dispose()
+		bg.Dispose()
 
 		Return img
 	End Function
@@ -63,6 +72,7 @@ Module ModImagerie
 		' With Graphics - Draw the GrayScale Output
 		g.DrawImage(Img, New Rectangle(0, 0, Img.Width, Img.Height), 0, 0, Img.Width, Img.Height, GraphicsUnit.Pixel, ia)
 		g.Dispose()
+		ia.Dispose()
 		' The caller owns the returned bitmap and must dispose it.
 		Return bmp
 	End Function

@@ -137,7 +137,7 @@ Module ModComposition
             Case "Taux de remise"
                 Return 15
             Case Else
-                Return ""
+                Return 0
         End Select
     End Function
     Public Function GetCompoEntete(ByVal Type As Integer) As String

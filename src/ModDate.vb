@@ -149,7 +149,7 @@ Friend Module ModDate
         End Try
     End Function
     Public Function FaireDate(ByVal MaDate As DateTime) As DateTime
-        If ModDate.iSDate(CStr(MaDate)) = False Then FaireDate = Date.Today : Exit Function
+        If ModDate.iSDate(MaDate.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)) = False Then FaireDate = Date.Today : Exit Function
         Try
             ' Only year, month and day are kept, so the time of day is dropped.
             Dim ChaineDate As New DateTime(MaDate.Year, MaDate.Month, MaDate.Day)

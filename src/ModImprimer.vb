@@ -72,7 +72,9 @@ Module ModImprimer
 			If CouleurBD = "0;0;0" Then
 				e.Graphics.DrawString(Texte, Police, Brushes.Black, r, F)
 			Else
-				e.Graphics.DrawString(Texte, Police, New SolidBrush(GetColorFromBD(CouleurBD)), r, F)
+				Using Pinceau As New SolidBrush(GetColorFromBD(CouleurBD))
+					e.Graphics.DrawString(Texte, Police, Pinceau, r, F)
+				End Using
 			End If
 
 			' Y is an Integer, so the sum is rounded half to even. Example: 100+13.5 gives 114.

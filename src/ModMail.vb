@@ -145,6 +145,7 @@ L0:
         ' Disposing the message also releases the attachment's file handle.
         mail.Dispose()
         mail = Nothing
+        SmtpServer.Dispose()
         SmtpServer = Nothing
     End Sub
 
@@ -174,7 +175,7 @@ L0:
         ' The soft hyphen is invisible, so it is written as ChrW(173) rather than as a literal.
         Resultat = Replace(Resultat, ChrW(173), "&shy;")
         Resultat = Replace(Resultat, "®", "&reg;")
-        Resultat = Replace(Resultat, "¯", "&masr;")
+        Resultat = Replace(Resultat, "¯", "&macr;")
         Resultat = Replace(Resultat, "°", "&deg;")
         Resultat = Replace(Resultat, "±", "&plusmn;")
         Resultat = Replace(Resultat, "²", "&sup2;")
@@ -197,7 +198,7 @@ L0:
         Resultat = Replace(Resultat, "Ã", "&Atilde;")
         Resultat = Replace(Resultat, "Ä", "&Auml;")
         Resultat = Replace(Resultat, "Å", "&Aring;")
-        Resultat = Replace(Resultat, "Æ", "&Aelig")
+        Resultat = Replace(Resultat, "Æ", "&AElig;")
         Resultat = Replace(Resultat, "Ç", "&Ccedil;")
         Resultat = Replace(Resultat, "È", "&Egrave;")
         Resultat = Replace(Resultat, "É", "&Eacute;")
@@ -207,7 +208,7 @@ L0:
         Resultat = Replace(Resultat, "Í", "&Iacute;")
         Resultat = Replace(Resultat, "Î", "&Icirc;")
         Resultat = Replace(Resultat, "Ï", "&Iuml;")
-        Resultat = Replace(Resultat, "Ð", "&eth;")
+        Resultat = Replace(Resultat, "Ð", "&ETH;")
         Resultat = Replace(Resultat, "Ñ", "&Ntilde;")
         Resultat = Replace(Resultat, "Ò", "&Ograve;")
         Resultat = Replace(Resultat, "Ó", "&Oacute;")
@@ -221,7 +222,7 @@ L0:
         Resultat = Replace(Resultat, "Û", "&Ucirc;")
         Resultat = Replace(Resultat, "Ü", "&Uuml;")
         Resultat = Replace(Resultat, "Ý", "&Yacute;")
-        Resultat = Replace(Resultat, "Þ", "&thorn;")
+        Resultat = Replace(Resultat, "Þ", "&THORN;")
         Resultat = Replace(Resultat, "ß", "&szlig;")
         Resultat = Replace(Resultat, "à", "&agrave;")
         Resultat = Replace(Resultat, "á", "&aacute;")

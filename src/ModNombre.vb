@@ -12,7 +12,7 @@ Friend Module ModNombre
         ' A lone separator counts as zero.
         If TexteNombre = "," Or TexteNombre = "." Then Return Format(0, "#,##0.00")
         If VirguleOK = "" Then
-            If IsNumeric("10,5") Then
+            If System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator = "," Then
                 VirguleOK = ","
                 VirguleKO = "."
             Else

@@ -16,9 +16,8 @@ Module ModNombre_Lettre
         'Ajout du type d'unité
         NombreToLettre = NombreToLettre & " "
         NombreToLettre = NombreToLettre & Unite_Entiere
-        ' The plural follows the whole amount, not the integer part, so 1.50 already takes the s
-        ' while 1 and 0 stay singular.
-        If Nombre > 1 Then NombreToLettre = NombreToLettre & "s"
+        ' The plural follows the integer part, so 1.50 stays singular like 1 and 0.
+        If Math.Floor(Nombre) > 1 Then NombreToLettre = NombreToLettre & "s"
 
         'Si il y a des décimales
         If CInt((Nombre - Math.Floor(Nombre)) * 100) <> 0 Then
@@ -65,8 +64,8 @@ Module ModNombre_Lettre
                     Dizaine_Unite = Nombre Mod 10
                     If ((Nombre < 71) Or (Nombre > 79 And Nombre < 91)) Then
                         If (Dizaine_Unite = 0) Then EntierToLettre = Dizaine(Centaine * 10)
-                        ' A unit of one is joined with "-et-": 21 gives "vingt-et-un".
-                        If (Dizaine_Unite = 1) Then EntierToLettre = Dizaine(Centaine * 10) & "-et-" & Unite(Dizaine_Unite)
+                        ' A unit of one is joined with "-et-", except after quatre-vingt: 21 gives "vingt-et-un".
+                        If (Dizaine_Unite = 1) Then EntierToLettre = Dizaine(Centaine * 10) & If(Centaine = 8, "-", "-et-") & Unite(Dizaine_Unite)
                         If (Dizaine_Unite > 1) Then EntierToLettre = Dizaine(Centaine * 10) & "-" & Unite(Dizaine_Unite)
                     Else
                         ' 70 to 79 and 90 to 99 take the tens below plus a word from ten to
@@ -111,7 +110,7 @@ Module ModNombre_Lettre
                 Centaine = Nombre - (CentMillie * 1000)
                 If (CentMillie = 1 And Centaine = 0) Then EntierToLettre = "mille"
                 If (CentMillie = 1 And Centaine <> 0) Then EntierToLettre = "mille " & EntierToLettre(Centaine)
-                If (CentMillie > 1 And Centaine = 0) Then EntierToLettre = EntierToLettre(CentMillie) & " mille"
+                If (CentMillie > 1 And Centaine = 0) Then EntierToLettre = EntierToLettre(CentMillie).Replace("cents", "cent") & " mille"
                 If (CentMillie > 1 And Centaine <> 0) Then EntierToLettre = EntierToLettre(CentMillie) & " mille " & EntierToLettre(Centaine)
             Case 7
                 ' Cas entre 1000000 et 9999999

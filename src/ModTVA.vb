@@ -44,7 +44,6 @@ Public Module ModTVA
             DB.SQL = "UPDATE TVA SET TVA_Libelle='" & Replace(TVA_Data.Libelle, "'", "''") & "', TVA_Taux=" & FormatNombreSQL(TVA_Data.Taux) & ", TVA_Defaut=" & CStr(TVA_Data.IsDefaut) & " WHERE TVA_ID=" & CStr(TVA_Data.Id)
             DB.Execute()
         End If
-        DB.Execute()
 
         Return TVA_Data
     End Function

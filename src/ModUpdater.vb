@@ -30,6 +30,8 @@ Public Module ModUpdater
 			Ping = True
 		Catch ex As Exception
 			Ping = False
+		Finally
+			tcpClient.Close()
 		End Try
         tcpClient = Nothing
 	End Function

@@ -478,13 +478,12 @@ Public Class clsArt
                     NewCaract.Art_Caract = FRM.TabCaract.Item(i, 0)
                     NewCaract.Art_Valeur = FRM.TabCaract.Item(i, 1)
                     NewCaract.Art_Caract_ID = ""
-                    Art.Art_Caract.Add(NewCaract)
                     ModArt.CollectionART_CARACT.Add(NewCaract.Art_Caract)
                     .SQL = "INSERT INTO ART_CARACT (ART_ID, ART_CARACT, ART_VALEUR) VALUES ("
                     .SQL += My_Art.Art_ID & ",'" & Replace(NewCaract.Art_Caract, "'", "''") & "','"
                     .SQL += Replace(NewCaract.Art_Valeur, "'", "''") & "')"
                     NewCaract.Art_Caract_ID = .Insert("ART_CARACT_ID", "ART_CARACT")
-                    ModArt.CollectionART_CARACT.Add(FRM.TabCaract.Item(i, 0))
+                    Art.Art_Caract.Add(NewCaract)
                 Next i
 
                 Cursor.Current = Cursors.Default
@@ -668,13 +667,12 @@ Public Class clsArt
                     Newart.Art_Caract = FRM.TabCaract.Item(i, 0)
                     Newart.Art_Valeur = FRM.TabCaract.Item(i, 1)
                     Newart.Art_Caract_ID = ""
-                    Art.Art_Caract.Add(Newart)
                     ModArt.CollectionART_CARACT.Add(Newart.Art_Caract)
                     .SQL = "INSERT INTO ART_CARACT (ART_ID, ART_CARACT, ART_VALEUR) VALUES ("
                     .SQL += My_Art.Art_ID & ",'" & Replace(Newart.Art_Caract, "'", "''") & "','"
                     .SQL += Replace(Newart.Art_Valeur, "'", "''") & "')"
                     Newart.Art_Caract_ID = .Insert("ART_CARACT_ID", "ART_CARACT")
-                    ModArt.CollectionART_CARACT.Add(FRM.TabCaract.Item(i, 0))
+                    Art.Art_Caract.Add(Newart)
 
                 Next i
                 Cursor.Current = Cursors.Default
@@ -837,6 +835,7 @@ hell:
         Dim Font10 As New Font("Microsoft Sans Serif", 8, FontStyle.Regular)
         Dim Font12 As New Font("Microsoft Sans Serif", 9, FontStyle.Regular)
         Dim myPen As Pen = New Pen(Drawing.Color.Black, 0.1)
+        Try
 
         Dim Print_X As Single = 10
         Dim Print_w As Single = 200
@@ -939,6 +938,7 @@ hell:
         If Print_Etape = 9 Then
             For i = Print_SousEtape To Art.Art_Caract.Count
                 If ImprimerLigne(CType(Art.Art_Caract.Item(i), sArt_Caract).Art_Caract & " : " & CType(Art.Art_Caract.Item(i), sArt_Caract).Art_Valeur, Font10, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
+                    Print_SousEtape = i
                     e.HasMorePages = True
                     Exit Sub
                 Else
@@ -952,6 +952,7 @@ hell:
             For i = Print_SousEtape To Art.Art_Prix.Count
                 If CType(Art.Art_Prix.Item(i), sArt_Prix).Art_Qte_Min = -1 Then
                     If ImprimerLigne("Prix unitaire HT : " & ModNombre.FormatNombre(CType(Art.Art_Prix.Item(i), sArt_Prix).Art_Prix) & " " & ModDatabase.GetConfigValeur("CONF_TAXE_MONNAIE_SIGLE"), Font10, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
+                        Print_SousEtape = i
                         e.HasMorePages = True
                         Exit Sub
                     Else
@@ -959,6 +960,7 @@ hell:
                     End If
                 Else
                     If ImprimerLigne("Prix unitaire HT (de " & ModNombre.FormatNombre(CType(Art.Art_Prix.Item(i), sArt_Prix).Art_Qte_Min) & " à " & ModNombre.FormatNombre(CType(Art.Art_Prix.Item(i), sArt_Prix).Art_Qte_Max) & ") : " & ModNombre.FormatNombre(CType(Art.Art_Prix.Item(i), sArt_Prix).Art_Prix) & " " & ModDatabase.GetConfigValeur("CONF_TAXE_MONNAIE_SIGLE"), Font10, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
+                        Print_SousEtape = i
                         e.HasMorePages = True
                         Exit Sub
                     Else
@@ -976,11 +978,13 @@ hell:
         Print_Etape = 1
         Cursor.Current = Cursors.Default
 
+        Finally
         Font12.Dispose()
         Font14b.Dispose()
         Font12i.Dispose()
         Font10.Dispose()
         myPen.Dispose()
+        End Try
 
     End Sub
 
@@ -1014,6 +1018,7 @@ hell:
             Dim Sheet As C1.C1Excel.XLSheet
             If Not IO.File.Exists(FRM.txtFichier.Text) Then
                 MsgBox("Veuillez sélectionner un fichier Excel valide")
+                Book.Dispose()
                 GoTo hell
             End If
             Try
@@ -1021,6 +1026,7 @@ hell:
                 Sheet = Book.Sheets(0)
             Catch ex As Exception
                 MsgBox("Ce fichier excel semble invalide !")
+                Book.Dispose()
                 GoTo hell
             End Try
             Cursor.Current = Cursors.WaitCursor
@@ -1187,9 +1193,9 @@ hell:
             Me.CheckART_Stock_Alerte()
             R = True
         End If
+hell:
         FRM.Dispose()
         FRM = Nothing
-hell:
         Return R
     End Function
 

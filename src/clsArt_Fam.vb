@@ -258,7 +258,7 @@ Public Class clsArt_Fam
         ' The node has already been placed under its new parent in the tree. That parent's Tag is
         ' the destination ID written to the database.
         ART_FAM_ID = CStr(Node.Tag)
-        ART_FAM_ID_Destination = CStr(Node.Parent.Tag) 'Parent
+        If Node.Parent IsNot Nothing Then ART_FAM_ID_Destination = CStr(Node.Parent.Tag) Else ART_FAM_ID_Destination = "0" 'Parent
 
         If Node.Parent IsNot Nothing Then
             ' Same rule as the loader: the node gets its parent's image index plus one, wrapping
@@ -278,8 +278,9 @@ Public Class clsArt_Fam
             GoTo Quit
         Else
             DB.SQL = "UPDATE ART_FAM SET ART_FAM_PARENT=" & ART_FAM_ID_Destination & " WHERE ART_FAM_ID=" & ART_FAM_ID
+            Err.Clear()
             DB.Execute()
-            Retour = True
+            Retour = (Err.Number = 0)
         End If
 
 Quit:
@@ -543,11 +544,13 @@ Quit:
         If Tree Is Nothing Then Return False
         ' Top-level nodes cannot be deleted from the tree. After a removal, selection returns to
         ' the first top-level node.
+        If Tree.SelectedNode Is Nothing Then Return False
         If Tree.SelectedNode.Parent Is Nothing Then Return False
 
         If Supprimer(Tree.SelectedNode.Tag) = True Then
             Tree.SelectedNode.Remove()
             Tree.SelectedNode = Tree.Nodes(0)
+            Return True
         Else
             Return False
         End If

@@ -75,7 +75,9 @@ Public Class clsBanque
 
         ' Sorting by BANQUE_DEFAUT puts the requested bank (0) before the default bank (1). The
         ' default bank's label is returned only when the ID is not found.
-        DB.SQL = "SELECT BANQUE_LIBELLE FROM BANQUE WHERE (BANQUE_ID=" & BANQUE_ID & " OR BANQUE_DEFAUT=1)"
+        Dim ID_Num As Long
+        If Not Long.TryParse(BANQUE_ID, ID_Num) Then ID_Num = -1
+        DB.SQL = "SELECT BANQUE_LIBELLE FROM BANQUE WHERE (BANQUE_ID=" & ID_Num.ToString(System.Globalization.CultureInfo.InvariantCulture) & " OR BANQUE_DEFAUT=1)"
         DB.SQL &= " ORDER BY BANQUE_DEFAUT ASC"
         DB.Reader()
         If DB.Reader_Next() Then

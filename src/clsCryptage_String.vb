@@ -51,18 +51,18 @@ Public Class clsCryptage_String
     Public Function EncryptData( _
         ByVal strData As String) As String
 
-        On Error Resume Next
-
         If strData.Length > 92160 Then Throw New Exception("Erreur de protection")
         If Not InitKey(USER_Key) Then Throw New Exception("Erreur de protection")
 
-        strData = String.Format("{0,5:00000}" & strData, strData.Length)
+        On Error Resume Next
+
+        strData = String.Format("{0,5:00000}", strData.Length) & strData
 
         Dim strReturn As String
 
-        Dim bytData(strData.Length - 1) As Byte
+        Dim bytData(Encoding.UTF8.GetByteCount(strData) - 1) As Byte
 
-        Dim objHelper As New ASCIIEncoding
+        Dim objHelper As New UTF8Encoding
 
         objHelper.GetBytes(strData, 0, strData.Length, _
             bytData, 0)
@@ -161,7 +161,7 @@ Public Class clsCryptage_String
         Loop
 
 
-        Dim objHelper2 As New ASCIIEncoding
+        Dim objHelper2 As New UTF8Encoding
 
         strReturn = objHelper2.GetString( _
             msPlain.GetBuffer, 0, CInt(msPlain.Length))

@@ -38,6 +38,7 @@ Partial Public Class clsDevis
 
         Dim FontColor As String
         Dim DB As New ClsDatabase("")
+        Dim TraitPen As New Pen(Color.Black, 0.1)
 
         'Piedpage Normal
         Dim PiedPageFontAmplitude As Single = 20
@@ -76,7 +77,7 @@ Partial Public Class clsDevis
         ObjFontItalic = IIf(GetConfigValeur("CONFIG_MP_DEFAUT_FONTITALIC") = "1", True, False)
         ' Fonts are built in points, so text size does not follow the millimetre page unit.
         If ObjFontBold = True And ObjFontItalic = True Then
-            PrintDetail_Font = New Font(ObjFontName, CSng(ObjFontSize), FontStyle.Bold, GraphicsUnit.Point)
+            PrintDetail_Font = New Font(ObjFontName, CSng(ObjFontSize), FontStyle.Bold Or FontStyle.Italic, GraphicsUnit.Point)
         ElseIf ObjFontBold = False And ObjFontItalic = True Then
             PrintDetail_Font = New Font(ObjFontName, CSng(ObjFontSize), FontStyle.Italic, GraphicsUnit.Point)
         ElseIf ObjFontBold = False And ObjFontItalic = False Then
@@ -97,9 +98,10 @@ Partial Public Class clsDevis
         ObjFontItalic = IIf(GetConfigValeur("CONFIG_MP_ENTETE_FONTITALIC") = "1", True, False)
         Dim ObjBackColor As String
         ObjBackColor = GetConfigValeur("CONFIG_MP_ENTETE_BACKCOLOR")
+        Dim FondBrush As New SolidBrush(GetColorFromBD(ObjBackColor))
 
         If ObjFontBold = True And ObjFontItalic = True Then
-            PrintEntete_Font = New Font(ObjFontName, CSng(ObjFontSize), FontStyle.Bold, GraphicsUnit.Point)
+            PrintEntete_Font = New Font(ObjFontName, CSng(ObjFontSize), FontStyle.Bold Or FontStyle.Italic, GraphicsUnit.Point)
         ElseIf ObjFontBold = False And ObjFontItalic = True Then
             PrintEntete_Font = New Font(ObjFontName, CSng(ObjFontSize), FontStyle.Italic, GraphicsUnit.Point)
         ElseIf ObjFontBold = False And ObjFontItalic = False Then
@@ -166,9 +168,9 @@ Partial Public Class clsDevis
                 If V > tPrint_TVA(I).Hauteur Then
                     tPrint_TVA(I).Hauteur = V
                 End If
-                V = GetImprimerLigne_Hauteur(tPrint_TVA(I).BaseHT, IIf(I = 0, PrintEntete_Font, PrintDetail_Font), Printer_Alignement.Droite, e, 25)
+                V = GetImprimerLigne_Hauteur(tPrint_TVA(I).Montant, IIf(I = 0, PrintEntete_Font, PrintDetail_Font), Printer_Alignement.Droite, e, 25)
                 If V > tPrint_TVA(I).Hauteur Then
-                    tPrint_TVA(I).Montant = V
+                    tPrint_TVA(I).Hauteur = V
                 End If
                 HPied_LignesTVA = HPied_LignesTVA + tPrint_TVA(I).Hauteur
                 ' Each VAT data row adds 2 mm, matching the spacing used when the rows are
@@ -205,7 +207,7 @@ Partial Public Class clsDevis
                     tPrint_TOT(tPrint_TOT_count).Type = Curr_Primer.Devis_Pied_Type
                     tPrint_TOT(tPrint_TOT_count).Hauteur = 0
                 Else
-                    If DevisEnCours.Devis_Pied(I + 1).Devis_Pied_Type = "DETAILHT" Then
+                    If I < DevisEnCours.Devis_Pied.Count AndAlso DevisEnCours.Devis_Pied(I + 1).Devis_Pied_Type = "DETAILHT" Then
                         If DevisEnCours.Devis_Pied(I + 1).Devis_Pied_Montant <> 0 Then
                             tPrint_TOT_count = tPrint_TOT_count + 1
                             ReDim Preserve tPrint_TOT(tPrint_TOT_count)
@@ -327,11 +329,18 @@ Partial Public Class clsDevis
             End If
 
         Next
+        If tPrint_TOT_count Mod 4 <> 0 Then
+            Dim HDerniereLigne As Single = 0
+            For I = tPrint_TOT_count - (tPrint_TOT_count Mod 4) + 1 To tPrint_TOT_count
+                If tPrint_TOT(I).Hauteur > HDerniereLigne Then HDerniereLigne = tPrint_TOT(I).Hauteur
+            Next
+            HPied_Autres += HDerniereLigne + 5
+        End If
 
         ' The VAT table and the totals grid sit side by side under the client comment, so the
         ' footer needs the taller of the two.
         If HPied_Libelle < HPied_Autres + HPied_Commentaire + HPied_Marge Then
-            HPied_Libelle = HPied_Autres + HPied_Commentaire
+            HPied_Libelle = HPied_Autres + HPied_Commentaire + HPied_Marge
         End If
 
         'Ajouter le Texte pour le Mode de règlement 
@@ -364,7 +373,7 @@ Partial Public Class clsDevis
 
 
         If Legal_Font_Bold = True And Legal_Font_Italic = True Then
-            Legal_Font = New Font(Legal_Font_Name, CSng(Legal_Font_Size), FontStyle.Bold, GraphicsUnit.Point)
+            Legal_Font = New Font(Legal_Font_Name, CSng(Legal_Font_Size), FontStyle.Bold Or FontStyle.Italic, GraphicsUnit.Point)
         ElseIf Legal_Font_Bold = False And Legal_Font_Italic = True Then
             Legal_Font = New Font(Legal_Font_Name, CSng(Legal_Font_Size), FontStyle.Italic, GraphicsUnit.Point)
         ElseIf Legal_Font_Bold = False And Legal_Font_Italic = False Then
@@ -529,7 +538,7 @@ SOC_HEADER_LINE:
             ObjFontBold = IIf(GetConfigValeur("CONFIG_MP_ADRESSE_FONTBOLD") = "1", True, False)
             ObjFontItalic = IIf(GetConfigValeur("CONFIG_MP_ADRESSE_FONTITALIC") = "1", True, False)
             If ObjFontBold = True And ObjFontItalic = True Then
-                ClientFont = New Font(ObjFontName, CSng(ObjFontSize), FontStyle.Bold, GraphicsUnit.Point)
+                ClientFont = New Font(ObjFontName, CSng(ObjFontSize), FontStyle.Bold Or FontStyle.Italic, GraphicsUnit.Point)
             ElseIf ObjFontBold = False And ObjFontItalic = True Then
                 ClientFont = New Font(ObjFontName, CSng(ObjFontSize), FontStyle.Italic, GraphicsUnit.Point)
             ElseIf ObjFontBold = False And ObjFontItalic = False Then
@@ -550,13 +559,13 @@ SOC_HEADER_LINE:
                 Y = V + 40
                 If GetConfigValeur("CONFIG_MP_ADRESSE_BORDURE") = "1" Then
                     Dim r As New Rectangle(110, V - 2, Print_PageWidth - 110 - Print_RightMargin, Y - V)
-                    e.Graphics.DrawRectangle(New Pen(Color.Black, 0.1), r)
+                    e.Graphics.DrawRectangle(TraitPen, r)
                 End If
 
             Else
                 If GetConfigValeur("CONFIG_MP_ADRESSE_BORDURE") = "1" Then
                     Dim r As New Rectangle(110, V - 2, Print_PageWidth - 110 - Print_RightMargin, Y - V + 4)
-                    e.Graphics.DrawRectangle(New Pen(Color.Black, 0.1), r)
+                    e.Graphics.DrawRectangle(TraitPen, r)
                 End If
             End If
 
@@ -591,7 +600,7 @@ SOC_HEADER_LINE:
         ObjFontBold = IIf(GetConfigValeur("CONFIG_MP_REFERENCE_FONTBOLD") = "1", True, False)
         ObjFontItalic = IIf(GetConfigValeur("CONFIG_MP_REFERENCE_FONTITALIC") = "1", True, False)
         If ObjFontBold = True And ObjFontItalic = True Then
-            ReferenceFont = New Font(ObjFontName, CSng(ObjFontSize), FontStyle.Bold, GraphicsUnit.Point)
+            ReferenceFont = New Font(ObjFontName, CSng(ObjFontSize), FontStyle.Bold Or FontStyle.Italic, GraphicsUnit.Point)
         ElseIf ObjFontBold = False And ObjFontItalic = True Then
             ReferenceFont = New Font(ObjFontName, CSng(ObjFontSize), FontStyle.Italic, GraphicsUnit.Point)
         ElseIf ObjFontBold = False And ObjFontItalic = False Then
@@ -686,7 +695,7 @@ SOC_HEADER_LINE:
 
 
                 If ObjFontBold = True And ObjFontItalic = True Then
-                    RemarqueFont = New Font(ObjFontName, CSng(ObjFontSize), FontStyle.Bold, GraphicsUnit.Point)
+                    RemarqueFont = New Font(ObjFontName, CSng(ObjFontSize), FontStyle.Bold Or FontStyle.Italic, GraphicsUnit.Point)
                 ElseIf ObjFontBold = False And ObjFontItalic = True Then
                     RemarqueFont = New Font(ObjFontName, CSng(ObjFontSize), FontStyle.Italic, GraphicsUnit.Point)
                 ElseIf ObjFontBold = False And ObjFontItalic = False Then
@@ -696,7 +705,7 @@ SOC_HEADER_LINE:
                 End If
 
 
-                ImprimerLigne(DevisEnCours.Devis_Remarque, RemarqueFont, Printer_Alignement.Gauche, e, Print_LeftMargin, Y, Print_PageHeight - Print_RightMargin - Print_LeftMargin, Print_PageWidth - Y, ObjFontColor)
+                ImprimerLigne(DevisEnCours.Devis_Remarque, RemarqueFont, Printer_Alignement.Gauche, e, Print_LeftMargin, Y, Print_PageWidth - Print_RightMargin - Print_LeftMargin, Print_PageWidth - Y, ObjFontColor)
                 RemarqueFont.Dispose()
                 Y = Y + 5
             End If
@@ -752,9 +761,9 @@ SOC_HEADER_LINE:
 
             Logo_Entete_Hauteur_BasDroite = Int(PiedPageFontAmplitude)
             Logo_Entete_Largeur_BasDroite = EnteteImg.Size.Width * Logo_Entete_Hauteur_BasDroite / EnteteImg.Size.Height
-            If Logo_Entete_Largeur_BasDroite > Print_PageWidth - Print_RightMargin - Print_RightMargin Then
-                Logo_Entete_Hauteur_BasDroite = Logo_Entete_Hauteur_BasDroite * (Print_PageWidth - Print_RightMargin - Print_RightMargin) / Logo_Entete_Largeur_BasDroite
-                Logo_Entete_Largeur_BasDroite = Print_PageWidth - Print_RightMargin - Print_RightMargin
+            If Logo_Entete_Largeur_BasDroite > Print_PageWidth - Print_RightMargin - Print_LeftMargin Then
+                Logo_Entete_Hauteur_BasDroite = Logo_Entete_Hauteur_BasDroite * (Print_PageWidth - Print_RightMargin - Print_LeftMargin) / Logo_Entete_Largeur_BasDroite
+                Logo_Entete_Largeur_BasDroite = Print_PageWidth - Print_RightMargin - Print_LeftMargin
             End If
 
             ImgRect = New Rectangle(Print_PageWidth - Print_RightMargin - Logo_Entete_Largeur_BasDroite, Print_PageHeight - Print_BottomMargin - Logo_Entete_Hauteur_BasDroite, Logo_Entete_Largeur_BasDroite, Logo_Entete_Hauteur_BasDroite)
@@ -896,9 +905,9 @@ SOC_HEADER_LINE:
                 ' Y is set back for each caption because ImprimerLigne moves it down.
                 Y = Haut_Y_Libelle
                 'Afficher la colonne
-                e.Graphics.FillRectangle(New SolidBrush(GetColorFromBD(ObjBackColor)), New Rectangle(Col.X1_Print, Y, Col.Largeur_Print, HLigne_Col))
+                e.Graphics.FillRectangle(FondBrush, New Rectangle(Col.X1_Print, Y, Col.Largeur_Print, HLigne_Col))
 
-                e.Graphics.DrawRectangle(New Pen(Color.Black, 0.1), New Rectangle(Col.X1_Print, Y, Col.Largeur_Print, HLigne_Col))
+                e.Graphics.DrawRectangle(TraitPen, New Rectangle(Col.X1_Print, Y, Col.Largeur_Print, HLigne_Col))
                 ImprimerLigne(Col.Libelle, PrintEntete_Font, Printer_Alignement.Center, e, Col.X1_Print, Y, Col.Largeur_Print, HLigne_Col, PrintEntete_FontColor)
 
             Next
@@ -932,7 +941,7 @@ SOC_HEADER_LINE:
 
                 'Créer la nouvelle police
                 If ObjFontBold = True And ObjFontItalic = True Then
-                    ObjFont = New Font(ObjFontName, CSng(ObjFontSize), FontStyle.Bold, GraphicsUnit.Point)
+                    ObjFont = New Font(ObjFontName, CSng(ObjFontSize), FontStyle.Bold Or FontStyle.Italic, GraphicsUnit.Point)
                 ElseIf ObjFontBold = False And ObjFontItalic = True Then
                     ObjFont = New Font(ObjFontName, CSng(ObjFontSize), FontStyle.Italic, GraphicsUnit.Point)
                 ElseIf ObjFontBold = False And ObjFontItalic = False Then
@@ -1011,10 +1020,10 @@ SOC_HEADER_LINE:
                         Case eTabCorp_TypeColonne.MontantTTC
                             If Curr_Det.IsSousTotal = 0 Then
                                 Str = AfficherCelluleNumerique(Curr_Det.MontantTTC, Curr_Det.Type)
-                                V = GetImprimerLigne_Hauteur(Str, ObjFont, Printer_Alignement.Droite, e, Col.Largeur_Print)
+                                V = GetImprimerLigne_Hauteur(Str, PrintDetail_Font, Printer_Alignement.Droite, e, Col.Largeur_Print)
                             Else
                                 Str = FormatNombre(Print_MontantTTC_Inter)
-                                V = GetImprimerLigne_Hauteur(Str, PrintDetail_Font, Printer_Alignement.Droite, e, Col.Largeur_Print)
+                                V = GetImprimerLigne_Hauteur(Str, ObjFont, Printer_Alignement.Droite, e, Col.Largeur_Print)
                             End If
 
 
@@ -1055,10 +1064,11 @@ SOC_HEADER_LINE:
                 ' at the top of this row and the page ends. Print_iDetail is not advanced, so
                 ' this same line is printed first on the next page.
                 If Y + HLigne_Col >= Print_PageHeight - PiedPageFontAmplitude - Print_BottomMargin Then
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.1), Print_LeftMargin, Haut_Y_Client, Print_PageWidth - Print_RightMargin, Haut_Y_Client)
+                    e.Graphics.DrawLine(TraitPen, Print_LeftMargin, Haut_Y_Client, Print_PageWidth - Print_RightMargin, Haut_Y_Client)
                     e.HasMorePages = True
                     Print_Page += 1
                     Print_Etape = 1
+                    ObjFont.Dispose()
                     GoTo FIN_IMPRESSION
                 End If
 
@@ -1172,9 +1182,10 @@ SOC_HEADER_LINE:
                     End Select
                     ' Both borders of every column are drawn down to the bottom of the row,
                     ' including the bottom padding.
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.1), Col.X1_Print, Haut_Y_Client, Col.X1_Print, Haut_Y_Client + HLigne_Col + MargeCol)
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.1), Col.X2_Print, Haut_Y_Client, Col.X2_Print, Haut_Y_Client + HLigne_Col + MargeCol)
+                    e.Graphics.DrawLine(TraitPen, Col.X1_Print, Haut_Y_Client, Col.X1_Print, Haut_Y_Client + HLigne_Col + MargeCol)
+                    e.Graphics.DrawLine(TraitPen, Col.X2_Print, Haut_Y_Client, Col.X2_Print, Haut_Y_Client + HLigne_Col + MargeCol)
                 Next I
+                ObjFont.Dispose()
                 'Ajouter l'impression du Sous total 
 
                 If DevisEnCours.Devis_Detail.Count = Print_iDetail Then
@@ -1186,7 +1197,7 @@ SOC_HEADER_LINE:
                     ' the next page prints only the footer. Print_iDetail moves past the last
                     ' line so the detail loop stays empty.
                     If Y + HLigne_Col >= Print_PageHeight - PiedPageFontAmplitude - Print_BottomMargin Then
-                        e.Graphics.DrawLine(New Pen(Color.Black, 0.1), Print_LeftMargin, Haut_Y_Client + HLigne_Col + MargeCol, Print_PageWidth - Print_RightMargin, Haut_Y_Client + HLigne_Col + MargeCol)
+                        e.Graphics.DrawLine(TraitPen, Print_LeftMargin, Haut_Y_Client + HLigne_Col + MargeCol, Print_PageWidth - Print_RightMargin, Haut_Y_Client + HLigne_Col + MargeCol)
                         e.HasMorePages = True
                         Print_iDetail += 1
                         Print_Page += 1
@@ -1213,7 +1224,7 @@ LIGNES_VIDES:
                     If Y >= Print_PageHeight - PiedPageFontAmplitude - Print_BottomMargin - HPied_Libelle Then
                         Do While Y <= Print_PageHeight - PiedPageFontAmplitude - Print_BottomMargin
                             If Y + FooterHtLign >= Print_PageHeight - PiedPageFontAmplitude - Print_BottomMargin Then
-                                e.Graphics.DrawLine(New Pen(Color.Black, 0.1), Print_LeftMargin, Y, Print_PageWidth - Print_RightMargin, Y)
+                                e.Graphics.DrawLine(TraitPen, Print_LeftMargin, Y, Print_PageWidth - Print_RightMargin, Y)
                                 e.HasMorePages = True
                                 Print_iDetail += 1
                                 Print_Page += 1
@@ -1226,8 +1237,8 @@ LIGNES_VIDES:
 
                             For I = 0 To tPrint_Colonne.Length - 1
                                 Col = tPrint_Colonne(I)
-                                e.Graphics.DrawLine(New Pen(Color.Black, 0.1), Col.X1_Print, Y, Col.X1_Print, Y + FooterHtLign)
-                                e.Graphics.DrawLine(New Pen(Color.Black, 0.1), Col.X2_Print, Y, Col.X2_Print, Y + FooterHtLign)
+                                e.Graphics.DrawLine(TraitPen, Col.X1_Print, Y, Col.X1_Print, Y + FooterHtLign)
+                                e.Graphics.DrawLine(TraitPen, Col.X2_Print, Y, Col.X2_Print, Y + FooterHtLign)
                             Next
 
                             Y += FooterHtLign
@@ -1238,7 +1249,7 @@ LIGNES_VIDES:
                         ' straight to the footer. Y += 3 leaves a 3 mm gap.
                         Do While Y <= Print_PageHeight - PiedPageFontAmplitude - Print_BottomMargin - HPied_Libelle
                             If Y + FooterHtLign >= Print_PageHeight - PiedPageFontAmplitude - Print_BottomMargin - HPied_Libelle Then
-                                e.Graphics.DrawLine(New Pen(Color.Black, 0.1), Print_LeftMargin, Y, Print_PageWidth - Print_RightMargin, Y)
+                                e.Graphics.DrawLine(TraitPen, Print_LeftMargin, Y, Print_PageWidth - Print_RightMargin, Y)
                                 ' This moves from step 1 to step 2 and relies on Print_Etape
                                 ' being 1 here.
                                 Print_Etape += 1
@@ -1253,8 +1264,8 @@ LIGNES_VIDES:
 
                             For I = 0 To tPrint_Colonne.Length - 1
                                 Col = tPrint_Colonne(I)
-                                e.Graphics.DrawLine(New Pen(Color.Black, 0.1), Col.X1_Print, Y, Col.X1_Print, Y + FooterHtLign)
-                                e.Graphics.DrawLine(New Pen(Color.Black, 0.1), Col.X2_Print, Y, Col.X2_Print, Y + FooterHtLign)
+                                e.Graphics.DrawLine(TraitPen, Col.X1_Print, Y, Col.X1_Print, Y + FooterHtLign)
+                                e.Graphics.DrawLine(TraitPen, Col.X2_Print, Y, Col.X2_Print, Y + FooterHtLign)
                             Next
 
                             Y += FooterHtLign
@@ -1280,7 +1291,7 @@ LIGNES_VIDES:
             If Y >= Print_PageHeight - PiedPageFontAmplitude - Print_BottomMargin - HPied_Libelle Then
                 MsgBox("Erreur : Votre pied de page est trop important pour tenir sur une page !" & vbNewLine & "Veuillez diminuer vos commentaires ou informations légales !", MsgBoxStyle.Exclamation)
                 e.HasMorePages = False
-                Exit Sub
+                GoTo FIN_IMPRESSION
             End If
             ' The footer goes on this page after filler rows.
             GoTo LIGNES_VIDES
@@ -1302,7 +1313,7 @@ PIED_PAGE:
             If DevisEnCours.Commentaire_Client <> "" Then
                 HPied_Commentaire = GetImprimerLigne_Hauteur(FormatDEVIS_Commentaire_Libelle(DevisEnCours.Commentaire_Client, DevisEnCours), PrintDetail_Font, Printer_Alignement.Gauche, e, Print_PageWidth - Print_LeftMargin - Print_RightMargin)
                 HPied_Commentaire += 2
-                e.Graphics.DrawRectangle(New Pen(Color.Black, 0.1), New Rectangle(Print_LeftMargin, Y, Print_PageWidth - Print_RightMargin - Print_LeftMargin, HPied_Commentaire))
+                e.Graphics.DrawRectangle(TraitPen, New Rectangle(Print_LeftMargin, Y, Print_PageWidth - Print_RightMargin - Print_LeftMargin, HPied_Commentaire))
                 ImprimerLigne(FormatDEVIS_Commentaire_Libelle(DevisEnCours.Commentaire_Client, DevisEnCours), PrintDetail_Font, Printer_Alignement.Gauche, e, Print_LeftMargin, Y, Print_PageWidth - Print_RightMargin - Print_LeftMargin, Print_PageWidth, FontColor)
 
                 Y += 5
@@ -1316,11 +1327,11 @@ PIED_PAGE:
             If ShowTVA_IS Then
                 ' The VAT table is three columns of 25, 10 and 25 mm (60 mm in all) from the
                 ' left margin. The totals grid is placed to its right.
-                e.Graphics.FillRectangle(New SolidBrush(GetColorFromBD(ObjBackColor)), New Rectangle(Print_LeftMargin, PiedPageHauteur, 60, tPrint_TVA(0).Hauteur))
+                e.Graphics.FillRectangle(FondBrush, New Rectangle(Print_LeftMargin, PiedPageHauteur, 60, tPrint_TVA(0).Hauteur))
 
-                e.Graphics.DrawRectangle(New Pen(Color.Black, 0.1), New Rectangle(Print_LeftMargin, PiedPageHauteur, 25, tPrint_TVA(0).Hauteur))
-                e.Graphics.DrawRectangle(New Pen(Color.Black, 0.1), New Rectangle(Print_LeftMargin + 25, PiedPageHauteur, 10, tPrint_TVA(0).Hauteur))
-                e.Graphics.DrawRectangle(New Pen(Color.Black, 0.1), New Rectangle(Print_LeftMargin + 25 + 10, PiedPageHauteur, 25, tPrint_TVA(0).Hauteur))
+                e.Graphics.DrawRectangle(TraitPen, New Rectangle(Print_LeftMargin, PiedPageHauteur, 25, tPrint_TVA(0).Hauteur))
+                e.Graphics.DrawRectangle(TraitPen, New Rectangle(Print_LeftMargin + 25, PiedPageHauteur, 10, tPrint_TVA(0).Hauteur))
+                e.Graphics.DrawRectangle(TraitPen, New Rectangle(Print_LeftMargin + 25 + 10, PiedPageHauteur, 25, tPrint_TVA(0).Hauteur))
 
                 ImprimerLigne(tPrint_TVA(0).BaseHT, PrintEntete_Font, Printer_Alignement.Center, e, Print_LeftMargin, PiedPageHauteur, 25, tPrint_TVA(0).Hauteur, PrintEntete_FontColor)
                 ' The following code depends on ImprimerLigne moving the Y it is given to
@@ -1342,15 +1353,15 @@ PIED_PAGE:
                     ImprimerLigne(tPrint_TVA(I).Taux, PrintDetail_Font, Printer_Alignement.Droite, e, Print_LeftMargin + 25, PiedPageHauteur, 10, tPrint_TVA(I).Hauteur, FontColor)
                     PiedPageHauteur = PiedPage_TVA_Hauteur + 1
                     ImprimerLigne(tPrint_TVA(I).Montant, PrintDetail_Font, Printer_Alignement.Droite, e, Print_LeftMargin + 25 + 10, PiedPageHauteur, 25, tPrint_TVA(I).Hauteur, FontColor)
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.1), Print_LeftMargin, PiedPage_TVA_Hauteur, Print_LeftMargin, PiedPage_TVA_Hauteur + tPrint_TVA(0).Hauteur + 2)
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.1), Print_LeftMargin + 25, PiedPage_TVA_Hauteur, Print_LeftMargin + 25, PiedPage_TVA_Hauteur + tPrint_TVA(0).Hauteur + 2)
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.1), Print_LeftMargin + 25 + 10, PiedPage_TVA_Hauteur, Print_LeftMargin + 25 + 10, PiedPage_TVA_Hauteur + tPrint_TVA(0).Hauteur + 2)
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.1), Print_LeftMargin + 25 + 10 + 25, PiedPage_TVA_Hauteur, Print_LeftMargin + 25 + 10 + 25, PiedPage_TVA_Hauteur + tPrint_TVA(0).Hauteur + 2)
+                    e.Graphics.DrawLine(TraitPen, Print_LeftMargin, PiedPage_TVA_Hauteur, Print_LeftMargin, PiedPage_TVA_Hauteur + tPrint_TVA(0).Hauteur + 2)
+                    e.Graphics.DrawLine(TraitPen, Print_LeftMargin + 25, PiedPage_TVA_Hauteur, Print_LeftMargin + 25, PiedPage_TVA_Hauteur + tPrint_TVA(0).Hauteur + 2)
+                    e.Graphics.DrawLine(TraitPen, Print_LeftMargin + 25 + 10, PiedPage_TVA_Hauteur, Print_LeftMargin + 25 + 10, PiedPage_TVA_Hauteur + tPrint_TVA(0).Hauteur + 2)
+                    e.Graphics.DrawLine(TraitPen, Print_LeftMargin + 25 + 10 + 25, PiedPage_TVA_Hauteur, Print_LeftMargin + 25 + 10 + 25, PiedPage_TVA_Hauteur + tPrint_TVA(0).Hauteur + 2)
 
                     ' Data rows advance by the header row's height plus 2 mm.
                     PiedPage_TVA_Hauteur = PiedPage_TVA_Hauteur + tPrint_TVA(0).Hauteur + 2
                     If I = tPrint_TVA_count Then
-                        e.Graphics.DrawLine(New Pen(Color.Black, 0.1), Print_LeftMargin, PiedPage_TVA_Hauteur, Print_LeftMargin + 25 + 10 + 25, PiedPage_TVA_Hauteur)
+                        e.Graphics.DrawLine(TraitPen, Print_LeftMargin, PiedPage_TVA_Hauteur, Print_LeftMargin + 25 + 10 + 25, PiedPage_TVA_Hauteur)
                     End If
                 Next
             End If
@@ -1398,16 +1409,16 @@ PIED_PAGE:
 
 
                 H_Totaux = Y_Totaux
-                e.Graphics.FillRectangle(New SolidBrush(GetColorFromBD(ObjBackColor)), New Rectangle(X1_Totaux, H_Totaux, X2_Tptaux - X1_Totaux, tPrint_TOT(I).HauteurLibelle))
+                e.Graphics.FillRectangle(FondBrush, New Rectangle(X1_Totaux, H_Totaux, X2_Tptaux - X1_Totaux, tPrint_TOT(I).HauteurLibelle))
 
-                e.Graphics.DrawRectangle(New Pen(Color.Black, 0.1), New Rectangle(X1_Totaux, H_Totaux, X2_Tptaux - X1_Totaux, tPrint_TOT(I).HauteurLibelle))
+                e.Graphics.DrawRectangle(TraitPen, New Rectangle(X1_Totaux, H_Totaux, X2_Tptaux - X1_Totaux, tPrint_TOT(I).HauteurLibelle))
                 ImprimerLigne(tPrint_TOT(I).Libelle, PrintEntete_Font, Printer_Alignement.Center, e, X1_Totaux, H_Totaux, X2_Tptaux - X1_Totaux, tPrint_TOT(I).HauteurLibelle, PrintEntete_FontColor)
 
 
                 H_Totaux = Y_Totaux + tPrint_TOT(I).HauteurLibelle
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.1), X1_Totaux, H_Totaux, X1_Totaux, H_Totaux + tPrint_TOT(I).HauteurMontant)
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.1), X2_Tptaux, H_Totaux, X2_Tptaux, H_Totaux + tPrint_TOT(I).HauteurMontant)
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.1), X1_Totaux, H_Totaux + tPrint_TOT(I).HauteurMontant, X2_Tptaux, H_Totaux + tPrint_TOT(I).HauteurMontant)
+                e.Graphics.DrawLine(TraitPen, X1_Totaux, H_Totaux, X1_Totaux, H_Totaux + tPrint_TOT(I).HauteurMontant)
+                e.Graphics.DrawLine(TraitPen, X2_Tptaux, H_Totaux, X2_Tptaux, H_Totaux + tPrint_TOT(I).HauteurMontant)
+                e.Graphics.DrawLine(TraitPen, X1_Totaux, H_Totaux + tPrint_TOT(I).HauteurMontant, X2_Tptaux, H_Totaux + tPrint_TOT(I).HauteurMontant)
 
                 H_Totaux = Y_Totaux + tPrint_TOT(I).HauteurLibelle + 1
                 ImprimerLigne(tPrint_TOT(I).Montant, PrintDetail_Font, Printer_Alignement.Droite, e, X1_Totaux, H_Totaux, X2_Tptaux - X1_Totaux, tPrint_TOT(I).HauteurMontant, FontColor)
@@ -1439,7 +1450,7 @@ PIED_PAGE:
 
             ' The legal text follows the payment text, using the Y that ImprimerLigne moved
             ' down.
-            ImprimerLigne(FormatDEVIS_Commentaire_Libelle(DevisEnCours.Info_Legale, DevisEnCours), Legal_Font, Printer_Alignement.Gauche, e, Print_LeftMargin, Footer_HF, Print_PageWidth, Print_PageHeight, Legal_Font_Couleur)
+            ImprimerLigne(FormatDEVIS_Commentaire_Libelle(DevisEnCours.Info_Legale, DevisEnCours), Legal_Font, Printer_Alignement.Gauche, e, Print_LeftMargin, Footer_HF, Print_PageWidth - Print_LeftMargin - Print_RightMargin, Print_PageHeight, Legal_Font_Couleur)
 
             '********************************************************************
             'Fin du Detail
@@ -1458,6 +1469,13 @@ FIN_IMPRESSION:
         ' The database object is created and disposed on every page call.
         DB.Dispose()
         DB = Nothing
+        PrintDetail_Font.Dispose()
+        PrintEntete_Font.Dispose()
+        Legal_Font.Dispose()
+        PiedPage_Font.Dispose()
+        PointillerLigne.Dispose()
+        TraitPen.Dispose()
+        FondBrush.Dispose()
         Cursor.Current = Cursors.Default
 
     End Sub

@@ -175,7 +175,9 @@ Partial Public Class clsDevis
 
       '--
       Cursor.Current = Cursors.WaitCursor
+      Dim PdfDoc As C1PdfDocument = Nothing
 
+      Try
       '-- Paramétre le document en mode Portrait --
       Me.Printer = New PrintDocument
       Me.Printer.DefaultPageSettings.Landscape = False
@@ -226,7 +228,7 @@ Partial Public Class clsDevis
       Me.Printer.PrintController = PrintController
 
       '--
-      Dim PdfDoc As New C1PdfDocument
+      PdfDoc = New C1PdfDocument
 
       Dim i As Integer
       Dim pageinfo() As PreviewPageInfo = PreviewController.GetPreviewPageInfo()
@@ -257,33 +259,41 @@ Partial Public Class clsDevis
 
       End Try
 
+      For i = 0 To pageinfo.Length - 1
+         pageinfo(i).Image.Dispose()
+      Next
+
+      Finally
       '-- libère --
-      Call PdfDoc.Dispose()
+      If PdfDoc IsNot Nothing Then Call PdfDoc.Dispose()
       PdfDoc = Nothing
 
-      Me.Printer.Dispose()
+      If Me.Printer IsNot Nothing Then Me.Printer.Dispose()
       Me.Printer = Nothing
 
       '--
       Cursor.Current = Cursors.Default
+      End Try
 
    End Sub
 
    Public Sub Faxer(ByVal DEVIS_ID As String)
 
       ' An old temp file is removed first so the wait loop below only ends on the newly written
-      ' file; a failed delete is ignored.
+      ' file; a failed delete stops here.
       If IO.File.Exists(IO.Path.GetTempPath() & "\_temp.pdf") Then
 
          Try
             IO.File.Delete(IO.Path.GetTempPath() & "\_temp.pdf")
          Catch ex As Exception
-
+            MsgBox("Impossible de créer le fichier PDF d'exportation : " & ex.Message)
+            Exit Sub
          End Try
 
       End If
 
       Call Me.Pdf(DEVIS_ID, IO.Path.GetTempPath() & "\_temp.pdf")
+      If Not IO.File.Exists(IO.Path.GetTempPath() & "\_temp.pdf") Then Exit Sub
 
       '-- Attend jusqu'a ce que le fichier PDF soit créé --
       Do Until IO.File.Exists(IO.Path.GetTempPath() & "\_temp.pdf")
@@ -335,7 +345,7 @@ Partial Public Class clsDevis
       '--
       Dim Devis_Num As String = GetDevis_Num(Devis_ID)
 
-      ' Unlike Faxer, a failed delete stops here, so an older PDF with the same name is never
+      ' As in Faxer, a failed delete stops here, so an older PDF with the same name is never
       ' attached.
       If IO.File.Exists(SharedPath & "Pdfs\" & FormatFichier(Devis_Num) & ".pdf") Then
          Try
@@ -347,6 +357,7 @@ Partial Public Class clsDevis
       End If
 
       Call Me.Pdf(Devis_ID, SharedPath & "Pdfs\" & FormatFichier(Devis_Num) & ".pdf")
+      If Not IO.File.Exists(SharedPath & "Pdfs\" & FormatFichier(Devis_Num) & ".pdf") Then Exit Sub
 
       '-- Attend jusqu'a ce que le fichier PDF soit créé --
       Do Until IO.File.Exists(SharedPath & "Pdfs\" & FormatFichier(Devis_Num) & ".pdf")
@@ -459,6 +470,8 @@ Partial Public Class clsDevis
 
       DC.Reader_Close()
 
+      Dim Devis_Num As String = GetDevis_Num(DEVIS_ID)
+
       '-- Supprime --
       If MsgBox("Etes-vous sûr de vouloir supprimer ce devis ?", MsgBoxStyle.YesNo, "Supprimer un devis") = MsgBoxResult.No Then
          DC.Dispose()
@@ -490,9 +503,9 @@ Partial Public Class clsDevis
       '--
       Dim Souche As Integer
       ' This runs only after every delete has gone through, and it uses the Devis series in
-      ' eSouche.
-      Souche = Souche_GetLast(eSouche.Devis) - 1
-      Call Souche_Incremente(Souche, eSouche.Devis)
+      ' eSouche. The counter goes back only if the quote carried its last automatic number.
+      Souche = Souche_GetLast(eSouche.Devis)
+      If InStr(Devis_Num, CStr(Souche).PadLeft(6, "0"c)) > 0 Then Call Souche_Incremente(Souche - 1, eSouche.Devis)
 
       '--
       DC.Dispose()

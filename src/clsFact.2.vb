@@ -14,8 +14,8 @@ Partial Public Class clsFact
 
         DB.SQL = "SELECT * FROM FACT WHERE FACT_ID=" & IdFacture
         DB.Reader()
-        ' If no header row matches, the header fields keep the values of the invoice loaded
-        ' before.
+        ' If no header row matches, the header fields are cleared so nothing of the invoice
+        ' loaded before remains.
         If DB.Reader_Next Then
             With FactureEnCours
                 .Client_Adresse = DB.Read("CLIENT_ADRESSE")
@@ -42,6 +42,8 @@ Partial Public Class clsFact
                     .PROJET_TYPE_Nom = DB.Read("PROJET_TYPE_Nom")
                 End If
             End With
+        Else
+            FactureEnCours = New sFact
         End If
         DB.Reader_Close()
 

@@ -96,7 +96,7 @@ Partial Public Class clsFact
         ' The four branches cover every flag combination, so the font is always created. Both
         ' flags set gives FontStyle.Bold alone. Every font below follows the same pattern.
         If blnFontBold_defaut And blnFontItalic_defaut Then
-            PrintFont = New Font(strFontname_defaut, strFontSize_defaut, FontStyle.Bold, GraphicsUnit.Point)
+            PrintFont = New Font(strFontname_defaut, strFontSize_defaut, FontStyle.Bold Or FontStyle.Italic, GraphicsUnit.Point)
         ElseIf Not blnFontBold_defaut And blnFontItalic_defaut Then
             PrintFont = New Font(strFontname_defaut, strFontSize_defaut, FontStyle.Italic, GraphicsUnit.Point)
         ElseIf Not blnFontBold_defaut And Not blnFontItalic_defaut Then
@@ -117,7 +117,7 @@ Partial Public Class clsFact
         strBackColor_TabCorp = GetConfigValeur("CONFIG_MP_ENTETE_BACKCOLOR")
 
         If blnFontBold_TabCorp And blnFontItalic_TabCorp Then
-            PrintFontB = New Font(strFontname_TabCorp, strFontSize_TabCorp, FontStyle.Bold, GraphicsUnit.Point)
+            PrintFontB = New Font(strFontname_TabCorp, strFontSize_TabCorp, FontStyle.Bold Or FontStyle.Italic, GraphicsUnit.Point)
         ElseIf Not blnFontBold_TabCorp And blnFontItalic_TabCorp Then
             PrintFontB = New Font(strFontname_TabCorp, strFontSize_TabCorp, FontStyle.Italic, GraphicsUnit.Point)
         ElseIf Not blnFontBold_TabCorp And Not blnFontItalic_TabCorp Then
@@ -178,9 +178,9 @@ Partial Public Class clsFact
                 If Hauteur > Print_TVA(i).Hauteur Then
                     Print_TVA(i).Hauteur = Hauteur
                 End If
-                Hauteur = GetImprimerLigne_Hauteur(Print_TVA(i).BaseHT, IIf(i = 0, PrintFontB, PrintFont), Printer_Alignement.Droite, e, 25)
+                Hauteur = GetImprimerLigne_Hauteur(Print_TVA(i).Montant, IIf(i = 0, PrintFontB, PrintFont), Printer_Alignement.Droite, e, 25)
                 If Hauteur > Print_TVA(i).Hauteur Then
-                    Print_TVA(i).Montant = Hauteur
+                    Print_TVA(i).Hauteur = Hauteur
                 End If
                 ' The reserved height of the VAT table is every row's height plus 2 mm between
                 ' data rows.
@@ -215,7 +215,7 @@ Partial Public Class clsFact
                 Else
                     ' Without the VAT table, the gross HT total is printed as "Total Brut" only
                     ' when the entry right after it is DETAILHT with a nonzero amount.
-                    If FactureEnCours.Fact_Pied.Item(i + 1).Fact_Pied_Type = "DETAILHT" Then
+                    If i < FactureEnCours.Fact_Pied.Count AndAlso FactureEnCours.Fact_Pied.Item(i + 1).Fact_Pied_Type = "DETAILHT" Then
                         If FactureEnCours.Fact_Pied.Item(i + 1).Fact_Pied_Montant <> 0 Then
                             Print_TOT_COUNT += 1
                             ReDim Preserve Print_TOT(Print_TOT_COUNT)
@@ -336,12 +336,21 @@ Partial Public Class clsFact
                 ColTopAjoute += Print_TOT(i).Hauteur + 5
             End If
         Next
+        Dim HauteurReste As Single = 0
+        For i = Print_TOT_COUNT - (Print_TOT_COUNT Mod 4) + 1 To Print_TOT_COUNT
+            If Print_TOT(i).Hauteur > HauteurReste Then
+                HauteurReste = Print_TOT(i).Hauteur
+            End If
+        Next
+        If Print_TOT_COUNT Mod 4 <> 0 Then
+            ColTopAjoute += HauteurReste + 5
+        End If
 
         ' The totals grid sits to the right of the VAT table, so only the taller of the two
         ' counts. The condition reduces to "VAT table height < totals grid height". When it holds,
-        ' the reservation is rebuilt from the totals grid and the comment.
+        ' the reservation is rebuilt from the totals grid, the comment and the 5 mm margin.
         If Pied_Y1 < ColTopAjoute + HauteurCommentaire + HauteurComm Then
-            Pied_Y1 = ColTopAjoute + HauteurCommentaire
+            Pied_Y1 = ColTopAjoute + HauteurCommentaire + HauteurComm
         End If
 
 
@@ -371,7 +380,7 @@ Partial Public Class clsFact
 
 
         If blnFontBold_Legal And blnFontItalic_Legal Then
-            PrintFontC = New Font(strFontname_Legal, strFontSize_Legal, FontStyle.Bold, GraphicsUnit.Point)
+            PrintFontC = New Font(strFontname_Legal, strFontSize_Legal, FontStyle.Bold Or FontStyle.Italic, GraphicsUnit.Point)
         ElseIf Not blnFontBold_Legal And blnFontItalic_Legal Then
             PrintFontC = New Font(strFontname_Legal, strFontSize_Legal, FontStyle.Italic, GraphicsUnit.Point)
         ElseIf Not blnFontBold_Legal And Not blnFontItalic_Legal Then
@@ -509,7 +518,7 @@ EnteteTexte:
             blnFontItalic_TabCorp = IIf(GetConfigValeur("CONFIG_MP_ADRESSE_FONTITALIC") = "1", True, False)
 
             If blnFontBold_TabCorp And blnFontItalic_TabCorp Then
-                PrintFontAdresse = New Font(strFontname_TabCorp, strFontSize_TabCorp, FontStyle.Bold, GraphicsUnit.Point)
+                PrintFontAdresse = New Font(strFontname_TabCorp, strFontSize_TabCorp, FontStyle.Bold Or FontStyle.Italic, GraphicsUnit.Point)
             ElseIf Not blnFontBold_TabCorp And blnFontItalic_TabCorp Then
                 PrintFontAdresse = New Font(strFontname_TabCorp, strFontSize_TabCorp, FontStyle.Italic, GraphicsUnit.Point)
             ElseIf Not blnFontBold_TabCorp And Not blnFontItalic_TabCorp Then
@@ -565,7 +574,7 @@ EnteteTexte:
 
 
         If blnFontBold_TabCorp And blnFontItalic_TabCorp Then
-            PrintFontRef = New Font(strFontname_TabCorp, strFontSize_TabCorp, FontStyle.Bold, GraphicsUnit.Point)
+            PrintFontRef = New Font(strFontname_TabCorp, strFontSize_TabCorp, FontStyle.Bold Or FontStyle.Italic, GraphicsUnit.Point)
         ElseIf Not blnFontBold_TabCorp And blnFontItalic_TabCorp Then
             PrintFontRef = New Font(strFontname_TabCorp, strFontSize_TabCorp, FontStyle.Italic, GraphicsUnit.Point)
         ElseIf Not blnFontBold_TabCorp And Not blnFontItalic_TabCorp Then
@@ -663,7 +672,7 @@ EnteteTexte:
 
 
                 If blnFontBold_TabCorp And blnFontItalic_TabCorp Then
-                    PrintFontREMARQUE = New Font(strFontname_TabCorp, strFontSize_TabCorp, FontStyle.Bold, GraphicsUnit.Point)
+                    PrintFontREMARQUE = New Font(strFontname_TabCorp, strFontSize_TabCorp, FontStyle.Bold Or FontStyle.Italic, GraphicsUnit.Point)
                 ElseIf Not blnFontBold_TabCorp And blnFontItalic_TabCorp Then
                     PrintFontREMARQUE = New Font(strFontname_TabCorp, strFontSize_TabCorp, FontStyle.Italic, GraphicsUnit.Point)
                 ElseIf Not blnFontBold_TabCorp And Not blnFontItalic_TabCorp Then
@@ -710,9 +719,9 @@ EnteteTexte:
             i_img = Image.FromFile(ImageEntetePath)
             Resized_Height = Int(FooterHeight)
             Resized_Width = i_img.Size.Width * Resized_Height / i_img.Size.Height
-            If Resized_Width > Print_PageWidth - Print_RightMargin - Print_RightMargin Then
-                Resized_Height = Resized_Height * (Print_PageWidth - Print_RightMargin - Print_RightMargin) / Resized_Width
-                Resized_Width = Print_PageWidth - Print_RightMargin - Print_RightMargin
+            If Resized_Width > Print_PageWidth - Print_RightMargin - Print_LeftMargin Then
+                Resized_Height = Resized_Height * (Print_PageWidth - Print_RightMargin - Print_LeftMargin) / Resized_Width
+                Resized_Width = Print_PageWidth - Print_RightMargin - Print_LeftMargin
 
             End If
             Dim rect As New Rectangle(Print_PageWidth - Print_RightMargin - Resized_Width, Print_PageHeight - Print_BottomMargin - Resized_Height, Resized_Width, Resized_Height)
@@ -885,9 +894,10 @@ EnteteTexte:
                 strFontColor_TabCorp = GetDBFromColor(iFact_Detail.Police_Couleur)
                 blnFontBold_TabCorp = IIf(iFact_Detail.Police_Bold = "1", True, False)
                 blnFontItalic_TabCorp = IIf(iFact_Detail.Police_Italic = "1", True, False)
+                If PrintFontDetail IsNot Nothing Then PrintFontDetail.Dispose()
 
                 If blnFontBold_TabCorp And blnFontItalic_TabCorp Then
-                    PrintFontDetail = New Font(strFontname_TabCorp, strFontSize_TabCorp, FontStyle.Bold, GraphicsUnit.Point)
+                    PrintFontDetail = New Font(strFontname_TabCorp, strFontSize_TabCorp, FontStyle.Bold Or FontStyle.Italic, GraphicsUnit.Point)
                 ElseIf Not blnFontBold_TabCorp And blnFontItalic_TabCorp Then
                     PrintFontDetail = New Font(strFontname_TabCorp, strFontSize_TabCorp, FontStyle.Italic, GraphicsUnit.Point)
                 ElseIf Not blnFontBold_TabCorp And Not blnFontItalic_TabCorp Then
@@ -1001,6 +1011,7 @@ EnteteTexte:
                     ' is printed again at the top of the next page.
                     If ColTop + Print_Corp_Height >= Print_PageHeight - FooterHeight - Print_BottomMargin Then
                         e.Graphics.DrawLine(New Pen(System.Drawing.Color.Black, 0.1F), Print_LeftMargin, correct_chg_ligne, Print_PageWidth - Print_RightMargin, correct_chg_ligne)
+                        PrintFontDetail.Dispose()
                         e.HasMorePages = True
                         Print_Page += 1
                         Print_Etape = 1
@@ -1119,8 +1130,10 @@ EnteteTexte:
 
                     End Select
                     'Barre Verticale
-                    e.Graphics.DrawLine(New Pen(System.Drawing.Color.Black, 0.1F), iColonne.X1_Print, correct_chg_ligne, iColonne.X1_Print, correct_chg_ligne + Print_Corp_Height + Print_Marge_Espace)
-                    e.Graphics.DrawLine(New Pen(System.Drawing.Color.Black, 0.1F), iColonne.X2_Print, correct_chg_ligne, iColonne.X2_Print, correct_chg_ligne + Print_Corp_Height + Print_Marge_Espace)
+                    Using penBarre As New Pen(System.Drawing.Color.Black, 0.1F)
+                        e.Graphics.DrawLine(penBarre, iColonne.X1_Print, correct_chg_ligne, iColonne.X1_Print, correct_chg_ligne + Print_Corp_Height + Print_Marge_Espace)
+                        e.Graphics.DrawLine(penBarre, iColonne.X2_Print, correct_chg_ligne, iColonne.X2_Print, correct_chg_ligne + Print_Corp_Height + Print_Marge_Espace)
+                    End Using
                 Next
 
                 ' The last row decides the rest of the page. If the row itself overflows, the
@@ -1135,6 +1148,7 @@ EnteteTexte:
                         e.Graphics.DrawLine(New Pen(System.Drawing.Color.Black, 0.1F), Print_LeftMargin, correct_chg_ligne + Print_Corp_Height + Print_Marge_Espace, Print_PageWidth - Print_RightMargin, correct_chg_ligne + Print_Corp_Height + Print_Marge_Espace)
                         e.HasMorePages = True
 
+                        PrintFontDetail.Dispose()
                         Print_iDetail += 1
                         Print_Page += 1
                         Print_Etape = 2
@@ -1149,6 +1163,7 @@ EnteteTexte:
 ' text line high are added until the reserved height Pied_Y1 is reached. "AAApp" is measured to
 ' get that line height, and Print_Marge_Espace is added to it.
 RAJOUTPIED:
+                    If PrintFontDetail IsNot Nothing Then PrintFontDetail.Dispose()
                     ColTopImprimerLigne_Hauteur = GetImprimerLigne_Hauteur("AAApp", PrintFont, Printer_Alignement.Gauche, e, Print_PageWidth)
                     ColTopImprimerLigne_Hauteur += Print_Marge_Espace
                     ' The closing block no longer fits below the table on this page. The table is
@@ -1214,7 +1229,7 @@ RAJOUTPIED:
             If ColTop >= Print_PageHeight - FooterHeight - Print_BottomMargin - Pied_Y1 Then
                 MsgBox("Erreur : Votre pied de page est trop important pour tenir sur une page !" & vbCrLf & "Veuillez diminuer vos commentaires ou informations légales !", MsgBoxStyle.Exclamation)
                 e.HasMorePages = False
-                Exit Sub
+                GoTo FinDocument
             End If
             GoTo RAJOUTPIED
 
@@ -1343,14 +1358,15 @@ ETAPE2:
             ' Payment terms and legal notice start 2 mm below that point.
             ColTop += 2
             ImprimerLigne(Print_Reglement, PrintFont, Printer_Alignement.Gauche, e, Print_LeftMargin, ColTop, Print_PageWidth - Print_LeftMargin - Print_RightMargin, Print_PageHeight, strFontColor_defaut)
-            ImprimerLigne(FormatFACT_Commentaire_Libelle(FactureEnCours.Info_Legale, FactureEnCours), PrintFontC, Printer_Alignement.Gauche, e, Print_LeftMargin, ColTop, Print_PageWidth, Print_PageHeight, strFontColor_Legal)
+            ImprimerLigne(FormatFACT_Commentaire_Libelle(FactureEnCours.Info_Legale, FactureEnCours), PrintFontC, Printer_Alignement.Gauche, e, Print_LeftMargin, ColTop, Print_PageWidth - Print_LeftMargin - Print_RightMargin, Print_PageHeight, strFontColor_Legal)
 
         End If
 
 
-        ' Reached after the closing block is drawn. The table step leaves only by GoTo or Exit
-        ' Sub, so it never falls through to here. Resetting page, row, step and subtotal sums lets
+        ' Reached after the closing block is drawn. The table step leaves only by GoTo, so it
+        ' never falls through to here. Resetting page, row, step and subtotal sums lets
         ' the next print run start again from the first page.
+FinDocument:
         e.HasMorePages = False
         Print_Page = 1
         Print_iDetail = 1
@@ -1358,9 +1374,14 @@ ETAPE2:
 
         Print_MontantTTC_Inter = 0
         Print_MontantHT_Inter = 0
-' Page breaks land here directly and keep the counters as they are. Only a finished document
-' passes through the reset above.
+' Page breaks land here directly and keep the counters as they are. Only a finished or
+' abandoned document passes through the reset above.
 FinImpression:
+        PrintFont.Dispose()
+        PrintFontB.Dispose()
+        PrintFontC.Dispose()
+        PrintFontFooter.Dispose()
+        stylePointillet.Dispose()
         cnx.Dispose()
         cnx = Nothing
         Cursor.Current = Cursors.Default

@@ -116,6 +116,9 @@ Partial Public Class clsFact
         ' ---> Libération mémoire
         c1doc.Dispose()
         c1doc = Nothing
+        For i = 0 To Previews.Length - 1
+            Previews(i).Image.Dispose()
+        Next i
         ' <---
 
         Me.Printer.Dispose()
@@ -142,6 +145,7 @@ Partial Public Class clsFact
         End If
 
         Call Pdf(FACT_ID, System.IO.Path.GetTempPath & "\_temp.pdf")
+        If Not System.IO.File.Exists(System.IO.Path.GetTempPath & "\_temp.pdf") Then Exit Sub
 
         ' Pumps window messages until the exported file exists, then passes it on.
         While System.IO.File.Exists(System.IO.Path.GetTempPath & "\_temp.pdf") = False
@@ -201,6 +205,7 @@ Partial Public Class clsFact
         End If
 
         Call Pdf(Fact_ID, SharedPath & "Pdfs\" & FormatFichier(FACT_Num) & ".pdf")
+        If Not System.IO.File.Exists(SharedPath & "Pdfs\" & FormatFichier(FACT_Num) & ".pdf") Then Exit Sub
 
         While System.IO.File.Exists(SharedPath & "Pdfs\" & FormatFichier(FACT_Num) & ".pdf") = False
             System.Windows.Forms.Application.DoEvents()

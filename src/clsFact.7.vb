@@ -274,6 +274,7 @@ Partial Public Class clsFact
         Dim i As Integer
         Dim bArtFound As Boolean
         Dim NumFact As Integer
+        Dim sNumFact As String = ""
         Dim oArt As clsArt
 
         If FACT_ID = "" Or FACT_ID = "0" Or Not IsNumeric(FACT_ID) Then
@@ -320,6 +321,13 @@ Partial Public Class clsFact
             Exit Function
         End If
 
+        oDB.Reader_Close()
+
+        oDB.SQL = "SELECT FACT_Num FROM FACT WHERE FACT_ID=" & FACT_ID
+        oDB.Reader()
+        If oDB.Reader_Next = True Then
+            sNumFact = "" & oDB.Read("FACT_Num")
+        End If
         oDB.Reader_Close()
 
         ' Answering No leaves everything unchanged.
@@ -384,9 +392,11 @@ Partial Public Class clsFact
         oRegl.EffacerReglement(FACT_ID, clsRegl.eReglDet_Document_Type.CLT_Facture)
 
         ' The counter is set back by one (e.g. 42 becomes 41) so the next automatic number reuses
-        ' the freed one. This happens even if the deleted invoice was numbered by hand.
-        NumFact = Souche_GetLast(eSouche.Fact) - 1
-        Souche_Incremente(NumFact, eSouche.Fact)
+        ' the freed one. This happens only if the deleted invoice carries the last automatic number.
+        NumFact = Souche_GetLast(eSouche.Fact)
+        If InStr(sNumFact, ("" & NumFact).PadLeft(6, "0"c)) > 0 Then
+            Souche_Incremente(NumFact - 1, eSouche.Fact)
+        End If
 
         oDB.Dispose()
         oDB = Nothing

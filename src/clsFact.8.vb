@@ -275,7 +275,7 @@ Partial Public Class clsFact
                 '------------------------------------------------------------------------------------------
 
                 'Vérification de l'existence du noeud 'factures'
-                If IsNothing(XmlDoc.GetElementsByTagName("factures")) = False Then
+                If IsNothing(XmlDoc.GetElementsByTagName("factures")(0)) = False Then
 
                     'Création de l'objet
                     Xml2 = XmlDoc.GetElementsByTagName("factures")(0)
@@ -332,7 +332,7 @@ Partial Public Class clsFact
                                 If IsNothing(FactureEntete) = False Then
 
                                     'Vérification présence du noeud <client>
-                                    If IsNothing(FactureEntete.GetElementsByTagName("client")) = False Then
+                                    If IsNothing(FactureEntete.GetElementsByTagName("client")(0)) = False Then
 
                                         'Récupération du noeud <client>
                                         FactEnteteClient = Facture.GetElementsByTagName("client")(0)
@@ -636,7 +636,7 @@ Partial Public Class clsFact
                                                 FactReferences(FactReferences.Length - 1).Fact_Ref_Ordre = Val(GetXMLValeur(FactRef, "ordre", 50))
 
                                                 'Vérification de la cohérence de la balise type
-                                                If FactReferences(FactReferences.Length - 1).Fact_Ref_Type > 8 Then FactReferences(FactReferences.Length - 1).Fact_Ref_Type = 4
+                                                If FactReferences(FactReferences.Length - 1).Fact_Ref_Type > 9 Then FactReferences(FactReferences.Length - 1).Fact_Ref_Type = 4
                                                 Select Case FactReferences(FactReferences.Length - 1).Fact_Ref_Type
                                                     Case 1
                                                         FactReferences(FactReferences.Length - 1).Fact_Ref_Valeur = FACT_Num
@@ -1087,7 +1087,7 @@ Partial Public Class clsFact
                                                                     'Impression de la facture
                                                                     'Message d'information à destination de l'utilisateur
                                                                     frmEcom.Rapporter("Impression de la facture", False)
-                                                                    For j = 1 To Val(FactActions.GetElementsByTagName("copies")(0).InnerText)
+                                                                    For j = 1 To Val(FactActionImpr.GetElementsByTagName("copies")(0).InnerText)
                                                                         Imprimer(FACT_ID, False)
                                                                     Next
                                                                 End If
@@ -1187,7 +1187,11 @@ Partial Public Class clsFact
                                                                 System.IO.File.Delete(SharedPath & "Pdfs\" & FormatFichier(FACT_Num) & ".pdf")
                                                             Catch ex As Exception
                                                                 MsgBox("Impossible de créer le fichier PDF d'exportation : " & ex.Message)
-                                                                Exit Sub
+                                                                IsErreur = True
+                                                                arts = New clsArt()
+                                                                arts.CheckART_Stock_Alerte("0")
+                                                                arts = Nothing
+                                                                GoTo suite
                                                             End Try
                                                         End If
                                                         'On enregistre le fichier final
@@ -1257,6 +1261,7 @@ Partial Public Class clsFact
             Else
                 'Message d'information à destination de l'utilisateur
                 frmEcom.Rapporter("Pas de noeud <root>", True)
+                IsErreur = True
                 GoTo suite
             End If
 

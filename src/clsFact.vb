@@ -43,6 +43,7 @@ Partial Public Class clsFact
         Dim j As Integer = 0
         Dim bTrouve As Boolean = False
 
+        Try
         frm.Init()
         frm.Text = "Créer une facture"
         frm.lblTitre.Text = "Créer une facture"
@@ -105,6 +106,7 @@ Partial Public Class clsFact
 
             Dim sErreur As String = ""
             db = New ClsDatabase(sErreur)
+            Try
 
             Dim oClient As ClsClient
             If frm.chkCLIENT_Save.Checked Then
@@ -319,10 +321,13 @@ Partial Public Class clsFact
             db.Dispose()
             db = Nothing
 
-            frm.Cursor = Cursors.Default
+            Finally
+                If db IsNot Nothing Then db.Dispose()
+                frm.Cursor = Cursors.Default
+            End Try
 
             sLibelleRegl = "Facture " & sFact_Num & " - " & frm.txtFact_Client_Nom.Text
-            If sClient_Num <> "" Then sLibelleRegl = sLibelleRegl & " (" & sClient_Num & ")"
+            If sClient_Num <> "" Then sLibelleRegl = sLibelleRegl & " (" & Replace(sClient_Num, "''", "'") & ")"
 
             oRegl = New clsRegl()
             ' The payment is created after the document rows and uses the customer ID that may
@@ -344,9 +349,11 @@ Partial Public Class clsFact
             bRetour = True
         End If
 
+        Finally
         ' The form is disposed whether it was confirmed or cancelled.
         frm.Dispose()
         frm = Nothing
+        End Try
 
         Return bRetour
     End Function

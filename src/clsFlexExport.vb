@@ -117,6 +117,9 @@ Public Class clsFlexExport
         If IsNothing(Tab) Then Exit Sub
         If Tab.Rows < 2 Then Exit Sub
 
+        Printer = New Printing.PrintDocument
+        If Apercu.IsDisposed Then Apercu = New frmPrint_Apercu
+
         Print_Page_Hauteur = 290
         Print_Page_Largeur = 190
         ' The footer line sits 10 mm above the 290 mm content limit, at 280 mm.
@@ -231,6 +234,10 @@ Public Class clsFlexExport
 
         C1Pdf.Dispose()
         C1Pdf = Nothing
+
+        For I = 0 To Pageinfo.Length - 1
+            Pageinfo(I).Image.Dispose()
+        Next
 
         Printer.Dispose()
         Printer = Nothing
@@ -397,6 +404,7 @@ Public Class clsFlexExport
             ' the next page.
             If Print_Test_Row(Flex_Row, Print_Y, e, fFlexContenu) = False Then
                 e.HasMorePages = True
+                Tab.EndInit()
                 GoTo Fin
             End If
 
@@ -408,6 +416,7 @@ Public Class clsFlexExport
                 Col_Imprime = ImprimerLigne(Texte, fFlexContenu, Colonne(Colonne_).Alignement, e, Colonne(Colonne_).X1, Print_Y, Colonne(Colonne_).Largeur, Print_Page_Hauteur - Print_Y)
                 If Col_Imprime = False Then
                     e.HasMorePages = True
+                    Tab.EndInit()
                     GoTo Fin
                 End If
                 If Print_Y > Col_Y2 Then
@@ -473,6 +482,7 @@ Public Class clsFlexExport
 
 Fin:
         fFlexContenu.Dispose()
+        fFlexEntete.Dispose()
         fTitre.Dispose()
         fSTitre.Dispose()
         fPied.Dispose()
@@ -601,7 +611,6 @@ Fin:
             If LinesFilled * H + Y < Print_Page_Hauteur Then
                 Sizef = New SizeF(Colonne(X).Largeur, LinesFilled * H)
                 Rect = New RectangleF(Pointage, Sizef)
-                Y = Y + LinesFilled * H
             Else
                 Print_Test_Row = False
             End If
@@ -811,6 +820,9 @@ Fin:
         Next
         Ligne_Ex += 1 'ligne suivante
         RowsStart = Ligne_Ex
+        Dim Styles_Format As New Dictionary(Of String, XLStyle)
+        Dim Format_XL As String
+        Dim Style_Cle As String
         Tab.BeginInit()
         ' Row 0 is the grid header, which is already written above, so data starts at row 1.
         For RowStart_I = 1 To Tab.Rows - 1
@@ -840,7 +852,15 @@ Fin:
                 End If
                 ' The cell's number format is taken from the grid's display style for that
                 ' cell.
-                Sheetxl(Ligne_Ex, Flex_I).Style.Format = XLStyle.FormatDotNetToXL(Tab.GetCellStyleDisplay(RowStart_I, Colonne(Flex_I).Flex_Col).Format.ToString, Tab.GetCellStyleDisplay(RowStart_I, Colonne(Flex_I).Flex_Col).DataType)
+                ' Cells that share a style and a format share one copy of the style, so the format of
+                ' one cell does not change the others.
+                Format_XL = XLStyle.FormatDotNetToXL(Tab.GetCellStyleDisplay(RowStart_I, Colonne(Flex_I).Flex_Col).Format.ToString, Tab.GetCellStyleDisplay(RowStart_I, Colonne(Flex_I).Flex_Col).DataType)
+                Style_Cle = CStr(Colonne(Flex_I).Alignement) & "|" & Format_XL
+                If Not Styles_Format.ContainsKey(Style_Cle) Then
+                    Styles_Format(Style_Cle) = CType(Sheetxl(Ligne_Ex, Flex_I).Style.Clone(), XLStyle)
+                    Styles_Format(Style_Cle).Format = Format_XL
+                End If
+                Sheetxl(Ligne_Ex, Flex_I).Style = Styles_Format(Style_Cle)
             Next
             Ligne_Ex += 1 'ligne suivante
         Next

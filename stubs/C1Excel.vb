@@ -286,7 +286,7 @@ Namespace C1.C1Excel
 
     Public Class XLStyle
         Private Shared mNextId As Integer
-        Friend ReadOnly Id As Integer
+        Friend Id As Integer
 
         Public Property Font As Font
         Public Property AlignHorz As XLAlignHorzEnum
@@ -303,6 +303,14 @@ Namespace C1.C1Excel
             mNextId += 1
             Id = mNextId
         End Sub
+
+        ''' <summary>A copy of the style, with an id of its own, to be changed apart from it.</summary>
+        Public Function Clone() As Object
+            Dim Copie As XLStyle = CType(MemberwiseClone(), XLStyle)
+            mNextId += 1
+            Copie.Id = mNextId
+            Return Copie
+        End Function
 
         ''' <summary>Turns a .NET format string (as a grid column carries it) into an Excel one.</summary>
         Public Shared Function FormatDotNetToXL(ByVal fmt As String, ByVal type As Type) As String

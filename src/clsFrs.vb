@@ -1,8 +1,8 @@
 Imports C1.Win.C1FlexGrid
 
 Public Class clsFrs
-    Private WithEvents Printer As New Printing.PrintDocument
-    Private WithEvents Apercu As New frmPrint_Apercu
+    Private WithEvents Printer As Printing.PrintDocument
+    Private WithEvents Apercu As frmPrint_Apercu
     Private Print_Y As Single = 10
     Private Print_Page As Single = 1
     Private Print_Etape As Single = 1
@@ -112,7 +112,7 @@ Public Class clsFrs
                 aContact.Contact_Tel = mBase.Read("FRS_CONTACT_Tel")
                 aContact.Contact_Mail = mBase.Read("FRS_CONTACT_Mail")
                 aContact.Contact_Fonction = mBase.Read("FRS_CONTACT_Fonction")
-                aContact.Contact_ID = mBase.Read("FRS_ID")
+                aContact.Contact_ID = mBase.Read("FRS_CONTACT_ID")
                 FrsEnCours.Frs_Contact.Add(aContact)
             Loop
             mBase.Reader_Close()
@@ -176,7 +176,7 @@ Public Class clsFrs
             aFRS.Frs_Mail = Frm.txtFRS_Mail.TextSQL
             aFRS.Frs_Nom = Frm.txtFRS_Nom.TextSQL
             aFRS.Frs_Num = Frm.txtFRS_Num.TextSQL
-            aFRS.Frs_Remise = Frm.txtFRS_Remise.Text
+            aFRS.Frs_Remise = FrsEnCours.Frs_Remise
             aFRS.Frs_Tel = Frm.txtFRS_Tel.TextSQL
             aFRS.Frs_Ville = Frm.txtFRS_Ville.TextSQL
             aFRS.Frs_Web = Frm.txtFRS_Web.TextSQL
@@ -426,7 +426,7 @@ Public Class clsFrs
             aFRS.Frs_Mail = Frm.txtFRS_Mail.TextSQL
             aFRS.Frs_Nom = Frm.txtFRS_Nom.TextSQL
             aFRS.Frs_Num = Frm.txtFRS_Num.TextSQL
-            aFRS.Frs_Remise = Frm.txtFRS_Remise.Text
+            aFRS.Frs_Remise = FrsEnCours.Frs_Remise
             aFRS.Frs_Tel = Frm.txtFRS_Tel.TextSQL
             aFRS.Frs_Ville = Frm.txtFRS_Ville.TextSQL
             aFRS.Frs_Web = Frm.txtFRS_Web.TextSQL
@@ -544,7 +544,7 @@ Public Class clsFrs
 
         If FrsEnCours.Frs_ID = "0" Or FrsEnCours.Frs_ID = "" Then Exit Sub
 
-        On Error Resume Next
+        On Error GoTo Erreur_Impression
 
         Printer = New Printing.PrintDocument
         Apercu = New frmPrint_Apercu
@@ -580,6 +580,11 @@ Public Class clsFrs
         ' On libère
         Printer.Dispose()
         Apercu.Dispose()
+        Exit Sub
+
+Erreur_Impression:
+        Cursor.Current = Cursors.Default
+        MsgBox("Impression impossible : " & Err.Description, MsgBoxStyle.Exclamation)
 
     End Sub
 

@@ -190,7 +190,7 @@ Public Class clsZip
                     ' decided when the entry is started.
                     ZipStream.Password = _Password
                     ZipStream.PutNextEntry(Entry)
-                    ZipStream.SetLevel(6)
+                    ZipStream.SetLevel(Math.Min(CInt(_Compression), 9))
                     Dim pos As Integer = 0
                     Try
                         Do While pos < Stream.Length
@@ -210,6 +210,8 @@ Public Class clsZip
             ZipStream.Close()
 
         Catch ex As Exception
+            If Stream IsNot Nothing Then Stream.Close()
+            If MyStream IsNot Nothing Then MyStream.Close()
             MsgBox("Impossible de compresser la sauvegarde : " & ex.Message)
         End Try
 
@@ -236,7 +238,10 @@ Public Class clsZip
         If Folder.EndsWith("\") = False Then Folder = Folder & "\"
 
         ' Existe ?
+        Dim ProgressBar As Form = Nothing
+        Dim aStream As FileStream = Nothing
         Stream = New ZipInputStream(File.OpenRead(_Zip_File))
+        Try
         Stream.Password = _Password
 
         ' Entries are scanned in archive order. On a match the stream is left positioned on that
@@ -267,7 +272,7 @@ Public Class clsZip
         ' Every segment except the last is a folder to create under Folder.
         ss = FileToExtract.Split("\")
         For i = 0 To ss.Length - 2
-            If Directory.Exists(Folder & ss(i)) = False Then
+            If Directory.Exists(Folder & String.Join("\", ss, 0, i + 1)) = False Then
                 LeDossier = Folder
                 For x As Integer = 0 To i
                     LeDossier &= ss(x) & "\"
@@ -285,7 +290,7 @@ Public Class clsZip
             End Try
         End If
 
-        Dim ProgressBar As New Form
+        ProgressBar = New Form
         ' Met en place une UI graphique simple
         Dim theProgressBar As New ProgressBar
 
@@ -320,7 +325,6 @@ Public Class clsZip
 
 
         ' Exctraction du fichier
-        Dim aStream As FileStream
         Dim iSize As Integer = 2048
         ' The declared upper bound is 2048, so the buffer holds 2049 bytes.
         Dim Contenu(iSize) As Byte
@@ -348,6 +352,12 @@ Public Class clsZip
         ProgressBar = Nothing
 
         Stream.Close()
+        Catch
+            If aStream IsNot Nothing Then aStream.Close()
+            If ProgressBar IsNot Nothing Then ProgressBar.Dispose()
+            Stream.Close()
+            Throw
+        End Try
 
     End Sub
 
@@ -359,12 +369,15 @@ Public Class clsZip
 
         Dim s As String
         Dim Stream As ZipInputStream
+        Dim ProgressBar As Form = Nothing
+        Dim aStream As FileStream = Nothing
 
         If Folder = "" Then Exit Sub
 
         If Folder.EndsWith("\") = False Then Folder = Folder & "\"
 
         Stream = New ZipInputStream(File.OpenRead(_Zip_File))
+        Try
         Stream.Password = _Password
 
         Dim Entry As ZipEntry
@@ -372,7 +385,7 @@ Public Class clsZip
         Entry = Stream.GetNextEntry()
 
         ' Met en place une UI graphique simple
-        Dim ProgressBar As New Form
+        ProgressBar = New Form
 
         Dim theProgressBar As New ProgressBar
 
@@ -444,7 +457,6 @@ Public Class clsZip
             End If
 
             ' Extraction du fichier
-            Dim aStream As FileStream
             Dim iSize As Integer = 2048
             Dim Contenu(iSize) As Byte
             aStream = File.Create(Folder & s)
@@ -473,6 +485,12 @@ Public Class clsZip
         ProgressBar = Nothing
 
         Stream.Close()
+        Catch
+            If aStream IsNot Nothing Then aStream.Close()
+            If ProgressBar IsNot Nothing Then ProgressBar.Dispose()
+            Stream.Close()
+            Throw
+        End Try
 
     End Sub
 
@@ -485,12 +503,15 @@ Public Class clsZip
 
         Dim s As String
         Dim Stream As ZipInputStream
+        Dim ProgressBar As Form = Nothing
+        Dim aStream As FileStream = Nothing
 
         If Folder = "" Then Exit Sub
 
         If Folder.EndsWith("\") = False Then Folder = Folder & "\"
 
         Stream = New ZipInputStream(File.OpenRead(_Zip_File))
+        Try
         Stream.Password = _Password
 
         Dim Entry As ZipEntry
@@ -498,7 +519,7 @@ Public Class clsZip
         Entry = Stream.GetNextEntry()
 
         ' Met en place une UI graphique simple
-        Dim ProgressBar As New Form
+        ProgressBar = New Form
 
         Dim theProgressBar As New ProgressBar
 
@@ -579,7 +600,6 @@ Public Class clsZip
                 End If
 
                 ' Extraction du fichier
-                Dim aStream As FileStream
                 Dim iSize As Integer = 2048
                 Dim Contenu(iSize) As Byte
                 aStream = File.Create(Folder & s)
@@ -610,6 +630,12 @@ Public Class clsZip
         ProgressBar = Nothing
 
         Stream.Close()
+        Catch
+            If aStream IsNot Nothing Then aStream.Close()
+            If ProgressBar IsNot Nothing Then ProgressBar.Dispose()
+            Stream.Close()
+            Throw
+        End Try
 
     End Sub
 

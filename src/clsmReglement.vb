@@ -157,6 +157,8 @@ Public Class clsmReglement
             Database.SQL = "UPDATE mREGLEMENT SET mREGLEMENT_ACTIF=1 WHERE mREGLEMENT_ID=" & ID
             Database.Execute()
             Supprimer = True
+            Database.Dispose()
+            Database = Nothing
 
         Else
 
@@ -209,7 +211,6 @@ Public Class clsmReglement
                 Reg_Det.ModeReglement = Frm.TabReglementDet(i, Frm.Col_ModeReglement)
                 Reg_Det.Echeance_Devis = Frm.TabReglementDet(i, Frm.Col_Echeance_Devis)
                 Reg_Det.Banque_Id = Frm.TabReglementDet(i, Frm.Col_Banque_ID)
-                mREGLEMENT.mREGLEMENT_Det.Add(Reg_Det)
 
                 Database.SQL = "INSERT INTO mREGLEMENTDet (mREGLEMENT_ID, Part, mREGLEMENTDet_Libelle, Echeance_Jour, "
                 Database.SQL &= "Echeance_DecalageType, Echeance_Decalage, Echeance_Automatique, ModeReglement, Echeance_Devis, Banque_Id) "
@@ -219,6 +220,7 @@ Public Class clsmReglement
                 Database.SQL &= Reg_Det.Echeance_Automatique & ",'" & Replace(Reg_Det.ModeReglement, "'", "''") & "'," &
                                 Reg_Det.Echeance_Devis & "," & Reg_Det.Banque_Id & ")"
                 Reg_Det.mREGLEMENTDet_ID = Database.Insert("mREGLEMENTDet_ID", "mREGLEMENTDet")
+                mREGLEMENT.mREGLEMENT_Det.Add(Reg_Det)
 
             Next
 
@@ -354,6 +356,7 @@ Public Class clsmReglement
 
             Database.SQL = "DELETE * FROM mREGLEMENTDet WHERE mREGLEMENT_ID=" & mREGLEMENT.mREGLEMENT_ID
             Database.Execute()
+            mREGLEMENT.mREGLEMENT_Det = New Collection
 
             For i = 1 To Frm.TabReglementDet.Rows - 1
 

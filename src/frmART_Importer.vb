@@ -33,6 +33,7 @@ Public Class frmART_Importer
         Dim Xls As C1.C1Excel.C1XLBook
         Dim Feuil As C1.C1Excel.XLSheet
         Dim Index As Integer
+        Dim Ligne As Integer
 
         'AFFICHER SEULEMENT LE 10 PREMIERE LIGNE DU FICHIER
         TabApercu.Rows = 1
@@ -51,17 +52,23 @@ Public Class frmART_Importer
             Feuil = Xls.Sheets(0)
         Catch ex As Exception
             MsgBox("Ce fichier excel semble invalide !")
+            Xls.Dispose() : Xls = Nothing
             Exit Sub
         End Try
+
+        If Not Integer.TryParse(txtART_Import_Ligne.Text, Ligne) Then
+            MsgBox("Veuillez saisir un numéro de ligne valide")
+            Xls.Dispose() : Xls = Nothing
+            Exit Sub
+        End If
 
         Me.Cursor = Cursors.WaitCursor
         ' Redrawing is suspended while rows are added. It must be paired with EndInit below.
         TabApercu.BeginInit()
 
         ' Sheet rows are zero-based and the start row is one-based, so this reads ten rows. A
-        ' start row of 1 reads indices 0 to 9. The start row text is converted implicitly, so it
-        ' must hold a whole number.
-        For Index = txtART_Import_Ligne.Text - 1 To txtART_Import_Ligne.Text + 8
+        ' start row of 1 reads indices 0 to 9. The start row text must hold a whole number.
+        For Index = Ligne - 1 To Ligne + 8
             ' The designation column decides where the preview ends. The first missing or empty
             ' designation cell stops the loop, even if later rows have data.
             If IsNothing(Feuil(Index, XLStoC1(cmbART_Import_ART_Libelle.SelectedItem))) Then Exit For
@@ -128,25 +135,30 @@ Public Class frmART_Importer
     End Sub
     '================================================================
     Private Sub AfficheColonne()
-        If cmbART_Import_ART_ReferenceFRS.SelectedItem = " " Then
+        If cmbART_Import_ART_ReferenceFRS.SelectedItem = "Non disponible" Then
             TabApercu.ColHidden(Col_ReferenceFRS) = True
         Else
             TabApercu.ColHidden(Col_ReferenceFRS) = False
         End If
-        If cmbART_Import_ART_Commentaire.SelectedItem = " " Then
+        If cmbART_Import_ART_Commentaire.SelectedItem = "Non disponible" Then
             TabApercu.ColHidden(Col_Commentaire) = True
         Else
             TabApercu.ColHidden(Col_Commentaire) = False
         End If
-        If cmbART_Import_Unite.SelectedItem = " " Then
+        If cmbART_Import_Unite.SelectedItem = "Non disponible" Then
             TabApercu.ColHidden(Col_Unite) = True
         Else
             TabApercu.ColHidden(Col_Unite) = False
         End If
-        If cmbART_Import_TVA.SelectedItem = " " Then
+        If cmbART_Import_TVA.SelectedItem = "Non disponible" Then
             TabApercu.ColHidden(Col_Taxe) = True
         Else
             TabApercu.ColHidden(Col_Taxe) = False
+        End If
+        If cmbART_Import_ART_Stock.SelectedItem = "Non disponible" Then
+            TabApercu.ColHidden(Col_Stock) = True
+        Else
+            TabApercu.ColHidden(Col_Stock) = False
         End If
     End Sub
     '================================================================

@@ -47,10 +47,10 @@ Public Class frmAbo_Modifier
 
         Dim iRowCount As Integer
         Dim dtmLaDate As DateTime = New DateTime(cldPeriode_Apartir.Value.Year, cldPeriode_Apartir.Value.Month, CInt(txtPeriode_Le.Text))
-        ' Step back one month because the loop adds the interval before writing each row, so the
+        ' Step back one interval because the loop adds the interval before writing each row, so the
         ' first date lands in the start month. Example: start March, day 15, interval 1 gives 15
         ' Feb here, then 15 March for the first row.
-        dtmLaDate = DateAdd(DateInterval.Month, -1, dtmLaDate)
+        dtmLaDate = DateAdd(DateInterval.Month, -CInt(txtPeriode_tousLes.Text), dtmLaDate)
 
         Dim isMois_Pendant As Integer = CInt(txtPeriode_Pendant.Text)
         Dim isTous_Les_Mois As Integer = CInt(txtPeriode_tousLes.Text)

@@ -125,6 +125,8 @@ Public Class frmBANQUE_Gestion
                 TabBANQUE.Row = i
                 TabBANQUE.Col = 2
                 TabBANQUE.EditCell()
+                DB.Dispose()
+                DB = Nothing
                 Exit Sub
             End If
         Next
@@ -209,12 +211,14 @@ Public Class frmBANQUE_Gestion
     Private Sub cmdExcel_Click(ByVal sender As Object) Handles cmdExcel.Click
         Dim Export As New PrileTor.clsFlexExport
         Export.Tableau = TabBANQUE
+        Dim iLargeur As Integer = TabBANQUE.ColWidth(1)
         Export.Tableau.ColWidth(1) = 0
         Export.Titre = "Liste des banques"
         ' The default column is hidden only during the export and shown again afterwards.
         TabBANQUE.ColHidden(1) = True
         Export.Excel()
         TabBANQUE.ColHidden(1) = False
+        TabBANQUE.ColWidth(1) = iLargeur
         Export = Nothing
     End Sub
 
@@ -225,11 +229,13 @@ Public Class frmBANQUE_Gestion
     Private Sub cmdPdf_Click(ByVal sender As Object) Handles cmdPdf.Click
         Dim Export As New PrileTor.clsFlexExport
         Export.Tableau = TabBANQUE
+        Dim iLargeur As Integer = TabBANQUE.ColWidth(1)
         Export.Tableau.ColWidth(1) = 0
         Export.Titre = "Liste des banques"
         TabBANQUE.ColHidden(1) = True
         Export.Pdf()
         TabBANQUE.ColHidden(1) = False
+        TabBANQUE.ColWidth(1) = iLargeur
         Export = Nothing
     End Sub
 

@@ -153,6 +153,9 @@ Public Class frmCLIENT_TYPE_Gestion
 
                 TabCLIENT_TYPE.EditCell()
 
+                lclsDB.Dispose()
+                lclsDB = Nothing
+                Cursor = Cursors.Default
                 Exit Sub
             End If
         Next lintLigne
@@ -249,6 +252,7 @@ Public Class frmCLIENT_TYPE_Gestion
 
     Private Sub cmdExcel_Click(ByVal sender As Object) Handles cmdExcel.Click
         Dim lobjFlexExport As New clsFlexExport
+        Dim lintLargeur As Integer = TabCLIENT_TYPE.ColWidth(1)
         lobjFlexExport.Tableau = TabCLIENT_TYPE
         lobjFlexExport.Tableau.ColWidth(1) = 0
         lobjFlexExport.Titre = "Liste des types de clients"
@@ -257,6 +261,7 @@ Public Class frmCLIENT_TYPE_Gestion
 
         lobjFlexExport.Excel()
         TabCLIENT_TYPE.ColHidden(1) = False
+        TabCLIENT_TYPE.ColWidth(1) = lintLargeur
 
         lobjFlexExport = Nothing
     End Sub
@@ -267,6 +272,7 @@ Public Class frmCLIENT_TYPE_Gestion
 
     Private Sub cmdPdf_Click(ByVal sender As Object) Handles cmdPdf.Click
         Dim lobjFlexExport As New clsFlexExport
+        Dim lintLargeur As Integer = TabCLIENT_TYPE.ColWidth(1)
         lobjFlexExport.Tableau = TabCLIENT_TYPE
         lobjFlexExport.Tableau.ColWidth(1) = 0
         lobjFlexExport.Titre = "Liste des types de clients"
@@ -275,6 +281,7 @@ Public Class frmCLIENT_TYPE_Gestion
 
         lobjFlexExport.Pdf()
         TabCLIENT_TYPE.ColHidden(1) = False
+        TabCLIENT_TYPE.ColWidth(1) = lintLargeur
 
         lobjFlexExport = Nothing
     End Sub

@@ -255,7 +255,7 @@ Partial Class frmClient_Exporter_XLS
         '
         'cmbCLT_Critere_Lettre
         '
-        Me.cmbCLT_Critere_Lettre.Items.AddRange(New Object() {"", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "X", "Y", "Z", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9"})
+        Me.cmbCLT_Critere_Lettre.Items.AddRange(New Object() {"", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9"})
         Me.cmbCLT_Critere_Lettre.Location = New System.Drawing.Point(177, 20)
         Me.cmbCLT_Critere_Lettre.Name = "cmbCLT_Critere_Lettre"
         Me.cmbCLT_Critere_Lettre.Size = New System.Drawing.Size(56, 21)

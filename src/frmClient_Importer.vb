@@ -202,6 +202,7 @@ Public Class frmClient_Importer
 
         Dim mCheminACCESS As String = ""
         mDB = New ClsDatabase(mCheminACCESS)
+        Try
         Dim mLigneNum As Integer = CInt(txtCLIENT_IMPORT_LIGNE.Text)
         mLigneNum = mLigneNum - 1
 
@@ -329,19 +330,19 @@ Public Class frmClient_Importer
                 Else
                     If mClient.Client_Num = "" Then
                         mDB.SQL = "UPDATE CLIENT SET CLIENT_NOM='" & mClient.Client_Nom & "', CLIENT_ADRESSE='" & mClient.Client_Adresse
-                        mDB.SQL &= "', CLIENT_CP='" & mClient.Client_CP & "', CLIENT_VILLE='" & mClient.Client_Ville & "', CLIENT_COMMENTAIRE='" & mClient.Client_Commentaire
+                        mDB.SQL &= "', CLIENT_CP='" & mClient.Client_CP & "', CLIENT_VILLE='" & mClient.Client_Ville
                         mDB.SQL &= "', CLIENT_MAIL='" & mClient.Client_Mail & "', CLIENT_WEB='" & mClient.Client_Web & "', CLIENT_TEL='" & mClient.Client_Tel
-                        mDB.SQL &= "', CLIENT_FAX='" & mClient.Client_Fax & "', CLIENT_TYPE=" & mClient.Client_Type & ", CLIENT_ETAT=" & mClient.Client_Etat
-                        mDB.SQL &= ", CLIENT_REMISE=" & mRemise & ", mREGLEMENT_ID=" & mClient.mREGLEMENT_ID & ", CLIENT_ACTIF=" & mClient.Client_Actif & ", CLIENT_TVAIntra='" & mClient.Client_TVAIntra & "' "
+                        mDB.SQL &= "', CLIENT_FAX='" & mClient.Client_Fax & "', CLIENT_TYPE=" & mClient.Client_Type
+                        mDB.SQL &= ", CLIENT_REMISE=" & mRemise & ", mREGLEMENT_ID=" & mClient.mREGLEMENT_ID & ", CLIENT_TVAIntra='" & mClient.Client_TVAIntra & "' "
                         mDB.SQL &= " WHERE CLIENT_ID=" & mClient.Client_ID
                         mDB.Execute()
                     Else
                         mDB.SQL = "UPDATE CLIENT SET CLIENT_NUM='"
                         mDB.SQL &= mClient.Client_Num & "', CLIENT_NOM='" & mClient.Client_Nom & "', CLIENT_ADRESSE='" & mClient.Client_Adresse
-                        mDB.SQL &= "', CLIENT_CP='" & mClient.Client_CP & "', CLIENT_VILLE='" & mClient.Client_Ville & "', CLIENT_COMMENTAIRE='" & mClient.Client_Commentaire
+                        mDB.SQL &= "', CLIENT_CP='" & mClient.Client_CP & "', CLIENT_VILLE='" & mClient.Client_Ville
                         mDB.SQL &= "', CLIENT_MAIL='" & mClient.Client_Mail & "', CLIENT_WEB='" & mClient.Client_Web & "', CLIENT_TEL='" & mClient.Client_Tel
-                        mDB.SQL &= "', CLIENT_FAX='" & mClient.Client_Fax & "', CLIENT_TYPE=" & mClient.Client_Type & ", CLIENT_ETAT=" & mClient.Client_Etat
-                        mDB.SQL &= ", CLIENT_REMISE=" & mRemise & ", mREGLEMENT_ID=" & mClient.mREGLEMENT_ID & ", CLIENT_ACTIF=" & mClient.Client_Actif & ", CLIENT_TVAIntra='" & mClient.Client_TVAIntra & "' "
+                        mDB.SQL &= "', CLIENT_FAX='" & mClient.Client_Fax & "', CLIENT_TYPE=" & mClient.Client_Type
+                        mDB.SQL &= ", CLIENT_REMISE=" & mRemise & ", mREGLEMENT_ID=" & mClient.mREGLEMENT_ID & ", CLIENT_TVAIntra='" & mClient.Client_TVAIntra & "' "
                         mDB.SQL &= " WHERE CLIENT_ID=" & mClient.Client_ID
                         mDB.Execute()
                     End If
@@ -350,6 +351,7 @@ Public Class frmClient_Importer
             mLigneNum += 1
         Loop
 
+        Finally
         mDB.Dispose()
         mDB = Nothing
 
@@ -357,6 +359,7 @@ Public Class frmClient_Importer
         mBook = Nothing
 
         Me.Cursor = Cursors.Default
+        End Try
         Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub

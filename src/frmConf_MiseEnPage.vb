@@ -808,12 +808,12 @@ Public Class frmConf_MiseEnPage
             imgENTETE_3.Enabled = True
             imgENTETE_4.Enabled = False
             txtMarge_Haut.Enabled = False
-            AfficherImageHaut(GetConfigValeur("CONFIG_MP_ENTETE_IMAGE"))
+            AfficherImageHaut(SharedPath & "Logo\" & GetConfigValeur("CONFIG_MP_ENTETE_IMAGE"))
         ElseIf optENTETE_4.Checked = True Then
             imgENTETE_3.Enabled = False
             imgENTETE_4.Enabled = True
             txtMarge_Haut.Enabled = False
-            AfficherImageHaut(GetConfigValeur("CONFIG_MP_ENTETE_IMAGE"))
+            AfficherImageHaut(SharedPath & "Logo\" & GetConfigValeur("CONFIG_MP_ENTETE_IMAGE"))
         End If
     End Sub
 

@@ -461,6 +461,7 @@ Partial Public Class frmDEVIS_Modifier
                         Puttc_dec = FaireNombre(PuHT_dec * (1 + TxTVA_dec / 100))
                     Else
                         Puttc_dec = Lignes(Row).PUTTC
+                        PuHT_dec = Lignes(Row).PUHT
 
                     End If
 
@@ -761,7 +762,7 @@ Partial Public Class frmDEVIS_Modifier
                 TVA = Nothing
 
                 If (Raffraichir = True) Then Boolean_Raffraichir_Ligne = True
-                If (Raffraichir = True) Then Boolean_Raffraichir_Global = False
+                If (Raffraichir = True) Then Boolean_Raffraichir_Global = True
 
             Case eTabCorp_TypeColonne.Unite
                 ValeurStr = CType(TabCorp(Row, Col), String)

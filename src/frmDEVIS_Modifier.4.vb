@@ -74,7 +74,7 @@ Partial Public Class frmDEVIS_Modifier
 
         Dim rct As New Rectangle
 
-        For i = 0 To TabCorp.Controls.Count - 1
+        For i = TabCorp.Controls.Count - 1 To 0 Step -1
 
             If Not IsNothing(TabCorp.Controls(i)) Then
                 If TabCorp.Controls(i).GetType Is lbl.GetType Then
@@ -175,7 +175,9 @@ Partial Public Class frmDEVIS_Modifier
         ElseIf e.KeyCode = Keys.Enter And e.Row < TabCorp.Rows - 1 Then
             ' A plain Enter moves down one row, except on the last row.
             TabCorp.Row += 1
-            TabCorp_StartEditing(e.Row, e.Col)
+            If TABCorp_CanEdit(e.Col, TabCorp.Row) Then
+                TabCorp_StartEditing(TabCorp.Row, e.Col)
+            End If
         End If
 
     End Sub

@@ -47,7 +47,6 @@ Partial Public Class frmDEVIS_Modifier
             TabCorp_AfficherLigne(i, False, False)
         Next
         TabCorp.Rows -= 1
-        TabCorp.Rows -= 1
 
         ReDim Preserve Lignes(TabCorp.Rows + 1)
         ' Removes the cell buttons still anchored to a row index that is now past the end of the

@@ -354,7 +354,7 @@ REFERENCE_RECOMMENCER:
         For i = 1 To TabCorp_Structure.Count
             Item = TabCorp_Structure.Item(i)
             If Item.Type = eTabCorp_TypeColonne.PuHT Then
-                Col = i
+                Col = Item.Col
                 Exit For
 
             End If
@@ -364,7 +364,7 @@ REFERENCE_RECOMMENCER:
             For i = 1 To TabCorp_Structure.Count
                 Item = TabCorp_Structure.Item(i)
                 If Item.Type = eTabCorp_TypeColonne.PuTTC Then
-                    Col = i
+                    Col = Item.Col
                     Exit For
                 End If
             Next i
@@ -374,7 +374,7 @@ REFERENCE_RECOMMENCER:
             For i = 1 To TabCorp_Structure.Count
                 Item = TabCorp_Structure.Item(i)
                 If Item.Type = eTabCorp_TypeColonne.MontantHT Then
-                    Col = i
+                    Col = Item.Col
                     Exit For
                 End If
             Next i
@@ -385,7 +385,7 @@ REFERENCE_RECOMMENCER:
             For i = 1 To TabCorp_Structure.Count
                 Item = TabCorp_Structure.Item(i)
                 If Item.Type = eTabCorp_TypeColonne.MontantTTC Then
-                    Col = i
+                    Col = Item.Col
                     Exit For
                 End If
             Next i
@@ -405,14 +405,15 @@ REFERENCE_RECOMMENCER:
         If Frm.ShowDialog = System.Windows.Forms.DialogResult.OK Then
             Coeff = ModNombre.FaireNombre(Frm.txtCoefficient.Text)
         Else
+            Frm.Dispose()
             Exit Sub
         End If
 
-        ' A coefficient of zero would leave every value unchanged, so nothing is done.
-        If Coeff = 0 Then Exit Sub
-
         Frm.Dispose()
         Frm = Nothing
+
+        ' A coefficient of zero would leave every value unchanged, so nothing is done.
+        If Coeff = 0 Then Exit Sub
 
         TabCorp.Row = 0
         TabCorp.Col = 0

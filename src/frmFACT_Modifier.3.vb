@@ -495,6 +495,7 @@ Partial Public Class frmFACT_Modifier
                         PU_TTC = FaireNombre(PU_HT * (1 + (TxTVA / 100)))
                     Else
                         PU_TTC = Lignes(Row).PUTTC
+                        PU_HT = Lignes(Row).PUHT
                     End If
 
                     Montant_TTC = FaireNombre(PU_TTC * Qte)
@@ -826,9 +827,9 @@ Partial Public Class frmFACT_Modifier
                 tva = Nothing
                 'Raffraichir
                 If Raffraichir = True Then Raffraichir_Montants = True
-                ' A rate change redraws the line's amounts but does not ask for the invoice total
+                ' A rate change redraws the line's amounts and asks for the invoice total
                 ' to be refreshed.
-                If Raffraichir = True Then Raffraichir_Total = False
+                If Raffraichir = True Then Raffraichir_Total = True
 
             Case eTabCorp_TypeColonne.Unite
                 Txt = TabCorp.Item(Row, Col)

@@ -89,7 +89,7 @@ Partial Public Class frmFACT_Modifier
         Dim Rect As New Rectangle
         Dim myLeft As Integer
         '
-        For i As Integer = 0 To TabCorp.Controls.Count - 1
+        For i As Integer = TabCorp.Controls.Count - 1 To 0 Step -1
 
             If IsNothing(TabCorp.Controls(i)) Then Continue For
             If TabCorp.Controls(i).GetType Is lblTemp.GetType Then
@@ -169,7 +169,7 @@ Partial Public Class frmFACT_Modifier
         ElseIf e.KeyCode = Keys.Enter And e.Row < TabCorp.Rows - 1 Then
 
             TabCorp.Row += 1
-            TabCorp_StartEditing(e.Row, e.Col)
+            TabCorp_StartEditing(e.Row + 1, e.Col)
 
         End If
     End Sub
@@ -555,6 +555,7 @@ Partial Public Class frmFACT_Modifier
 
                     ' A quantity of 0 is raised to 1 so the discount is computed for one unit. It
                     ' is set back to 0 below only when the line total is zero.
+                    Dim QteForcee As Boolean = (Lignes(Row_temp).Qte = 0)
                     If Lignes(Row_temp).Qte = 0 Then Lignes(Row_temp).Qte = 1
                     ' Example: PUHT 100 at 20 gives PUTTC 120.
                     Lignes(Row_temp).PUTTC = FaireNombre(Lignes(Row_temp).PUHT + ((Lignes(Row_temp).PUHT * n_t) / 100))
@@ -567,7 +568,7 @@ Partial Public Class frmFACT_Modifier
                     '
                     Lignes(Row_temp).TxTVA = n_t
                     '
-                    If Lignes(Row_temp).MontantTTC = 0 And Lignes(Row_temp).Qte = 1 Then Lignes(Row_temp).Qte = 0
+                    If QteForcee And Lignes(Row_temp).MontantTTC = 0 Then Lignes(Row_temp).Qte = 0
                     '
                 End If
                 '

@@ -37,7 +37,6 @@ Partial Public Class frmFACT_Modifier
         Next
 
         TabCorp.Rows -= 1
-        TabCorp.Rows -= 1
 
         ' Leaves the array reaching one past the last grid row, as the next delete's shift needs.
         ReDim Preserve Lignes(TabCorp.Rows + 1)

@@ -312,13 +312,14 @@ Suivant:
 		If _Coeff_Form.ShowDialog = Windows.Forms.DialogResult.OK Then
 			_Coeff = FaireNombre(_Coeff_Form.txtCoefficient.Text)
 		Else
+			_Coeff_Form.Dispose()
 			Exit Sub
 		End If
-		' A cancelled dialog or a zero coefficient leaves the grid untouched.
-		If _Coeff = 0 Then Exit Sub
 
 		_Coeff_Form.Dispose()
 		_Coeff_Form = Nothing
+		' A cancelled dialog or a zero coefficient leaves the grid untouched.
+		If _Coeff = 0 Then Exit Sub
 		' Moves the selection to the header cell before the data cells are rewritten.
 		Me.TabCorp.Row = 0
 		Me.TabCorp.Col = 0

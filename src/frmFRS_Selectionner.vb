@@ -59,23 +59,28 @@ Public Class frmFRS_Selectionner
 
         ' The grid was just cut back to row 0, so earlier results are cleared and a search with no
         ' match leaves it empty.
-        Bdd.Reader()
-        Do While Bdd.Reader_Next()
-            xLigne += 1
-            TabFRS.Rows = xLigne + 1
-            ' Column 0 holds FRS_ID, and columns 1 to 3 hold the number, name and town.
-            TabFRS(xLigne, 0) = Bdd.Read("FRS_ID")
-            TabFRS(xLigne, 1) = Bdd.Read("FRS_Num")
-            TabFRS(xLigne, 2) = Bdd.Read("FRS_Nom")
-            TabFRS(xLigne, 3) = Bdd.Read("FRS_Ville")
-        Loop
-        Bdd.Reader_Close()
+        Try
+            Bdd.Reader()
+            Do While Bdd.Reader_Next()
+                xLigne += 1
+                TabFRS.Rows = xLigne + 1
+                ' Column 0 holds FRS_ID, and columns 1 to 3 hold the number, name and town.
+                TabFRS(xLigne, 0) = Bdd.Read("FRS_ID")
+                TabFRS(xLigne, 1) = Bdd.Read("FRS_Num")
+                TabFRS(xLigne, 2) = Bdd.Read("FRS_Nom")
+                TabFRS(xLigne, 3) = Bdd.Read("FRS_Ville")
+            Loop
+        Finally
+            Try
+                Bdd.Reader_Close()
+            Finally
+                Bdd.Dispose()
+                Bdd = Nothing
+                Cursor = Cursors.Default
+            End Try
+        End Try
 
         TabFRS.EndInit()
-
-        Bdd.Dispose()
-        Bdd = Nothing
-        Cursor = Cursors.Default
     End Sub
 
     Private Sub frmFRS_Selectionner_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -32,7 +32,7 @@ Public Class frmModeReglement_Modifier
         ' Row 0 is the header, so with no step selected nothing is written.
         If TabReglementDet.Row < 1 Then Exit Sub
         TabReglementDet(TabReglementDet.Row, Col_Echeance_DecalageType) = "3"
-        TabReglementDet(TabReglementDet.Row, Col_Echeance_Decalage) = txtEcheance_Decalage.Text
+        txtEcheance_Decalage.Text = TabReglementDet(TabReglementDet.Row, Col_Echeance_Decalage)
         ' The fixed-day box is editable only while this option is checked.
         txtEcheance_Decalage.Enabled = OptEcheance_DecalageType03.Checked
         ChargeExemple()
@@ -59,10 +59,10 @@ Public Class frmModeReglement_Modifier
         Else
             If OptEcheance_DecalageType03.Checked Then
                 Dim Jour As Integer = FaireEntier(txtEcheance_Decalage.Text)
-                ' Only days 1 to 27 move the date. Any other value leaves the sample date
+                ' Only days 1 to 28 move the date. Any other value leaves the sample date
                 ' unshifted. Since every month has at least 28 days, the New Date below cannot
                 ' fail.
-                If Jour > 0 And Jour < 28 Then
+                If Jour > 0 And Jour <= 28 Then
                     ' If the due date is already past the chosen day, the date moves to that day
                     ' of the next month. For example, 25/02 with day 20 gives 20/03.
                     If Date1.Day > Jour Then

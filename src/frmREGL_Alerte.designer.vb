@@ -276,7 +276,7 @@ Partial Class frmREGL_Alerte
         Me.cmdActualiser.Bouton_State = AllarexBoutonXP.EtatDuBouton.Normal
         Me.cmdActualiser.CommandArgument = Nothing
         Me.cmdActualiser.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.cmdActualiser.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.cmdActualiser.DialogResult = System.Windows.Forms.DialogResult.None
         Me.cmdActualiser.Location = New System.Drawing.Point(317, 72)
         Me.cmdActualiser.Name = "cmdActualiser"
         Me.cmdActualiser.Picture_Align = AllarexBoutonXP.eTexteAlign.Gauche

@@ -58,6 +58,7 @@ Public Class frmREGL_Alerte
         strChaineSQL = ""
 
         cDB = New ClsDatabase(strChaineSQL)
+        Try
         cRegl = New clsRegl
 
         decMontant_Total = 0D
@@ -82,6 +83,7 @@ Public Class frmREGL_Alerte
         cDB.SQL &= "ORDER BY Echeance_Date ASC"
 
         cDB.Reader()
+        Try
 
         Me.TabREGL.BeginInit()
         Do While cDB.Reader_Next()
@@ -108,15 +110,19 @@ Public Class frmREGL_Alerte
             decMontant_Total += cDB.Read("Montant")
 
         Loop
+        Finally
         cDB.Reader_Close()
         Me.TabREGL.EndInit()
+        End Try
 
         Me.TabREGL.Refresh()
         Me.lblTotal.Text = FormatNombre(decMontant_Total)
 
         cRegl = Nothing
 
+        Finally
         cDB.Dispose()
+        End Try
         cDB = Nothing
 
     End Sub

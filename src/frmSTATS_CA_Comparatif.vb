@@ -190,7 +190,7 @@ Public Class frmSTATS_CA_Comparatif
 
         'Chiffre d'affaires de la période N-1
         sSQL = FormatDateSQL(DateAdd(DateInterval.Year, -1, cldDATE_Debut.Value))
-        sReq = FormatDateSQL(DateAdd(DateInterval.Year, -1, cldDATE_Fin.Value))
+        sReq = FormatDateSQL(DateAdd(DateInterval.Day, -1, DateAdd(DateInterval.Month, 1, New Date(cldDATE_Fin.Value.Year() - 1, cldDATE_Fin.Value.Month(), 1))))
 
         dbs.SQL = "SELECT SUM(FACT_PIED_Montant) AS FACT_PIED_Montant, (1) AS FACT_DATE_Day, MONTH(FACT_Date) AS FACT_DATE_Month, YEAR(FACT_Date) AS FACT_DATE_Year "
         dbs.SQL = dbs.SQL & "FROM FACT, FACT_PIED "

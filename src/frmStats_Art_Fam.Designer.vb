@@ -341,7 +341,7 @@ Partial Class frmStats_Art_Fam
         Me.cmdActualiser.Bouton_State = PrileTor.AllarexBoutonXP.EtatDuBouton.Normal
         Me.cmdActualiser.CommandArgument = Nothing
         Me.cmdActualiser.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.cmdActualiser.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.cmdActualiser.DialogResult = System.Windows.Forms.DialogResult.None
         Me.cmdActualiser.Location = New System.Drawing.Point(445, 50)
         Me.cmdActualiser.Name = "cmdActualiser"
         Me.cmdActualiser.Picture_Align = PrileTor.AllarexBoutonXP.eTexteAlign.Gauche

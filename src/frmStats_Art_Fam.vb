@@ -54,9 +54,9 @@ Public Class frmStats_Art_Fam
         ' BETWEEN includes both the start and the end date.
         m_DB.SQL += "AND FACT_DATE BETWEEN #" & m_Date_Debut & "# AND #" & m_Date_Fin & "# "
         If cmdART_FAM_Libelle.Tag <> "-1" Then
-            ' The first term lets every family id below be added with "OR"; it also matches
-            ' articles of family 0.
-            m_DB.SQL += "AND (ART.ART_FAM_ID=0 "
+            ' The first term lets every family id below be added with "OR"; it matches no row
+            ' by itself.
+            m_DB.SQL += "AND (1=0 "
             For n = 0 To m_Fam_Fils.Length - 1
                 m_DB.SQL += "OR ART.ART_FAM_ID=" & m_Fam_Fils(n) & " "
             Next

@@ -105,7 +105,7 @@ Partial Class frmStats_Client
 		Me.cmdActualiser.Bouton_State = PrileTor.AllarexBoutonXP.EtatDuBouton.Normal
 		Me.cmdActualiser.CommandArgument = Nothing
 		Me.cmdActualiser.Cursor = System.Windows.Forms.Cursors.Hand
-		Me.cmdActualiser.DialogResult = System.Windows.Forms.DialogResult.Cancel
+		Me.cmdActualiser.DialogResult = System.Windows.Forms.DialogResult.None
 		Me.cmdActualiser.Location = New System.Drawing.Point(229, 76)
 		Me.cmdActualiser.Name = "cmdActualiser"
 		Me.cmdActualiser.Picture_Align = PrileTor.AllarexBoutonXP.eTexteAlign.Gauche

@@ -26,6 +26,7 @@ Public Class frmStats_Client
 		End If
 		
         rs = New ClsDatabase()
+		Try
 		
 		Cursor = System.Windows.Forms.Cursors.WaitCursor
 		
@@ -83,10 +84,12 @@ Public Class frmStats_Client
 		
 		lblTotal.Text = FormatNombre(TotalCA)
 		
+		Finally
 		Cursor = System.Windows.Forms.Cursors.Default
 		
 		rs.Dispose()
 		rs = Nothing
+		End Try
 		
 	End Sub
 	

@@ -4,15 +4,21 @@ Public Class frmUPDATER_Progession
 
     Public Version_Info As New sPrileTor_Version()
     Dim Download_Terminer As Boolean = False
+    Dim Download_Annuler As Boolean = False
 
     Public Sub DownloadProgressChangedEventHandler(ByVal sender As Object, ByVal e As System.Net.DownloadProgressChangedEventArgs)
-        Progression.Value = Val((e.BytesReceived * 100) / e.TotalBytesToReceive)
+        If e.TotalBytesToReceive > 0 Then
+            Progression.Value = Val((e.BytesReceived * 100) / e.TotalBytesToReceive)
+        End If
     End Sub
     Public Sub OnDownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
-        If e.Cancelled Then
-            MsgBox("Un erreur inattendu s'est produite !")
-            DialogResult = Windows.Forms.DialogResult.Cancel
-            Me.Close()
+        If e.Cancelled OrElse e.Error IsNot Nothing Then
+            If Not Download_Annuler Then
+                Download_Annuler = True
+                MsgBox("Un erreur inattendu s'est produite !")
+                DialogResult = Windows.Forms.DialogResult.Cancel
+                Me.Close()
+            End If
         End If
         Download_Terminer = True
     End Sub
@@ -50,9 +56,13 @@ Public Class frmUPDATER_Progession
         AddHandler WC.DownloadProgressChanged, New System.Net.DownloadProgressChangedEventHandler(AddressOf DownloadProgressChangedEventHandler)
         AddHandler WC.DownloadFileCompleted, New System.ComponentModel.AsyncCompletedEventHandler(AddressOf OnDownloadFileCompleted)
         WC.DownloadFileAsync(New Uri(Version_Info.Download_URL), F)
-        While Not Download_Terminer
+        While Not Download_Terminer AndAlso Not Download_Annuler
             Application.DoEvents()
         End While
+        If Download_Annuler Then
+            WC.CancelAsync()
+            Exit Sub
+        End If
 
         lblEtat.Text = "Téléchargement terminé..."
         Application.DoEvents()
@@ -69,6 +79,7 @@ Public Class frmUPDATER_Progession
 
     Private Sub cmdAnnuler_Click(sender As Object, e As EventArgs) Handles cmdAnnuler.Click
         If MsgBox("Etes-vous sûr de vouloir annuler la mise à jour ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            Download_Annuler = True
             DialogResult = Windows.Forms.DialogResult.Cancel
             Me.Close()
         End If

@@ -221,10 +221,12 @@ Public Class frmUnite_Gestion
     Private Sub cmdExcel_Click(ByVal sender As System.Object) Handles cmdExcel.Click
         Dim Expor As New clsFlexExport
         Expor.Tableau = Me.TabUnite
+        Dim Largeur As Integer = Expor.Tableau.ColWidth(1)
         Expor.Tableau.ColWidth(1) = 0
         Expor.Titre = "Liste des unités"
         Me.TabUnite.ColHidden(1) = True
         Expor.Excel()
+        Expor.Tableau.ColWidth(1) = Largeur
         Me.TabUnite.ColHidden(1) = False
         Expor = Nothing
     End Sub
@@ -235,10 +237,12 @@ Public Class frmUnite_Gestion
     Private Sub cmdPdf_Click(ByVal sender As System.Object) Handles cmdPdf.Click
         Dim Expor As New clsFlexExport
         Expor.Tableau = Me.TabUnite
+        Dim Largeur As Integer = Expor.Tableau.ColWidth(1)
         Expor.Tableau.ColWidth(1) = 0
         Expor.Titre = "Liste des unités"
         Me.TabUnite.ColHidden(1) = True
         Expor.Pdf()
+        Expor.Tableau.ColWidth(1) = Largeur
         Me.TabUnite.ColHidden(1) = False
         Expor = Nothing
     End Sub

@@ -294,7 +294,7 @@ Partial Class frmbackup
         Me.cmdEmplacement.Bouton_State = PrileTor.AllarexBoutonXP.EtatDuBouton.Normal
         Me.cmdEmplacement.CommandArgument = Nothing
         Me.cmdEmplacement.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.cmdEmplacement.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.cmdEmplacement.DialogResult = System.Windows.Forms.DialogResult.None
         Me.cmdEmplacement.Enabled = False
         Me.cmdEmplacement.Location = New System.Drawing.Point(392, 96)
         Me.cmdEmplacement.Name = "cmdEmplacement"

@@ -1,6 +1,8 @@
 Imports System.IO
 
 Public Class frmbackup
+    Private mRestaurationOk As Boolean
+
     Public Sub New()
 
         ' This call is required by the Windows Form Designer.
@@ -141,6 +143,7 @@ Public Class frmbackup
         Catch ex As Exception
             Me.lblAvancement.Text = "Impossible d'effectuer la sauvegarde : " & ex.Message
             Me.lblAvancement.ForeColor = Color.Red
+            Me.Cursor = Cursors.Default
             Exit Sub
         End Try
 
@@ -167,6 +170,14 @@ Public Class frmbackup
             Catch ex As Exception
                 Me.lblAvancement.Text = "Impossible de copier la sauvegarde vers internet : " & ex.Message
                 Me.lblAvancement.ForeColor = Color.Red
+                Me.Cursor = Cursors.Default
+                If Me.chkBackupFichier.Checked = False Then
+                    Try
+                        System.IO.File.Delete(FileName)
+                    Catch exDel As Exception
+
+                    End Try
+                End If
                 Exit Sub
             End Try
         End If
@@ -196,9 +207,11 @@ Public Class frmbackup
         Me.Cursor = Cursors.WaitCursor
         If File <> "" Then
             Restaurer(File)
-            MsgBox("Pour terminer la restauration des données vous devez redémarrer le logiciel.")
-            Application.ExitThread()
-            End
+            If mRestaurationOk = True Then
+                MsgBox("Pour terminer la restauration des données vous devez redémarrer le logiciel.")
+                Application.ExitThread()
+                End
+            End If
         End If
         Me.Cursor = Cursors.Default
     End Sub
@@ -210,9 +223,11 @@ Public Class frmbackup
         Dim Zip As clsZip, Del(1) As String
         Zip = New clsZip(Fichier, "<ZIP_PASSWORD>")
         Del(1) = "basedonnee.mdb"
+        mRestaurationOk = False
         Try
             Zip.ExtractAll(SharedPath, Del)
             Zip.Extract(Del(1), Path.GetDirectoryName(BDPath))
+            mRestaurationOk = True
         Catch ex As Exception
             MsgBox("Impossible d'effectuer la restauration. Assurez-vous que tous les utilisateurs ne sont pas connectés au logiciel : " & vbCrLf & "Erreur : " & ex.Message)
             Exit Sub
@@ -284,8 +299,10 @@ Public Class frmbackup
 
         End Try
         Me.Cursor = Cursors.Default
-        MsgBox("Pour terminer la restauration des données vous devez redémarrer le logiciel.")
-        Application.ExitThread()
+        If mRestaurationOk = True Then
+            MsgBox("Pour terminer la restauration des données vous devez redémarrer le logiciel.")
+            Application.ExitThread()
+        End If
     End Sub
 
     Private Sub cmdValider_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdValider.Load

@@ -549,7 +549,7 @@ Partial Public Class clsFact
                 vText = "Facture " & vNum & " - " & fFACT_Modifier.txtFact_Client_Nom.Text
 
                 If pCLIENT_Num <> "" Then
-                    vText += " (" & pCLIENT_Num & ")"
+                    vText += " (" & Replace(pCLIENT_Num, "''", "'") & ")"
                 End If
 
                 vReg.InitReglement(FACT_ID, clsRegl.eReglDet_Document_Type.CLT_Facture, fFACT_Modifier.cldFACT_Date.Value, vText, pFACT_mREGLEMENT_ID, montantRegle, pCLIENT_ID, clsRegl.eReglDet_Tiers_Type.Client)

@@ -13,6 +13,11 @@ Public Module BaseDeTest
 
     Private Modele As String
 
+    ''' <summary>Un clic sur un bouton, comme à la souris.</summary>
+    Public Sub Cliquer(ByVal Bouton As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Bouton, {EventArgs.Empty})
+    End Sub
+
     Public Function Nouvelle() As String
         If Modele Is Nothing Then
             Modele = Path.Combine(Path.GetTempPath(), "PrileTor-modele-" & Guid.NewGuid().ToString("N") & ".mdb")

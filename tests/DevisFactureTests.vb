@@ -111,8 +111,8 @@ Public Class DevisFactureTests
         Assert.Equal({"5,5:60:3,3", "20:100:20"}, Taux.ToArray())
 
         ' Rouvert, l'éditeur montre les mêmes lignes et les mêmes totaux
-        Dim Lignes As String = "", Net As String = "", TVA As String = ""
-        Assert.Empty(Piloter(Function(F)
+        Dim Lignes As String = "", Net As String = "", TVA As String = "", Restantes As String = ""
+        Assert.Equal({"Etes-vous sûr de vouloir supprimer cette ligne ?"}, Piloter(Function(F)
                                  If TypeOf F IsNot frmDEVIS_Modifier Then Return False
                                  Dim D As frmDEVIS_Modifier = F
                                  For i = 1 To D.TabCorp.Rows - 2
@@ -120,10 +120,17 @@ Public Class DevisFactureTests
                                  Next
                                  Net = D.lblTot_TTCNet.Text
                                  TVA = D.lblTot_TVA.Text
+                                 ' Supprimer la ligne du livre laisse les deux autres.
+                                 D.TabCorp.Row = 2
+                                 Cliquer(D.cmdCorp_Supprimer_Ligne)
+                                 For i = 1 To D.TabCorp.Rows - 2
+                                     Restantes &= D.Lignes(i).ART_Nom & ";"
+                                 Next
                                  D.cmdAnnuler.PerformClick()
                                  Return True
                              End Function, Sub() Devis.Modifier(Devis.DevisEnCours.Devis_ID), Delai:=Delai))
         Assert.Equal("Chaise/100,00;Livre/60,00;Livraison offerte/;", Lignes)
+        Assert.Equal("Chaise;Livraison offerte;", Restantes)
         Assert.Equal("183,30", Net)
         Assert.Equal("23,30", TVA)
     End Sub
@@ -258,9 +265,13 @@ Public Class DevisFactureTests
         For Each DEVIS_ID As String In {DevisDeDeuxArticles(), DevisDeDeuxArticles()}
             Assert.Empty(Piloter(Function(F)
                                      If TypeOf F IsNot frmFACT_Transfert Then Return False
-                                     CType(F, frmFACT_Transfert).cmdValider.PerformClick()
+                                     Dim T As frmFACT_Transfert = F
+                                     If Not T.txtFACT_Num.ReadOnly Then T.txtFACT_Num.Text = "F-MAIN"
+                                     T.cmdValider.PerformClick()
                                      Return True
                                  End Function, Sub() Factures.Add(New clsFact().TransfertDevis(DEVIS_ID)), Delai:=Delai))
+            ' La seconde facture est numérotée à la main.
+            SetConfigValeur("CONFIG_COMPO_NUMAUTO_FACT", "0")
         Next
         Dim Principal As New frmPrincipal
         Dim Supprimer = Function(FACT_ID As String) Piloter(Function(F)
@@ -276,6 +287,8 @@ Public Class DevisFactureTests
         Principal.Dispose()
         Assert.Equal({Factures(0)}, Lire("SELECT FACT_ID FROM FACT"))
         Assert.Empty(Lire("SELECT FACT_ID FROM FACT_DETAIL WHERE FACT_ID=" & Factures(1)))
+        ' Elle ne portait pas le dernier numéro automatique : le compteur le garde.
+        Assert.Equal(1, Souche_GetLast(eSouche.Fact))
     End Sub
 
 #End Region

@@ -13,10 +13,6 @@ Public Class ExportStatsTests
 
     Private Const Prive As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 
-    Private Shared Sub Cliquer(ByVal Bouton As Control)
-        GetType(Control).GetMethod("OnClick", Prive).Invoke(Bouton, {EventArgs.Empty})
-    End Sub
-
     Private Shared Sub Appeler(ByVal Objet As Object, ByVal Methode As String, ParamArray Arguments() As Object)
         Objet.GetType().GetMethod(Methode, Prive).Invoke(Objet, Arguments)
     End Sub

@@ -4,6 +4,9 @@ Public Class ModNombreTests
     Public Sub MontantEnLettres()
         Assert.Equal("mille deux cent cinquante-cinq euros et sept centimes ", ModNombre_Lettre.NombreToLettre(1255.07D, "euro", "centime"))
         Assert.Equal("un euro", ModNombre_Lettre.NombreToLettre(1D, "euro", "centime"))
+        Assert.Equal("un euro et cinquante centimes ", ModNombre_Lettre.NombreToLettre(1.5D, "euro", "centime"))
+        Assert.Equal("quatre-vingt-un euros", ModNombre_Lettre.NombreToLettre(81D, "euro", "centime"))
+        Assert.Equal("deux cent mille euros", ModNombre_Lettre.NombreToLettre(200000D, "euro", "centime"))
     End Sub
 
 End Class

@@ -10,10 +10,6 @@ Public Class ReferentielTests
 
     Private Const Prive As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
 
-    Private Shared Sub Cliquer(ByVal Bouton As Control)
-        GetType(Control).GetMethod("OnClick", Prive).Invoke(Bouton, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>Tape Texte dans la case en cours d'édition de la grille, puis Entrée.</summary>
     Private Shared Sub Saisir(ByVal Grille As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic, ByVal Texte As String)
         Grille.EditText = Texte

@@ -16,8 +16,8 @@ Partial Public Class clsDevis
 
         mdb.SQL = "SELECT * FROM DEVIS WHERE DEVIS_ID=" & IdDevis
         mdb.Reader()
-        ' When no row matches, the header fields keep their earlier values, but the collections
-        ' below are still replaced with empty ones.
+        ' When no row matches, the header fields are cleared, so nothing of the quote loaded before
+        ' remains; the collections below are replaced with empty ones.
         If mdb.Reader_Next Then
             With DevisEnCours
                 .Client_Adresse = mdb.Read("CLIENT_ADRESSE")
@@ -48,6 +48,8 @@ Partial Public Class clsDevis
                 End If
 
             End With
+        Else
+            DevisEnCours = New sDevis
         End If
         ' The reader is closed before each new query because the same mdb object runs all five.
         mdb.Reader_Close()

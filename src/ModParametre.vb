@@ -1,5 +1,5 @@
 ''' <summary>
-''' Paramètres du programme : frmDEVIS_Modifier.6.vb importe ce module, qui n'a pas encore de membre.
+''' Paramètres du programme : frmDEVIS_Modifier.Saisie.vb importe ce module, qui n'a pas encore de membre.
 ''' </summary>
 Module ModParametre
 End Module

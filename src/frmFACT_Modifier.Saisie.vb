@@ -536,7 +536,7 @@ Suivant:
 		' elle garde ici sa taille dessinée.
 		Me.AutoSize = False
 		Tab_Afficher(0)
-		' Les gestionnaires de la grille du corps écrits sans Handles (frmFACT_Modifier.4) y sont branchés.
+		' Les gestionnaires de la grille du corps écrits sans Handles (frmFACT_Modifier.Grille) y sont branchés.
 		AddHandler TabCorp.BeforeEdit, AddressOf TabCorp_BeforeEdit
 		AddHandler TabCorp.Paint, AddressOf TabCorp_Paint
 		AddHandler TabCorp.KeyUpEdit, AddressOf TabCorp_KeyUpEdit

@@ -4,7 +4,7 @@ Imports System.Reflection
 Imports C1.C1Excel
 
 ''' <summary>
-''' Classeurs et statistiques (issue 6) : clients et articles importés d'un classeur par
+''' Classeurs et statistiques : clients et articles importés d'un classeur par
 ''' frmClient_Importer et frmART_Importer, et les statistiques calculées sur des factures de deux
 ''' mois saisies par clsFact.Ajouter. Les fenêtres modales sont remplies et validées par un
 ''' minuteur, comme le ferait un utilisateur.

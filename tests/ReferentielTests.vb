@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports System.Linq
 
 ''' <summary>
-''' Listes de référence, clients, fournisseurs, articles et stock (issue 4) : chaque travail passe
+''' Listes de référence, clients, fournisseurs, articles et stock : chaque travail passe
 ''' par les classes et les menus du programme ; leurs fenêtres modales sont remplies et validées
 ''' comme le ferait un utilisateur, puis ce qui est enregistré est relu.
 ''' </summary>

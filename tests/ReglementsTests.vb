@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports System.Linq
 
 ''' <summary>
-''' Règlements, modes de règlement et abonnements (issue 7) : chaque travail passe par les classes
+''' Règlements, modes de règlement et abonnements : chaque travail passe par les classes
 ''' du programme (clsmReglement, clsFact, clsRegl, clsAbo) ; leurs fenêtres modales sont remplies et
 ''' validées par un minuteur, comme le ferait un utilisateur, puis les règles d'échéance et de solde.
 ''' </summary>

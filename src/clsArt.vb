@@ -830,10 +830,9 @@ hell:
         Print_Y = 10
         e.Graphics.PageUnit = GraphicsUnit.Millimeter
 
-        Dim Font14b As New Font("Microsoft Sans Serif", 16, FontStyle.Bold)
-        Dim Font12i As New Font("Microsoft Sans Serif", 12, FontStyle.Italic)
-        Dim Font10 As New Font("Microsoft Sans Serif", 8, FontStyle.Regular)
-        Dim Font12 As New Font("Microsoft Sans Serif", 9, FontStyle.Regular)
+        Dim Font_Titre As New Font("Microsoft Sans Serif", 16, FontStyle.Bold)
+        Dim Font_SousTitre As New Font("Microsoft Sans Serif", 12, FontStyle.Italic)
+        Dim Font_Texte As New Font("Microsoft Sans Serif", 8, FontStyle.Regular)
         Dim myPen As Pen = New Pen(Drawing.Color.Black, 0.1)
         Try
 
@@ -846,68 +845,68 @@ hell:
         Dim Print_X_Tableau_Premiere_Colonne As Single = 10
         Dim Print_Sous_Total_HT As Single = 0
 
-        ImprimerLigne(ModDatabase.GetConfigValeur("SOC_RAISONSOCIALE") & " - Impression du " & ModDate.FormatDate(Now) & " - Page : " & Print_Page, Font10, Printer_Alignement.Right, e, Print_X, Print_Y_Max - 10, Print_Tableau_Largeur, Print_Y_Max)
+        ImprimerLigne(ModDatabase.GetConfigValeur("SOC_RAISONSOCIALE") & " - Impression du " & ModDate.FormatDate(Now) & " - Page : " & Print_Page, Font_Texte, Printer_Alignement.Right, e, Print_X, Print_Y_Max - 10, Print_Tableau_Largeur, Print_Y_Max)
         Print_Page += 1
         If Print_Etape = 1 Then
-            If ImprimerLigne("Fiche Article", Font14b, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max) = False Then
+            If ImprimerLigne("Fiche Article", Font_Titre, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max) = False Then
                 e.HasMorePages = True
                 Exit Sub
             Else
-                Print_Y += Font14b.GetHeight(e.Graphics)
+                Print_Y += Font_Titre.GetHeight(e.Graphics)
                 Print_Etape += 1
             End If
         End If
         If Print_Etape = 2 Then
-            If ImprimerLigne(Art.Art_Libelle, Font12i, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
+            If ImprimerLigne(Art.Art_Libelle, Font_SousTitre, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
                 e.HasMorePages = True
                 Exit Sub
             Else
-                Print_Y += Font12i.GetHeight(e.Graphics)
+                Print_Y += Font_SousTitre.GetHeight(e.Graphics)
                 Print_Etape += 1
             End If
         End If
         If Print_Etape = 3 Then
             Dim ART_Fam As New clsArt_Fam
-            If ImprimerLigne("Famille : " & ART_Fam.GetNomFamille(Art.Art_Fam_ID), Font10, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
+            If ImprimerLigne("Famille : " & ART_Fam.GetNomFamille(Art.Art_Fam_ID), Font_Texte, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
                 ART_Fam = Nothing
                 e.HasMorePages = True
                 Exit Sub
             Else
-                Print_Y += Font10.GetHeight(e.Graphics)
+                Print_Y += Font_Texte.GetHeight(e.Graphics)
                 Print_Etape += 1
                 ART_Fam = Nothing
             End If
 
         End If
         If Print_Etape = 4 Then
-            If ImprimerLigne("Référence : " & Art.Art_Reference, Font10, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
+            If ImprimerLigne("Référence : " & Art.Art_Reference, Font_Texte, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
                 e.HasMorePages = True
                 Exit Sub
             Else
-                Print_Y += Font10.GetHeight(e.Graphics)
+                Print_Y += Font_Texte.GetHeight(e.Graphics)
                 Print_Etape += 1
             End If
 
         End If
         If Print_Etape = 5 Then
-            If ImprimerLigne("Référence Fournisseur : " & Art.Art_ReferenceFRS, Font10, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
+            If ImprimerLigne("Référence Fournisseur : " & Art.Art_ReferenceFRS, Font_Texte, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
                 e.HasMorePages = True
                 Exit Sub
             Else
-                Print_Y += Font10.GetHeight(e.Graphics)
+                Print_Y += Font_Texte.GetHeight(e.Graphics)
                 Print_Etape += 1
             End If
 
         End If
         If Print_Etape = 6 Then
             Dim ART_Unite As New clsUnite
-            If ImprimerLigne("Unité : " & ART_Unite.GetLibelle(Art.Unite_ID), Font10, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
+            If ImprimerLigne("Unité : " & ART_Unite.GetLibelle(Art.Unite_ID), Font_Texte, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
 
                 e.HasMorePages = True
                 ART_Unite = Nothing
                 Exit Sub
             Else
-                Print_Y += Font10.GetHeight(e.Graphics)
+                Print_Y += Font_Texte.GetHeight(e.Graphics)
                 ART_Unite = Nothing
                 Print_Etape += 1
 
@@ -915,34 +914,34 @@ hell:
         End If
         If Print_Etape = 7 Then
             Dim ART_TVA As New clsTVA
-            If ImprimerLigne("Taux de TVA par défaut : " & ART_TVA.GetLibelle(Art.TVA_ID), Font10, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
+            If ImprimerLigne("Taux de TVA par défaut : " & ART_TVA.GetLibelle(Art.TVA_ID), Font_Texte, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
                 e.HasMorePages = True
                 ART_TVA = Nothing
                 Exit Sub
             Else
-                Print_Y += Font10.GetHeight(e.Graphics)
+                Print_Y += Font_Texte.GetHeight(e.Graphics)
                 ART_TVA = Nothing
                 Print_Etape += 1
             End If
         End If
         If Print_Etape = 8 Then
-            If ImprimerLigne("Commentaires : " & Art.Art_Commentaire, Font10, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
+            If ImprimerLigne("Commentaires : " & Art.Art_Commentaire, Font_Texte, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
                 e.HasMorePages = True
                 Exit Sub
             Else
-                Print_Y += Font10.GetHeight(e.Graphics)
+                Print_Y += Font_Texte.GetHeight(e.Graphics)
                 Print_Etape += 1
             End If
 
         End If
         If Print_Etape = 9 Then
             For i = Print_SousEtape To Art.Art_Caract.Count
-                If ImprimerLigne(CType(Art.Art_Caract.Item(i), sArt_Caract).Art_Caract & " : " & CType(Art.Art_Caract.Item(i), sArt_Caract).Art_Valeur, Font10, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
+                If ImprimerLigne(CType(Art.Art_Caract.Item(i), sArt_Caract).Art_Caract & " : " & CType(Art.Art_Caract.Item(i), sArt_Caract).Art_Valeur, Font_Texte, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
                     Print_SousEtape = i
                     e.HasMorePages = True
                     Exit Sub
                 Else
-                    Print_Y += Font10.GetHeight(e.Graphics)
+                    Print_Y += Font_Texte.GetHeight(e.Graphics)
                 End If
             Next i
             Print_Etape += 1
@@ -951,20 +950,20 @@ hell:
         If Print_Etape = 10 Then
             For i = Print_SousEtape To Art.Art_Prix.Count
                 If CType(Art.Art_Prix.Item(i), sArt_Prix).Art_Qte_Min = -1 Then
-                    If ImprimerLigne("Prix unitaire HT : " & ModNombre.FormatNombre(CType(Art.Art_Prix.Item(i), sArt_Prix).Art_Prix) & " " & ModDatabase.GetConfigValeur("CONF_TAXE_MONNAIE_SIGLE"), Font10, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
+                    If ImprimerLigne("Prix unitaire HT : " & ModNombre.FormatNombre(CType(Art.Art_Prix.Item(i), sArt_Prix).Art_Prix) & " " & ModDatabase.GetConfigValeur("CONF_TAXE_MONNAIE_SIGLE"), Font_Texte, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
                         Print_SousEtape = i
                         e.HasMorePages = True
                         Exit Sub
                     Else
-                        Print_Y += Font10.GetHeight(e.Graphics)
+                        Print_Y += Font_Texte.GetHeight(e.Graphics)
                     End If
                 Else
-                    If ImprimerLigne("Prix unitaire HT (de " & ModNombre.FormatNombre(CType(Art.Art_Prix.Item(i), sArt_Prix).Art_Qte_Min) & " à " & ModNombre.FormatNombre(CType(Art.Art_Prix.Item(i), sArt_Prix).Art_Qte_Max) & ") : " & ModNombre.FormatNombre(CType(Art.Art_Prix.Item(i), sArt_Prix).Art_Prix) & " " & ModDatabase.GetConfigValeur("CONF_TAXE_MONNAIE_SIGLE"), Font10, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
+                    If ImprimerLigne("Prix unitaire HT (de " & ModNombre.FormatNombre(CType(Art.Art_Prix.Item(i), sArt_Prix).Art_Qte_Min) & " à " & ModNombre.FormatNombre(CType(Art.Art_Prix.Item(i), sArt_Prix).Art_Qte_Max) & ") : " & ModNombre.FormatNombre(CType(Art.Art_Prix.Item(i), sArt_Prix).Art_Prix) & " " & ModDatabase.GetConfigValeur("CONF_TAXE_MONNAIE_SIGLE"), Font_Texte, Printer_Alignement.Left, e, Print_X, Print_Y, Print_Tableau_Largeur, Print_Y_Max - Print_Y) = False Then
                         Print_SousEtape = i
                         e.HasMorePages = True
                         Exit Sub
                     Else
-                        Print_Y += Font10.GetHeight(e.Graphics)
+                        Print_Y += Font_Texte.GetHeight(e.Graphics)
                     End If
                 End If
             Next i
@@ -979,10 +978,9 @@ hell:
         Cursor.Current = Cursors.Default
 
         Finally
-        Font12.Dispose()
-        Font14b.Dispose()
-        Font12i.Dispose()
-        Font10.Dispose()
+        Font_Titre.Dispose()
+        Font_SousTitre.Dispose()
+        Font_Texte.Dispose()
         myPen.Dispose()
         End Try
 

@@ -1371,7 +1371,7 @@ PIED_PAGE:
             Dim H_Totaux As Single
             Dim Y_Totaux As Single
             Dim X1_Totaux As Single
-            Dim X2_Tptaux As Single
+            Dim X2_Totaux As Single
 
             Y_Totaux = PiedPage_TVA
             H_Totaux = PiedPage_TVA
@@ -1386,42 +1386,42 @@ PIED_PAGE:
                 Select Case I Mod 4 ' (4 cases par lignes)
                     Case 0
                         X1_Totaux = Print_LeftMargin + 60 + 2 + 96
-                        X2_Tptaux = Print_PageWidth - Print_RightMargin
+                        X2_Totaux = Print_PageWidth - Print_RightMargin
                     Case 3
                         X1_Totaux = Print_LeftMargin + 60 + 2 + 64
-                        X2_Tptaux = X1_Totaux + 30
+                        X2_Totaux = X1_Totaux + 30
                         If I = tPrint_TOT_count Then
-                            X2_Tptaux = Print_PageWidth - Print_RightMargin
+                            X2_Totaux = Print_PageWidth - Print_RightMargin
                         End If
                     Case 2
                         X1_Totaux = Print_LeftMargin + 60 + 2 + 32
-                        X2_Tptaux = X1_Totaux + 30
+                        X2_Totaux = X1_Totaux + 30
                         If I = tPrint_TOT_count Then
-                            X2_Tptaux = Print_PageWidth - Print_RightMargin
+                            X2_Totaux = Print_PageWidth - Print_RightMargin
                         End If
                     Case 1
                         X1_Totaux = Print_LeftMargin + 60 + 2 + 0
-                        X2_Tptaux = X1_Totaux + 30
+                        X2_Totaux = X1_Totaux + 30
                         If I = tPrint_TOT_count Then
-                            X2_Tptaux = Print_PageWidth - Print_RightMargin
+                            X2_Totaux = Print_PageWidth - Print_RightMargin
                         End If
                 End Select
 
 
                 H_Totaux = Y_Totaux
-                e.Graphics.FillRectangle(FondBrush, New Rectangle(X1_Totaux, H_Totaux, X2_Tptaux - X1_Totaux, tPrint_TOT(I).HauteurLibelle))
+                e.Graphics.FillRectangle(FondBrush, New Rectangle(X1_Totaux, H_Totaux, X2_Totaux - X1_Totaux, tPrint_TOT(I).HauteurLibelle))
 
-                e.Graphics.DrawRectangle(TraitPen, New Rectangle(X1_Totaux, H_Totaux, X2_Tptaux - X1_Totaux, tPrint_TOT(I).HauteurLibelle))
-                ImprimerLigne(tPrint_TOT(I).Libelle, PrintEntete_Font, Printer_Alignement.Center, e, X1_Totaux, H_Totaux, X2_Tptaux - X1_Totaux, tPrint_TOT(I).HauteurLibelle, PrintEntete_FontColor)
+                e.Graphics.DrawRectangle(TraitPen, New Rectangle(X1_Totaux, H_Totaux, X2_Totaux - X1_Totaux, tPrint_TOT(I).HauteurLibelle))
+                ImprimerLigne(tPrint_TOT(I).Libelle, PrintEntete_Font, Printer_Alignement.Center, e, X1_Totaux, H_Totaux, X2_Totaux - X1_Totaux, tPrint_TOT(I).HauteurLibelle, PrintEntete_FontColor)
 
 
                 H_Totaux = Y_Totaux + tPrint_TOT(I).HauteurLibelle
                 e.Graphics.DrawLine(TraitPen, X1_Totaux, H_Totaux, X1_Totaux, H_Totaux + tPrint_TOT(I).HauteurMontant)
-                e.Graphics.DrawLine(TraitPen, X2_Tptaux, H_Totaux, X2_Tptaux, H_Totaux + tPrint_TOT(I).HauteurMontant)
-                e.Graphics.DrawLine(TraitPen, X1_Totaux, H_Totaux + tPrint_TOT(I).HauteurMontant, X2_Tptaux, H_Totaux + tPrint_TOT(I).HauteurMontant)
+                e.Graphics.DrawLine(TraitPen, X2_Totaux, H_Totaux, X2_Totaux, H_Totaux + tPrint_TOT(I).HauteurMontant)
+                e.Graphics.DrawLine(TraitPen, X1_Totaux, H_Totaux + tPrint_TOT(I).HauteurMontant, X2_Totaux, H_Totaux + tPrint_TOT(I).HauteurMontant)
 
                 H_Totaux = Y_Totaux + tPrint_TOT(I).HauteurLibelle + 1
-                ImprimerLigne(tPrint_TOT(I).Montant, PrintDetail_Font, Printer_Alignement.Droite, e, X1_Totaux, H_Totaux, X2_Tptaux - X1_Totaux, tPrint_TOT(I).HauteurMontant, FontColor)
+                ImprimerLigne(tPrint_TOT(I).Montant, PrintDetail_Font, Printer_Alignement.Droite, e, X1_Totaux, H_Totaux, X2_Totaux - X1_Totaux, tPrint_TOT(I).HauteurMontant, FontColor)
 
 
                 ' After every fourth cell, the next row starts below this one plus 5 mm.

@@ -214,17 +214,17 @@ Partial Public Class clsFact
         cClient = New clsClient(Me.FactureEnCours.Client_Id)
 
         Try
-            Dim eClamp As New clsMAPI_Mail.MAPI()
+            Dim oMail As New clsMAPI_Mail.MAPI()
 
-            eClamp.AddAttachment(SharedPath & "Pdfs\" & FormatFichier(FACT_Num) & ".pdf")
+            oMail.AddAttachment(SharedPath & "Pdfs\" & FormatFichier(FACT_Num) & ".pdf")
 
             ' The recipient is added only when the address passes IsMail. Otherwise the message
             ' opens with no recipient.
             If IsMail(cClient.ClientEnCours.Client_Mail) Then
-                eClamp.AddRecipientTo(cClient.ClientEnCours.Client_Mail)
+                oMail.AddRecipientTo(cClient.ClientEnCours.Client_Mail)
             End If
 
-            eClamp.SendMailPopup("Facture " & FACT_Num, "Vous trouverez en pièce jointe votre facture.")
+            oMail.SendMailPopup("Facture " & FACT_Num, "Vous trouverez en pièce jointe votre facture.")
         Catch ex As Exception
             MsgBox("Une erreur est survenue, il est impossible d'envoyer l'email ! " & vbCrLf & vbCrLf & "Cette fonctionnalité requiert un logiciel de messagerie tel que Microsoft Outlook ou Thunderbird." & vbCrLf & vbCrLf & "Erreur : " & ex.Message)
         End Try

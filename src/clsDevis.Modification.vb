@@ -373,7 +373,7 @@ Partial Public Class clsDevis
             Dim DEVIS_Date As String = FormatDateSQL(frmModif.cldDEVIS_Date.Value)
             Dim DEVIS_Type As String = CType(IIf(frmModif.OptTypeDevis.Checked, "0", "1"), String)
             Dim DEVIS_mREGLEMENT_ID As String = CType(frmModif.cmbDEVIS_Regl.SelectedItem, ClsItem).ID
-            Dim TVA_ID As String = CType(If(frmModif.OptTVADefaut.Checked = True, "-1", CType(frmModif.cmbDEVIS_TVA.SelectedItem, ClsItem).ID), String)
+            Dim TVA_ID As String = If(frmModif.OptTVADefaut.Checked = True, "-1", CType(frmModif.cmbDEVIS_TVA.SelectedItem, ClsItem).ID)
             Dim DEVIS_Remarque As String = frmModif.txtDEVIS_Remarque.TextSQL
 
             Dim Client_Id As String = frmModif.lblCLIENT_ID.Text

@@ -45,7 +45,7 @@ Partial Public Class clsDevis
 
 			Dim DEVIS_mREGLEMENT_ID As String = CType(frm.cmbDEVIS_Regl.SelectedItem, ClsItem).ID
 			' "-1" stands for the default VAT choice instead of a rate picked from the list.
-			Dim TVA_ID As String = If(frm.OptTVADefaut.Checked, "-1", CStr(CType(frm.cmbDEVIS_TVA.SelectedItem, ClsItem).ID))
+			Dim TVA_ID As String = If(frm.OptTVADefaut.Checked, "-1", CType(frm.cmbDEVIS_TVA.SelectedItem, ClsItem).ID)
 
 			Dim DEVIS_Remarque As String = frm.txtDEVIS_Remarque.TextSQL
 

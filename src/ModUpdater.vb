@@ -26,7 +26,6 @@ Public Module ModUpdater
 			Dim Adresse As New Uri("http://" & Host & ":" & Port & "/")
 			If WebRequest.DefaultWebProxy IsNot Nothing Then Adresse = WebRequest.DefaultWebProxy.GetProxy(Adresse)
 			tcpClient.Connect(Adresse.Host, Adresse.Port)
-			tcpClient.Close()
 			Ping = True
 		Catch ex As Exception
 			Ping = False

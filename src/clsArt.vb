@@ -786,7 +786,7 @@ Public Class clsArt
         If Art.Art_ID = "0" Or Art.Art_ID = "" Then
             Exit Sub
         End If
-        On Error GoTo hell
+        On Error GoTo Erreur_Impression
         Printer = New Drawing.Printing.PrintDocument
         Apercu = New frmPrint_Apercu
 
@@ -817,7 +817,7 @@ Public Class clsArt
         Apercu.Dispose()
         Exit Sub
 
-hell:
+Erreur_Impression:
         MsgBox("Impossible d'imprimer, veuillez vérifier que vous disposez d'une imprimante à l'état PRET. Sinon vous devez l'installer", MsgBoxStyle.OkOnly)
     End Sub
     Public Sub Imprimer(ByVal ART_ID As String)
@@ -1017,7 +1017,7 @@ hell:
             If Not IO.File.Exists(FRM.txtFichier.Text) Then
                 MsgBox("Veuillez sélectionner un fichier Excel valide")
                 Book.Dispose()
-                GoTo hell
+                GoTo Fin
             End If
             Try
                 Book.Load(FRM.txtFichier.Text)
@@ -1025,7 +1025,7 @@ hell:
             Catch ex As Exception
                 MsgBox("Ce fichier excel semble invalide !")
                 Book.Dispose()
-                GoTo hell
+                GoTo Fin
             End Try
             Cursor.Current = Cursors.WaitCursor
 
@@ -1191,7 +1191,7 @@ hell:
             Me.CheckART_Stock_Alerte()
             R = True
         End If
-hell:
+Fin:
         FRM.Dispose()
         FRM = Nothing
         Return R

@@ -274,7 +274,6 @@ Partial Public Class clsFact
         Dim i As Integer
         Dim bArtFound As Boolean
         Dim NumFact As Integer
-        Dim sNumFact As String = ""
         Dim oArt As clsArt
 
         If FACT_ID = "" Or FACT_ID = "0" Or Not IsNumeric(FACT_ID) Then
@@ -323,12 +322,7 @@ Partial Public Class clsFact
 
         oDB.Reader_Close()
 
-        oDB.SQL = "SELECT FACT_Num FROM FACT WHERE FACT_ID=" & FACT_ID
-        oDB.Reader()
-        If oDB.Reader_Next = True Then
-            sNumFact = "" & oDB.Read("FACT_Num")
-        End If
-        oDB.Reader_Close()
+        Dim sNumFact As String = GetFact_Num(FACT_ID)
 
         ' Answering No leaves everything unchanged.
         If MsgBox("Etes-vous sûr de vouloir supprimer cette facture ?", MsgBoxStyle.YesNo, "Supprimer une facture") = MsgBoxResult.No Then

@@ -33,8 +33,8 @@ Public Class clsFlexExport
     Private Const xlRight = -4152
 
     Private Tab As New C1FlexGridClassic
-    Private WithEvents Printer As New Printing.PrintDocument
-    Private WithEvents Apercu As New frmPrint_Apercu
+    Private WithEvents Printer As Printing.PrintDocument
+    Private WithEvents Apercu As frmPrint_Apercu
     ''' <summary>
     ''' Indexed by grid column, hidden ones included. Colonne holds only the printed columns,
     ''' and each entry points back here through Flex_Col.
@@ -118,7 +118,7 @@ Public Class clsFlexExport
         If Tab.Rows < 2 Then Exit Sub
 
         Printer = New Printing.PrintDocument
-        If Apercu.IsDisposed Then Apercu = New frmPrint_Apercu
+        Apercu = New frmPrint_Apercu
 
         Print_Page_Hauteur = 290
         Print_Page_Largeur = 190

@@ -7,7 +7,7 @@ Imports System.Windows.Forms
 ''' <summary>
 ''' Une base neuve pour chaque test : la base vide du programme (Ressources\bd.mdb) remplie une fois
 ''' par PeuplerBD, l'étape de l'assistant de premier lancement, puis copiée. Et ce que les tests
-''' partagent : Piloter, qui répond aux fenêtres que le programme ouvre, Lire, Menu, Saisie et ConfigTemporaire.
+''' partagent : Piloter, qui répond aux fenêtres que le programme ouvre, Cliquer, Lire, Menu, Saisie et ConfigTemporaire.
 ''' </summary>
 Public Module BaseDeTest
 

@@ -79,7 +79,7 @@ Public Class ClsUtilisateur
             Utilisateur.ID = "0"
             Utilisateur.Login = Frm.txtLogin.Text
             Utilisateur.Nom = Frm.txtNom.Text
-            Utilisateur.Password = Frm.txtPwd01.Text
+            Utilisateur.Password = Empreinte(Frm.txtPwd01.Text)
             Utilisateur.Droit = ""
 
             With Frm.chkDroit
@@ -98,7 +98,7 @@ Public Class ClsUtilisateur
             DB.SQL = "INSERT INTO UTILISATEUR (UTILISATEUR_Nom,UTILISATEUR_Login, UTILISATEUR_Pwd, UTILISATEUR_Droit) VALUES ('"
             DB.SQL &= Frm.txtNom.TextSQL & "','"
             DB.SQL &= Frm.txtLogin.TextSQL & "','"
-            DB.SQL &= Frm.txtPwd01.TextSQL & "','"
+            DB.SQL &= Utilisateur.Password & "','"
             DB.SQL &= Utilisateur.Droit
             DB.SQL &= "')"
             Utilisateur.ID = DB.Insert("UTILISATEUR_ID", "UTILISATEUR")
@@ -166,7 +166,8 @@ Public Class ClsUtilisateur
             If Frm.Result Then
                 Utilisateur.Login = Frm.txtLogin.Text
                 Utilisateur.Nom = Frm.txtNom.Text
-                Utilisateur.Password = Frm.txtPwd01.Text
+                ' Le champ tient l'empreinte enregistrée tant que le mot de passe n'est pas changé.
+                If Frm.txtPwd01.Text <> Utilisateur.Password Then Utilisateur.Password = Empreinte(Frm.txtPwd01.Text)
                 Utilisateur.Droit = ""
                 With Frm.chkDroit
                     For i = 0 To .Items.Count - 1
@@ -181,7 +182,8 @@ Public Class ClsUtilisateur
                 DB.SQL = "UPDATE UTILISATEUR SET "
                 DB.SQL &= "UTILISATEUR_Nom='" & Frm.txtNom.TextSQL() & "', "
                 DB.SQL &= "UTILISATEUR_Login='" & Frm.txtLogin.TextSQL() & "', "
-                DB.SQL &= "UTILISATEUR_Pwd='" & Frm.txtPwd01.TextSQL() & "', "
+                DB.SQL &= "UTILISATEUR_Pwd=?, "
+                DB.Parametre(Utilisateur.Password)
                 DB.SQL &= "UTILISATEUR_Droit='" & Utilisateur.Droit & "' "
                 DB.SQL &= "WHERE UTILISATEUR_ID=" & Utilisateur.ID
                 DB.Execute()
@@ -233,19 +235,17 @@ Public Class ClsUtilisateur
     Public Function ChargeUtilisateur(ByVal UTILISATEUR_Login As String, ByVal UTILISATEUR_Pass As String) As Boolean
 
         Dim DB As ClsDatabase
-        Dim UTILISATEUR_PassSQL As String
         Dim ULogin As String
 
         DB = New ClsDatabase
 
         ChargeUtilisateur = False
-        UTILISATEUR_PassSQL = Replace(UTILISATEUR_Pass, "'", "''")
         ULogin = Replace(UTILISATEUR_Login, "'", "''")
 
-        DB.SQL = "SELECT * FROM UTILISATEUR WHERE UTILISATEUR_Login='" & ULogin & "' AND UTILISATEUR_Pwd='" & UTILISATEUR_PassSQL & "'"
+        DB.SQL = "SELECT * FROM UTILISATEUR WHERE UTILISATEUR_Login='" & ULogin & "'"
 
         DB.Reader()
-        If DB.Reader_Next Then
+        If DB.Reader_Next AndAlso MotDePasseOK(UTILISATEUR_Pass, DB.Read("UTILISATEUR_Pwd")) Then
             Utilisateur.ID = DB.Read("UTILISATEUR_ID")
             Utilisateur.Nom = DB.Read("UTILISATEUR_Nom")
             Utilisateur.Login = DB.Read("UTILISATEUR_Login")
@@ -258,6 +258,29 @@ Public Class ClsUtilisateur
         DB.Dispose()
         DB = Nothing
 
+    End Function
+
+    ''' <summary>
+    ''' Le mot de passe est enregistré sous forme d'empreinte PBKDF2 salée : "$" sel "$" empreinte,
+    ''' en base 64 (42 caractères). Un sel donné redonne l'empreinte enregistrée avec lui.
+    ''' </summary>
+    Private Function Empreinte(ByVal Pass As String, Optional ByVal Sel() As Byte = Nothing) As String
+        If Sel Is Nothing Then
+            Sel = New Byte(7) {}
+            Using Hasard As New Security.Cryptography.RNGCryptoServiceProvider
+                Hasard.GetBytes(Sel)
+            End Using
+        End If
+        Using Derive As New Security.Cryptography.Rfc2898DeriveBytes(Pass, Sel, 10000)
+            Return "$" & Convert.ToBase64String(Sel) & "$" & Convert.ToBase64String(Derive.GetBytes(20))
+        End Using
+    End Function
+
+    ''' <summary>Un compte enregistré avant les empreintes garde son mot de passe en clair.</summary>
+    Private Function MotDePasseOK(ByVal Pass As String, ByVal Enregistre As String) As Boolean
+        Dim Parties() As String = Enregistre.Split("$"c)
+        If Parties.Length <> 3 OrElse Parties(0) <> "" OrElse Parties(1).Length <> 12 OrElse Parties(2).Length <> 28 Then Return Pass = Enregistre
+        Return Empreinte(Pass, Convert.FromBase64String(Parties(1))) = Enregistre
     End Function
 
     Public Function ChargeUtilisateur(ByVal UTILISATEUR_ID As String) As Boolean

@@ -113,6 +113,30 @@ Public Class DemarrageTests
         Assert.False(Utilisateur.CheckDroit(ClsUtilisateur.eDroits.Utilisateurs))
     End Sub
 
+    ' Un utilisateur ajouté puis modifié par FrmUtilisateur_Modifier : la base ne tient pas son mot de
+    ' passe en clair, ce qu'elle tient ne sert pas de mot de passe, et il se connecte avec le sien,
+    ' aussi après une modification qui ne le change pas.
+    <Fact>
+    Public Sub Utilisateur_AjoutePuisModifie_MotDePasseHorsDeLaBase()
+        BaseDeTest.Nouvelle()
+        Dim Utilisateur As New ClsUtilisateur
+        Dim Valider = Function(F As Windows.Forms.Form)
+                          Dim M = DirectCast(F, FrmUtilisateur_Modifier)
+                          M.txtNom.Text = "Jean " & M.Text
+                          M.txtLogin.Text = "jean"
+                          If M.txtPwd01.Text = "" Then M.txtPwd01.Text = "s3cret" : M.txtPwd02.Text = "s3cret"
+                          Cliquer(If(M.cmdAjouter.Visible, M.cmdAjouter, M.CmdModifier))
+                          Return True
+                      End Function
+        Assert.Empty(Piloter(Valider, Sub() Assert.True(Utilisateur.Ajouter())))
+        Dim Enregistre As String = Lire("SELECT UTILISATEUR_Pwd FROM UTILISATEUR")(0)
+        Assert.DoesNotContain("s3cret", Enregistre)
+        Assert.False(New ClsUtilisateur().ChargeUtilisateur("jean", Enregistre))
+        Assert.Empty(Piloter(Valider, Sub() Assert.True(New ClsUtilisateur().Modifier(Utilisateur.Utilisateur.ID))))
+        Assert.Equal("Jean Modifier un utilisateur", Lire("SELECT UTILISATEUR_Nom FROM UTILISATEUR")(0))
+        Assert.True(New ClsUtilisateur().ChargeUtilisateur("jean", "s3cret"))
+    End Sub
+
     ' La mise en page relit le logo d'en-tête qu'elle a copié dans le dossier Logo du répertoire commun.
     <Fact>
     Public Sub MiseEnPage_RelitLeLogoEnregistre()

@@ -140,6 +140,7 @@ L0:
         Try
             SmtpServer.Send(mail)
         Catch ex As Exception
+            MsgBox("Envoi du mail impossible : " & ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
         ' Disposing the message also releases the attachment's file handle.

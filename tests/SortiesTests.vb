@@ -115,6 +115,18 @@ Public Class SortiesTests
         Assert.True(EstPdf(PieceJointe(Texte, "DEVIS000007.pdf")))
     End Sub
 
+    ' Le mail de ModMail (notifications du commerce en ligne) quand le serveur SMTP refuse la
+    ' connexion : l'échec est dit à l'utilisateur.
+    <Fact>
+    Public Sub MailSmtp_ServeurQuiRefuse_EchecAffiche()
+        SetConfigValeur("CONF_SMTP_SERVEUR", New clsCryptage_String().EncryptData("localhost"))
+        SetConfigValeur("SOC_MAIL", "contact@atelier.example")
+
+        Dim Messages = Piloter(Function(F) False, Sub() Mail_Envoyer("Dupont", "compta@dupont.example", "Commande", "Texte"))
+
+        Assert.Single(Messages, Function(M) M.StartsWith("Envoi du mail impossible : "))
+    End Sub
+
     ' Le serveur est celui que l'assistant de premier lancement enregistre (CONFIG_SERVEUR_FAX).
     <Fact>
     Public Sub FactureFaxee_AuNumeroDuClient()

@@ -33,8 +33,13 @@ Friend Module ModNombre
         TexteNombre = Replace(TexteNombre, ChrW(&H202F), "")
         TexteNombre = Replace(TexteNombre, VirguleKO, VirguleOK)
         If IsEntier Then
-            ' CInt uses banker's rounding, so "2,5" gives 2 under a comma culture.
-            Return Format(CInt(TexteNombre), "#,##0")
+            ' CInt uses banker's rounding, so "2,5" gives 2 under a comma culture. Text that
+            ' IsNombre lets through but that is no number, such as "-" alone, gives "0".
+            Try
+                Return Format(CInt(TexteNombre), "#,##0")
+            Catch e As Exception
+                Return "0"
+            End Try
         Else
             Try
                 MyDouble = CDec(TexteNombre)

@@ -9,4 +9,10 @@ Public Class ModNombreTests
         Assert.Equal("deux cent mille euros", ModNombre_Lettre.NombreToLettre(200000D, "euro", "centime"))
     End Sub
 
+    ' Un signe moins seul passe IsNombre sans être un nombre : l'entier vaut 0.
+    <Fact>
+    Public Sub EntierDUnTexteQuiNEstPasUnNombre()
+        Assert.Equal(0, ModNombre.FaireEntier("-"))
+    End Sub
+
 End Class

@@ -14,8 +14,11 @@ Public Class AllarexTreeview
         Dim NewTmpNode As TreeNode
 
         MyBase.OnMouseUp(e)
-        If Old_Y = e.Y Then Exit Sub
-        If Old_X = e.X Then Exit Sub
+        ' Released where it was pressed: a click, not a drop.
+        If Old_Y = e.Y And Old_X = e.X Then
+            Insert = False
+            Exit Sub
+        End If
 
         If Insert Then
 
@@ -29,9 +32,11 @@ Public Class AllarexTreeview
                 RaiseEvent BeforeMove(OldNode)
 
                 NewTmpNode = OldNode.Clone
-                Nodes.Remove(OldNode)
+                ' Under Mono, a collection removes only its own nodes, and Insert does not bring an
+                ' index past the last child back to the end.
+                OldNode.Remove()
 
-                NewNode.Nodes.Insert(NewNode.Index, NewTmpNode)
+                NewNode.Nodes.Insert(Math.Min(NewNode.Index, NewNode.Nodes.Count), NewTmpNode)
                 RaiseEvent AfterMove(NewTmpNode)
                 NewTmpNode.Parent.Expand()
             End If
@@ -58,8 +63,7 @@ Public Class AllarexTreeview
         If Not NewNode Is Nothing Then Me.Text = NewNode.Text
 
         If e.Button = Windows.Forms.MouseButtons.Left And Not NewNode Is Nothing Then
-            If Old_Y = e.Y Then Exit Sub
-            If Old_X = e.X Then Exit Sub
+            If Old_Y = e.Y And Old_X = e.X Then Exit Sub
 
             Insert = True
             Dim graphx As Graphics = Me.CreateGraphics

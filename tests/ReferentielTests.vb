@@ -128,6 +128,36 @@ Public Class ReferentielTests
         Assert.Equal("Quincaillerie", Famille.GetNomFamille(Id))
     End Sub
 
+    ' Familles d'articles : une famille glissée tout droit vers le bas, dans la même colonne, sur sa
+    ' voisine devient sa fille, et l'arbre ne la montre plus qu'à sa nouvelle place.
+    <Fact>
+    Public Sub FamillesDArticles_GlisseeToutDroitSurUneAutre()
+        BaseDeTest.Nouvelle()
+        Dim Famille As New clsArt_Fam
+        Famille.Ajouter("Quincaillerie", Famille.GetRacine_ID())
+        Dim Id As String = Famille.Art_Fam.ART_FAM_ID
+        Famille.Ajouter("Visserie", Famille.GetRacine_ID())
+        Dim Parent As String = Famille.Art_Fam.ART_FAM_ID
+        Dim Arbre As String = ""
+        Dim Messages = Piloter(Function(F As Form)
+                                   Dim M = DirectCast(F, frmArt_Fam_Selectionner)
+                                   Dim Noeuds = M.TreeCat.Nodes(0).Nodes
+                                   Dim X As Integer = Noeuds(0).Bounds.X + 3
+                                   Dim Pas = {New With {.Evenement = "OnMouseDown", .Y = Noeuds(0).Bounds.Y + 3},
+                                              New With {.Evenement = "OnMouseMove", .Y = Noeuds(1).Bounds.Y + 3},
+                                              New With {.Evenement = "OnMouseUp", .Y = Noeuds(1).Bounds.Y + 3}}
+                                   For Each P In Pas
+                                       GetType(Control).GetMethod(P.Evenement, Prive).Invoke(M.TreeCat, {New MouseEventArgs(MouseButtons.Left, 1, X, P.Y, 0)})
+                                   Next
+                                   Arbre = String.Join(";", M.TreeCat.Nodes(0).Nodes.Cast(Of TreeNode)().Select(Function(N) N.Text & "(" & N.Nodes.Count & ")"))
+                                   Cliquer(M.cmdAnnuler)
+                                   Return True
+                               End Function, Sub() Famille.Selectionner(""))
+        Assert.Empty(Messages)
+        Assert.Equal("Visserie(1)", Arbre)
+        Assert.Equal(Parent, CStr(Valeur("SELECT ART_FAM_Parent FROM ART_FAM WHERE ART_FAM_ID=" & Id)))
+    End Sub
+
     ' Clients : ajouté (un nom vide est refusé), puis Clients > Rechercher le retrouve, montre son
     ' commentaire et ouvre sa fiche ; Clients > Supprimer le retire de la liste.
     <Fact>

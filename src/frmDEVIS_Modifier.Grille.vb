@@ -84,8 +84,6 @@ Partial Public Class frmDEVIS_Modifier
                     If lbl.Tag.GetType Is sBouton.GetType Then
                         sBouton = lbl.Tag
 
-                        rct = TabCorp.GetCellRect(sBouton.Row, sBouton.Col, False)
-
                         ' Drops a button whose cell no longer exists after rows or columns were
                         ' removed.
                         If sBouton.Col > TabCorp.Cols - 1 Or _
@@ -94,6 +92,8 @@ Partial Public Class frmDEVIS_Modifier
                             Continue For
 
                         End If
+
+                        rct = TabCorp.GetCellRect(sBouton.Row, sBouton.Col, False)
 
                         If rct.Width <= 0 Or rct.Height <= 0 Or _
                            Not rct.IntersectsWith(TabCorp.ClientRectangle) Then

@@ -97,11 +97,10 @@ Partial Public Class frmFACT_Modifier
                 '
                 If lblTemp.Tag.GetType Is Bouton.GetType Then
                     Bouton = CType(lblTemp.Tag, sTabCorp_Bouton)
-                    Rect = TabCorp.GetCellRect(Bouton.Row, Bouton.Col)
-                    '
                     If Bouton.Col > TabCorp.Cols - 1 Or Bouton.Row > TabCorp.Rows - 1 Then
                         lblTemp.Dispose() : Continue For
                     End If
+                    Rect = TabCorp.GetCellRect(Bouton.Row, Bouton.Col)
                     '
                     If Rect.Width <= 0 Or Rect.Height <= 0 Or Not Rect.IntersectsWith(TabCorp.ClientRectangle) Then
                         lblTemp.Visible = False : Continue For

@@ -51,8 +51,9 @@ Partial Public Class clsDevis
 
 #Region "Fusionne"
     Public Sub Devis_Fusionner_Doc(ByVal Fichier As String, ByVal Action As String)
+        Dim wordApp As Word.Application = Nothing
         Try
-            Dim wordApp As New Word.Application
+            wordApp = New Word.Application
             Dim wordDoc As New Word.Document
 
 
@@ -118,10 +119,13 @@ Partial Public Class clsDevis
                     End If
             End Select
 
+            ' Word that is not shown to the user is quit, so no hidden instance stays behind.
+            If Not wordApp.Visible Then wordApp.Quit(False)
             wordDoc = Nothing
             wordApp = Nothing
             Exit Sub
         Catch ex As Exception
+            If wordApp IsNot Nothing Then wordApp.Quit(False)
             MsgBox("Une erreur est apparue lors de la fusion du fichier : " & Fichier & vbNewLine & vbNewLine & "Message d'erreur : " & ex.Message)
         End Try
     End Sub

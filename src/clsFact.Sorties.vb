@@ -72,12 +72,13 @@ Partial Public Class clsFact
     End Sub
 
     Public Sub Fact_Fusionner_Doc(ByVal Fichier As String, ByVal Action As String)
+        Dim app As Word.Application = Nothing
 
         Try
 
             ' A new hidden Word instance is used for each template. It only becomes visible on
             ' "Voir" or when the user accepts the viewing prompt.
-            Dim app As Word.Application = New Word.Application
+            app = New Word.Application
             Dim doc As Word.Document = New Word.Document
             Dim docs As Word.Documents = app.Documents
 
@@ -141,10 +142,13 @@ Partial Public Class clsFact
                 End If
             End If
 
+            ' Word that is not shown to the user is quit, so no hidden instance stays behind.
+            If Not app.Visible Then app.Quit(False)
             doc = Nothing
             app = Nothing
 
         Catch ex As Exception
+            If app IsNot Nothing Then app.Quit(False)
             MsgBox("Une erreur est apparue lors de la fusion du fichier : " & Fichier & vbCrLf & vbCrLf & "Message d'erreur : " & ex.Message)
         End Try
 

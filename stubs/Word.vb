@@ -39,6 +39,13 @@ Namespace Microsoft.Office.Interop.Word
                 End If
             End Set
         End Property
+
+        ''' <summary>Closes every document still open, saving each over its file when SaveChanges is True.</summary>
+        Public Sub Quit(Optional SaveChanges As Object = False)
+            For Each Doc As Document In mDocuments.Ouverts.ToArray()
+                Doc.Close(SaveChanges)
+            Next
+        End Sub
     End Class
 
     Public Class Documents

@@ -248,7 +248,7 @@ Partial Public Class clsFact
             If sfic <> "" Then
 
                 'write the text to a new file 
-                fs = New FileStream(sfic, FileMode.OpenOrCreate, FileAccess.Write)
+                fs = New FileStream(sfic, FileMode.Create, FileAccess.Write)
                 sw = New StreamWriter(fs)
                 sw.Write(str)
                 sw.Flush()

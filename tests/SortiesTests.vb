@@ -67,6 +67,8 @@ Public Class SortiesTests
                     ElseIf TypeOf Fenetre Is frmFAX_Destinataire Then
                         CType(Fenetre, frmFAX_Destinataire).cmdValider.PerformClick()
                     ElseIf Fenetre.GetType().Name = "DialogForm" Then
+                        ' Un fichier qui existe déjà est remplacé, comme si l'utilisateur l'acceptait.
+                        CType(Fenetre.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Fenetre), SaveFileDialog).OverwritePrompt = False
                         Fenetre.Controls.OfType(Of ComboBox).First(Function(C) C.Text.Contains(".") AndAlso Not C.Text.Contains("*")).Text = Fichier
                         Fenetre.AcceptButton.PerformClick()
                     Else
@@ -159,6 +161,20 @@ Public Class SortiesTests
 
         Assert.Equal("Facture FACT000042 du 15/12/2026" & vbCrLf & "Dupont Industrie (CLT000001)" & vbCrLf & "Net : 360,00 - rappel FACT000042", File.ReadAllText(Fusionne))
         Assert.Contains("%DOC_NUM%", File.ReadAllText(Modele))
+    End Sub
+
+    ' Le modèle texte d'une facture enregistré par-dessus lui-même, plus long que le texte fusionné :
+    ' il ne reste que le texte fusionné.
+    <Fact>
+    Public Sub FactureFusionneeEnTexte_SurLeModeleLuiMeme()
+        Dim Fact_ID As String = Document("FACT", "FACT000042", Client("compta@dupont.example"))
+        Dim Modele As String = Path.Combine(Dossier, "modele.txt")
+        File.WriteAllText(Modele, "%DOC_Libelle% %DOC_NUM%")
+        SetConfigValeur("FACT_VALIDER_FUSION_FICHIER1", Modele)
+
+        Repondre(Function(F) F.chkFACT_VALIDER_Fusion, Sub() Call New clsFact().AfficheAction(Fact_ID), Modele)
+
+        Assert.Equal("Facture FACT000042", File.ReadAllText(Modele))
     End Sub
 
     ''' <summary>
